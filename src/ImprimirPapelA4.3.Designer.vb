@@ -1,0 +1,56 @@
+Partial Class ImprimirPapelA4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents NUDmarcaPiccolaH As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents NUDrifTop As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents NUDrifSx As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents NUDmarcaRifH As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents NUDmarcaRifP As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents NUDsurpresinha As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents NUDcotas1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents NUDcotas2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents NUDspostaMarca As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents NUDmarcaRifW As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents NUDaposta2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents NUDaposta1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents NUDsecondaRigaDiNumeri As System.Windows.Forms.NumericUpDown
+    Friend WithEvents PrintDialogA4 As System.Windows.Forms.PrintDialog
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents NUDlunghezzaRigaInAlto As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents NUDdistanzaDalBordo As System.Windows.Forms.NumericUpDown
+    Friend WithEvents PrintDocumentSistemaA4 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents RB9concursosCom As System.Windows.Forms.RadioButton
+    Friend WithEvents MenuP_Imprimir_Sep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuP_Imprimir_Visualizar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CbVediVolante As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPageVolante3A As System.Windows.Forms.TabPage
+    Friend WithEvents PbVolante3A As System.Windows.Forms.PictureBox
+    Friend WithEvents PanelOmbraVolante3A As System.Windows.Forms.Panel
+    Friend WithEvents RBAtivarVolante3A As System.Windows.Forms.RadioButton
+    Friend WithEvents CbImprimirApostasEmNumeros3A As System.Windows.Forms.CheckBox
+    Friend WithEvents CbImprimirNumApostas3A As System.Windows.Forms.CheckBox
+    Friend WithEvents CbImprimirNomeJogo3A As System.Windows.Forms.CheckBox
+    Friend WithEvents CbImprimirNumeroVolante3A As System.Windows.Forms.CheckBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents RbVolantesFolhaA43A_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RbVolantesFolhaA43A_4 As System.Windows.Forms.RadioButton
+    Friend WithEvents RbVolantesFolhaA43A_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RbVolantesFolhaA43A_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents PanelRBteimosinha3A As System.Windows.Forms.Panel
+    Friend WithEvents RB9concursos3A As System.Windows.Forms.RadioButton
+End Class

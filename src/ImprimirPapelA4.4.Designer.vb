@@ -1,0 +1,56 @@
+Partial Class ImprimirPapelA4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RB12concursos3A As RadioButton
+    Friend WithEvents RB6concursos3A As RadioButton
+    Friend WithEvents RB3Concursos3A As RadioButton
+    Friend WithEvents CBattivaTeimosinha3A As CheckBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents NUDterzoGruppo As NumericUpDown
+    Friend WithEvents PanelBolao3A2 As Panel
+    Friend WithEvents Label33 As Label
+    Friend WithEvents NUDcotasBolao3A As NumericUpDown
+    Friend WithEvents CbAtivarBolao3A As CheckBox
+    Friend WithEvents NudEsquerda3A As NumericUpDown
+    Friend WithEvents Label34 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents NudTopo3A As NumericUpDown
+    Friend WithEvents CbAtivar1V3A As CheckBox
+    Friend WithEvents NudEspacoHorizontal3A As NumericUpDown
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Label35 As Label
+    Friend WithEvents NudEspacoVertical3A As NumericUpDown
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents Label37 As Label
+    Friend WithEvents NudLinhaNumeroDoVolante3A As NumericUpDown
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents Label38 As Label
+    Friend WithEvents NudLInhaNomeFechamento3A As NumericUpDown
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents NudLinhaApostasEmNumeros3A As NumericUpDown
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents NudLinhaNumerosApostas3A As NumericUpDown
+    Friend WithEvents Label39 As Label
+    Friend WithEvents MenuP_SalvarMedidas As ToolStripMenuItem
+    Friend WithEvents MenuP_SalvarMedidas_Salvar As ToolStripMenuItem
+    Friend WithEvents CbMarcasVermelhas3A As CheckBox
+    Friend WithEvents TabPageVolanteInd As TabPage
+    Friend WithEvents NudEsquerdaInd As NumericUpDown
+    Friend WithEvents Label41 As Label
+    Friend WithEvents NudEspacoVerticalInd As NumericUpDown
+    Friend WithEvents NudEspacoHorizontalInd As NumericUpDown
+    Friend WithEvents Label42 As Label
+    Friend WithEvents Label43 As Label
+    Friend WithEvents NudTopoInd As NumericUpDown
+    Friend WithEvents Label44 As Label
+    Friend WithEvents RBAtivarVolanteInd As RadioButton
+    Friend WithEvents PbVolanteInd As PictureBox
+    Friend WithEvents PanelOmbraVolanteInd As Panel
+    Friend WithEvents CbMarcasVermelhasInd As CheckBox
+    Friend WithEvents CbAtivar1VInd As CheckBox
+    Friend WithEvents Label49 As Label
+    Friend WithEvents Panel11 As Panel
+    Friend WithEvents RbVolantesFolhaA4Ind_1 As RadioButton
+    Friend WithEvents RbVolantesFolhaA4Ind_4 As RadioButton
+End Class

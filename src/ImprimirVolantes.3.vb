@@ -1,0 +1,4 @@
+Partial Public Class ImprimirVolantes
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,60 @@
+Partial Class ImprimirVolantes
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuP As System.Windows.Forms.MenuStrip
+    Friend WithEvents MenuP_Salva As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Salva_Salva As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Imprimir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Imprimir_Proprieta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Imprimir_Test As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintDocumentTest As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDialog1 As PrintDialog
+    Friend WithEvents PrintDocumentSistema As Drawing.Printing.PrintDocument
+    Friend WithEvents PrintPreviewDialog1 As PrintPreviewDialog
+    Friend WithEvents GroupBoxAdjustarMedidas As GroupBox
+    Friend WithEvents ButtonFechar As Button
+    Friend WithEvents TabControlMedidas As TabControl
+    Friend WithEvents TabPageVolanteOld As TabPage
+
+    Friend WithEvents RBAtivarVolanteOld As RadioButton
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents PanelRBteimosinhaOld As Panel
+    Friend WithEvents RB4concursosOld As RadioButton
+    Friend WithEvents RB6concursosOld As RadioButton
+    Friend WithEvents RB2ConcursosOld As RadioButton
+    Friend WithEvents CBattivaTeimosinhaOld As CheckBox
+    Friend WithEvents PanelVolanteAtual As Panel
+    Friend WithEvents PbPrimaRigaOld As PictureBox
+    Friend WithEvents PbTeimosinhaOld As PictureBox
+    Friend WithEvents PbTraRigheOld As PictureBox
+    Friend WithEvents PbTraColonneOld As PictureBox
+    Friend WithEvents PbPrimaColonnaOld As PictureBox
+    Friend WithEvents PbSecondoGruppoOld As PictureBox
+    Friend WithEvents PanelTeimosinhaOld As Panel
+    Friend WithEvents NUDteimosinhaOld As NumericUpDown
+    Friend WithEvents PanelPrimaColonnaOld As Panel
+    Friend WithEvents NUDprimaColonnaOld As NumericUpDown
+    Friend WithEvents PanelTraRigheOld As Panel
+    Friend WithEvents NUDtraRigheOld As NumericUpDown
+    Friend WithEvents LabelTeimosinha As Label
+    Friend WithEvents LabelTraColonne As Label
+    Friend WithEvents LabelPrimaColonna As Label
+    Friend WithEvents LabelTraRighe As Label
+    Friend WithEvents PanelSecondoGruppoOld As Panel
+    Friend WithEvents NUDsecondoGruppoOld As NumericUpDown
+    Friend WithEvents PanelTraColonneOld As Panel
+    Friend WithEvents NUDtraColonneOld As NumericUpDown
+    Friend WithEvents LabelPrimaRiga As Label
+    Friend WithEvents PanelPrimaRigaOld As Panel
+    Friend WithEvents NUDprimaRigaOld As NumericUpDown
+    Friend WithEvents LabelSecondoGruppo As Label
+    Friend WithEvents TabPageVolanteNew As TabPage
+    Friend WithEvents PanelPrimaRiga As Panel
+    Friend WithEvents NUDprimaRiga As NumericUpDown
+    Friend WithEvents PanelPrimaColonna As Panel
+    Friend WithEvents NUDprimaColonna As NumericUpDown
+    Friend WithEvents PanelNovoVolante As Panel
+    Friend WithEvents PbPrimaRiga As PictureBox
+    Friend WithEvents PBnumJogo As PictureBox
+    Friend WithEvents PbPrimaColonna As PictureBox
+End Class

@@ -1,0 +1,60 @@
+Partial Class Lotofacil
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BarraFiltroB As System.Windows.Forms.VScrollBar
+    Friend WithEvents LabelContaFiltroAfi As System.Windows.Forms.Label
+    Friend WithEvents BarraFiltroAfi As System.Windows.Forms.VScrollBar
+    Friend WithEvents MenuP_Imprimir_PapelA4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents LabelMouseSopraQuantA As System.Windows.Forms.Label
+    Friend WithEvents LabelMouseSopraQuantB As System.Windows.Forms.Label
+    Friend WithEvents LabelMouseSopraQuantAfi As System.Windows.Forms.Label
+    Friend WithEvents PanelSomas2Geral As System.Windows.Forms.Panel
+    Friend WithEvents PanelSomas2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents LabelDescrizioneSomas2 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents LabelSomas2MinMax As System.Windows.Forms.Label
+    Friend WithEvents CbFontA As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelTamanhoFontA As System.Windows.Forms.Label
+    Friend WithEvents CbFontB As System.Windows.Forms.ComboBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents CbFontAf As System.Windows.Forms.ComboBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents PanelSelecionarSomasMelhores As System.Windows.Forms.Panel
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents CbSelecionarSomasMelhores As System.Windows.Forms.ComboBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabelLimparSomas2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents TabPageRegraLinhas As System.Windows.Forms.TabPage
+    Friend WithEvents PanelRegraLinhas As System.Windows.Forms.Panel
+    Friend WithEvents LabelDescrizioneRegraLinhas As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents PanelQuebraLinhas As System.Windows.Forms.Panel
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents NUDregraFim As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents NUDregraInicio As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents ButtonAtualizarRegra As System.Windows.Forms.Button
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents PanelQuebraColunas As System.Windows.Forms.Panel
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents PanelRegraColunas As System.Windows.Forms.Panel
+    Friend WithEvents LabelDescrizioneRegraLinhas2 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents MenuP_Opcoes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Opcoes_Sorteio As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Opcoes_Sorteios_20 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LLatualizarEstatisticasA As System.Windows.Forms.LinkLabel
+    Friend WithEvents LLatualizarEstatisticasB As System.Windows.Forms.LinkLabel
+    Friend WithEvents LLatualizarEstatisticasAf As System.Windows.Forms.LinkLabel
+    Friend WithEvents MenuP_Arquivo_Importar_Excel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Arquivo_Exportar_Excel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PanelRegraLinhasGeral2 As System.Windows.Forms.Panel
+    Friend WithEvents ButtonEliminarGruposChaves As System.Windows.Forms.Button
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class Lotofacil
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label107 As Label
+    Friend WithEvents LabelCsnEst3 As Label
+    Friend WithEvents LabelCsnEst2 As Label
+    Friend WithEvents LabelCsnEst1 As Label
+    Friend WithEvents LLCsnAtualizarEstatistica As LinkLabel
+    Friend WithEvents NUDcsnFim As NumericUpDown
+    Friend WithEvents Label97 As Label
+    Friend WithEvents NUDcsnIn As NumericUpDown
+    Friend WithEvents Label109 As Label
+    Friend WithEvents Label110 As Label
+    Friend WithEvents Panel7 As Panel
+    Friend WithEvents Panel8 As Panel
+    Friend WithEvents PanelRiduzioneSx As Panel
+    Friend WithEvents Label11 As Label
+    Friend WithEvents PictureBox_11 As PictureBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents PictureBox_13 As PictureBox
+    Friend WithEvents PictureBox_10 As PictureBox
+    Friend WithEvents PictureBox_12 As PictureBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents PictureBox_14 As PictureBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents PictureBox_9 As PictureBox
+    Friend WithEvents CbAtivarFiltroExcluirComb As CheckBox
+    Friend WithEvents ButtonExcluirCombinacoes As Button
+    Friend WithEvents GroupBoxElaboracaoAleatoria As GroupBox
+    Friend WithEvents Label111 As Label
+    Friend WithEvents TbApostasAleatorias As TextBox
+    Friend WithEvents CbAtivarElaboraAleatorio As CheckBox
+    Friend WithEvents LinkLabelElaboracaoAleatoria As LinkLabel
+    Friend WithEvents TimerFinal As Timer
+    Friend WithEvents GroupBoxSoltaza As GroupBox
+    Friend WithEvents CbAtivarExcluirDaFileSoltaza As CheckBox
+    Friend WithEvents Label112 As Label
+    Friend WithEvents LabelPathExcluirDaFileSoltaza As Label
+    Friend WithEvents ButtonExcluirDaFileSoltaza As Button
+    Friend WithEvents TabPageNovesFora As TabPage
+    Friend WithEvents PanelNovesForaGeral As Panel
+    Friend WithEvents PanelNovesFora As Panel
+    Friend WithEvents Label113 As Label
+    Friend WithEvents LabelDescrizioneNovesFora As Label
+    Friend WithEvents Label114 As Label
+    Friend WithEvents MenuP_VerLista As ToolStripMenuItem
+    Friend WithEvents TabPageAlgarismos As TabPage
+    Friend WithEvents PanelAlgarismosQuantidadeGeral As Panel
+    Friend WithEvents Label118 As Label
+    Friend WithEvents LabelDescrizioneAlgarismos As Label
+    Friend WithEvents LabelQuantidadeDeAlgarismos As Label
+    Friend WithEvents PanelAlgarismosDx As Panel
+    Friend WithEvents PanelAlgarismosSx As Panel
+End Class

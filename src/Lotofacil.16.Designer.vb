@@ -1,0 +1,67 @@
+Partial Class Lotofacil
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PanelPuloGeral As System.Windows.Forms.Panel
+    Friend WithEvents PanelPulo As System.Windows.Forms.Panel
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents LabelDescrizionePulo As System.Windows.Forms.Label
+    Friend WithEvents ButtonRegraPulo As System.Windows.Forms.Button
+    Friend WithEvents LabelRegraPulo As System.Windows.Forms.Label
+    Friend WithEvents Label120 As System.Windows.Forms.Label
+    Friend WithEvents LabelMousePulo As System.Windows.Forms.Label
+    Friend WithEvents PanelPuloMassimoDx As System.Windows.Forms.Panel
+    Friend WithEvents Label122 As System.Windows.Forms.Label
+    Friend WithEvents Label121 As System.Windows.Forms.Label
+    Friend WithEvents ButtonEst As System.Windows.Forms.Button
+    Friend WithEvents MenuP_Baixar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabPageRepeticoesNew As System.Windows.Forms.TabPage
+    Friend WithEvents TabControlRepeticoes As System.Windows.Forms.TabControl
+    Friend WithEvents TPR_QualquerPosicao As System.Windows.Forms.TabPage
+    Friend WithEvents TPR_Todos As System.Windows.Forms.TabPage
+    Friend WithEvents TPR_GruposA As System.Windows.Forms.TabPage
+    Friend WithEvents TPR_GruposB As System.Windows.Forms.TabPage
+    Friend WithEvents TPR_LinhasColunas As System.Windows.Forms.TabPage
+    Friend WithEvents TPR_MesmaPosicao As System.Windows.Forms.TabPage
+    Friend WithEvents PanelRepeticoesNew_TodosGeral As System.Windows.Forms.Panel
+    Friend WithEvents PanelQuadrantes_QuantidadeGeral As System.Windows.Forms.Panel
+    Friend WithEvents PanelQuadrantesNumeros As System.Windows.Forms.Panel
+    Friend WithEvents PanelRepMesmaPosicaoGeral As System.Windows.Forms.Panel
+    Friend WithEvents PanelNumSorteioRepeticoesMesmaP As System.Windows.Forms.Panel
+    Friend WithEvents NUDsorteioDeReferenciaMesmaP As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents PanelRepMesmaP2 As System.Windows.Forms.Panel
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents PanelRepMesmaP1 As System.Windows.Forms.Panel
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents CbRepMesmaPsoma As System.Windows.Forms.CheckBox
+    Friend WithEvents LabelDescrizioneRepMesmaP As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents MenuP_Baixar_Baixar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PanelQuadrantesFiltro As System.Windows.Forms.Panel
+    Friend WithEvents LabelDescrizioneQuadrantes_Quantidade As System.Windows.Forms.Label
+    Friend WithEvents PbQuadrantes As System.Windows.Forms.PictureBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents LLexemploRep1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LLexemploRep2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LLExemploDistancia As System.Windows.Forms.LinkLabel
+    Friend WithEvents TabPagePulos As System.Windows.Forms.TabPage
+    Friend WithEvents TabControlPulos As System.Windows.Forms.TabControl
+    Friend WithEvents TabControlPulos_TabPageDistancia As System.Windows.Forms.TabPage
+    Friend WithEvents TabControlPulos_TabPagePulo As System.Windows.Forms.TabPage
+    Friend WithEvents TabControlPulos_TabPagePulo3x5 As System.Windows.Forms.TabPage
+    Friend WithEvents PanelPulo3x3Geral As System.Windows.Forms.Panel
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents PanelPulo3x5 As System.Windows.Forms.Panel
+    Friend WithEvents LabelDescrizionePulo3x5 As System.Windows.Forms.Label
+    Friend WithEvents PanelPulo3x5Totais As System.Windows.Forms.Panel
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents LLexemploPulo3x5 As System.Windows.Forms.LinkLabel
+    Friend WithEvents TabPageChaves3x5 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageLimitador As System.Windows.Forms.TabPage
+    Friend WithEvents PanelLimitadorGeral As System.Windows.Forms.Panel
+    Friend WithEvents PanelLimitador As System.Windows.Forms.Panel
+    Friend WithEvents PanelLimitadorOpcoes As System.Windows.Forms.Panel
+    Friend WithEvents LabelDescrizioneLimitador As System.Windows.Forms.Label
+
+End Class

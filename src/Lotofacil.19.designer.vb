@@ -1,0 +1,63 @@
+Partial Class Lotofacil
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PanelNumSorteioRepeticoes2G As System.Windows.Forms.Panel
+    Friend WithEvents NUDsorteioDeReferenciaRepeticoes2G As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label139 As System.Windows.Forms.Label
+    Friend WithEvents LabelDescrizioneRepeticoes2G As System.Windows.Forms.Label
+    Friend WithEvents Label140 As System.Windows.Forms.Label
+    Friend WithEvents Label141 As System.Windows.Forms.Label
+    Friend WithEvents PanelRepeticoes2G9_15 As System.Windows.Forms.Panel
+    Friend WithEvents Label142 As System.Windows.Forms.Label
+    Friend WithEvents LLexemploRepeticoes2G As System.Windows.Forms.LinkLabel
+    Friend WithEvents TabPageNaipes As System.Windows.Forms.TabPage
+    Friend WithEvents PanelNaipesGeral As System.Windows.Forms.Panel
+    Friend WithEvents NudNaipeB2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LabelNaipeA1 As System.Windows.Forms.Label
+    Friend WithEvents NudNaipeA2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LabelNaipeB3 As System.Windows.Forms.Label
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents LabelNaipeB1 As System.Windows.Forms.Label
+    Friend WithEvents LabelNaipeA3 As System.Windows.Forms.Label
+    Friend WithEvents PanelNaipes As System.Windows.Forms.Panel
+    Friend WithEvents LabelDescrizioneNaipes As System.Windows.Forms.Label
+    Friend WithEvents Label143 As System.Windows.Forms.Label
+    Friend WithEvents Label144 As System.Windows.Forms.Label
+    Friend WithEvents LLnaipes As System.Windows.Forms.LinkLabel
+    Friend WithEvents TabPageConsecutivos As System.Windows.Forms.TabPage
+    Friend WithEvents TabControlConsecutivos As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageConsecutivos_Duplos As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageConsecutivos_Sequencias As System.Windows.Forms.TabPage
+    Friend WithEvents PanelGeralConsecDuplas As System.Windows.Forms.Panel
+    Friend WithEvents Label146 As System.Windows.Forms.Label
+    Friend WithEvents LabelDescrizioneConsecDuplas As System.Windows.Forms.Label
+    Friend WithEvents PanelGeralConsecSequencias As System.Windows.Forms.Panel
+    Friend WithEvents LabelDescrizioneConsecSequencias As System.Windows.Forms.Label
+    Friend WithEvents PanelConsecDuplas As System.Windows.Forms.Panel
+    Friend WithEvents LLexemploDuplas As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label145 As System.Windows.Forms.Label
+    Friend WithEvents LLexemploSequencias As System.Windows.Forms.LinkLabel
+    Friend WithEvents PanelConsecSequencias As System.Windows.Forms.Panel
+    Friend WithEvents PanelAleatoriasGeral As System.Windows.Forms.Panel
+    Friend WithEvents RbMetodo3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RbMetodo2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RbMetodo1 As System.Windows.Forms.RadioButton
+    Friend WithEvents PanelAleatorioMetodo2 As System.Windows.Forms.Panel
+    Friend WithEvents CbFiltrar As System.Windows.Forms.CheckBox
+    Friend WithEvents CbNovoAleatorio As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolTipMaisFiltros As System.Windows.Forms.ToolTip
+    Friend WithEvents MenuP_Baixar_Exportar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveFileDialogSorteios As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuP_Baixar_Ordem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label147 As System.Windows.Forms.Label
+    Friend WithEvents PanelPontuacaoGeral As System.Windows.Forms.Panel
+    Friend WithEvents PanelPontuacao As System.Windows.Forms.Panel
+    Friend WithEvents LabelDescrizionePontuacao As System.Windows.Forms.Label
+    Friend WithEvents PanelPontuacaoAntPos As System.Windows.Forms.Panel
+    Friend WithEvents RbAnt As System.Windows.Forms.RadioButton
+    Friend WithEvents RbAntPost As System.Windows.Forms.RadioButton
+    Friend WithEvents TimerPontuacao As System.Windows.Forms.Timer
+    Friend WithEvents Label148 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,52 @@
+Partial Class Lotofacil
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CbAtivarFiltroEstAlgarismos As System.Windows.Forms.CheckBox
+    Friend WithEvents PanelNudPontuacao As System.Windows.Forms.Panel
+    Friend WithEvents LinkLabelAtualizarEstatisticas As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label162 As System.Windows.Forms.Label
+    Friend WithEvents NudPontFim As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label161 As System.Windows.Forms.Label
+    Friend WithEvents NudPontInicio As System.Windows.Forms.NumericUpDown
+    Friend WithEvents GbFiltroEstAlgarismos As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonFiltroEstAlgarismos As System.Windows.Forms.Button
+    Friend WithEvents GbFiltroEstDistancia As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonFiltroEstDistancia As System.Windows.Forms.Button
+    Friend WithEvents CbAtivarFiltroEstDistancia As System.Windows.Forms.CheckBox
+    Friend WithEvents GbFiltroEstPuloPosicao As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonFiltroEstPuloPosicao As System.Windows.Forms.Button
+    Friend WithEvents CbAtivarFiltroEstPuloPosicao As System.Windows.Forms.CheckBox
+    Friend WithEvents GbFiltroEstOpostos As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonFiltroEstOpostos As System.Windows.Forms.Button
+    Friend WithEvents CbAtivarFiltroEstOpostos As System.Windows.Forms.CheckBox
+    Friend WithEvents GbFiltroEstRegrasC As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonFiltroEstRegrasC As System.Windows.Forms.Button
+    Friend WithEvents CbAtivarFiltroEstRegrasC As System.Windows.Forms.CheckBox
+    Friend WithEvents GbFiltroEstRegrasL As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonFiltroEstRegrasL As System.Windows.Forms.Button
+    Friend WithEvents CbAtivarFiltroEstRegrasL As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPageConsecutivos_Cons2 As System.Windows.Forms.TabPage
+    Friend WithEvents PanelConsecutivos2Geral As System.Windows.Forms.Panel
+    Friend WithEvents PanelConsecutivos2 As System.Windows.Forms.Panel
+    Friend WithEvents LabelDescrizioneConsecutivos2 As System.Windows.Forms.Label
+    Friend WithEvents Label163 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabelExemploConsecutivi2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents GbFiltroEstConsecutivos As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonFiltroEstConsecutivos As System.Windows.Forms.Button
+    Friend WithEvents CbAtivarFiltroEstConsecutivos As System.Windows.Forms.CheckBox
+    Friend WithEvents LLexemploRepLC As System.Windows.Forms.LinkLabel
+    Friend WithEvents TabPagePosicoes As System.Windows.Forms.TabPage
+    Friend WithEvents TabControlPosicoes As System.Windows.Forms.TabControl
+    Friend WithEvents TabControlPosicoes_TabPagePosicoes As System.Windows.Forms.TabPage
+    Friend WithEvents TabControlPosicoes_TabPageGrupos As System.Windows.Forms.TabPage
+    Friend WithEvents ButtonErrosChaves As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents LabelPossiveisErros As System.Windows.Forms.Label
+    Friend WithEvents GbFiltroEstNovefora As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonFiltroEstNovefora As System.Windows.Forms.Button
+    Friend WithEvents CbAtivarFiltroEstNovefora As System.Windows.Forms.CheckBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents GbFiltroEstPares As System.Windows.Forms.GroupBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents ButtonFiltroEstPares As System.Windows.Forms.Button
+End Class

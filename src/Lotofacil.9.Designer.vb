@@ -1,0 +1,55 @@
+Partial Class Lotofacil
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuP As System.Windows.Forms.MenuStrip
+    Friend WithEvents MenuP_Ativar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Ativar_Verificar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Arquivos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Arquivos_Novo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Arquivos_Abrir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Arquivos_Abrir_Usuario As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Arquivos_Abrir_Exemplo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Arquivos_Salva As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Arquivos_SalvarComo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuP_Arquivos_Sair As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Combinacoes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Ver_Numeros As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Ver_Grafico As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Comparar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Imprimir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Imprimir_Fechamento As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Imprimir_Fechamento_Propriedade As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Imprimir_Fechamento_ImpostaPagina As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Imprimir_Fechamento_AntePrima As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Imprimir_Fechamento_Separatore1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuP_Imprimir_Fechamento_Imprimir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Imprimir_Volantes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_Resultado As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuP_statistiche As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialogApri As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialogSalva As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents PrintDocumentFechamento As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDialogFechamento As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintPreviewDialogFechamento As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PageSetupDialogFechamento As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents TimerVerifica As System.Windows.Forms.Timer
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelReduzindo As System.Windows.Forms.Label
+    Friend WithEvents TextBoxCustoApostaSimples As System.Windows.Forms.TextBox
+    Friend WithEvents LabelCustoSimples As System.Windows.Forms.Label
+    Friend WithEvents LabelCusto As System.Windows.Forms.Label
+    Friend WithEvents ButtonElabora As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LabelTotali As System.Windows.Forms.Label
+    Friend WithEvents PanelDezenas As System.Windows.Forms.Panel
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents PBselezionaTutti As System.Windows.Forms.PictureBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents PBdeselezionaTutti As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelElaborate As System.Windows.Forms.Label
+    Friend WithEvents PBelaborazione As System.Windows.Forms.ProgressBar
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As Global.System.Windows.Forms.Label
+End Class

@@ -1,0 +1,156 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class RegraPulo
+    Inherits System.Windows.Forms.Form
+
+    'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Richiesto da Progettazione Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
+    'Può essere modificata in Progettazione Windows Form.  
+    'Non modificarla all'interno dell'editor del codice.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(RegraPulo))
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.ButtonFechar = New System.Windows.Forms.Button()
+        Me.ButtonOk = New System.Windows.Forms.Button()
+        Me.ButtonEstatistica = New System.Windows.Forms.Button()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.PanelQuantidade = New System.Windows.Forms.Panel()
+        Me.LabelDescrizioneRegra = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(12, 9)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(740, 57)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = resources.GetString("Label1.Text")
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(12, 205)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(370, 13)
+        Me.Label2.TabIndex = 1
+        Me.Label2.Text = "Informar a quantidade de exceções, nas quais a regra pode não ser atendida"
+        '
+        'ButtonFechar
+        '
+        Me.ButtonFechar.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.ButtonFechar.Location = New System.Drawing.Point(656, 376)
+        Me.ButtonFechar.Name = "ButtonFechar"
+        Me.ButtonFechar.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonFechar.TabIndex = 3
+        Me.ButtonFechar.Text = "Fechar"
+        Me.ButtonFechar.UseVisualStyleBackColor = True
+        '
+        'ButtonOk
+        '
+        Me.ButtonOk.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.ButtonOk.Location = New System.Drawing.Point(555, 376)
+        Me.ButtonOk.Name = "ButtonOk"
+        Me.ButtonOk.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonOk.TabIndex = 4
+        Me.ButtonOk.Text = "Ok"
+        Me.ButtonOk.UseVisualStyleBackColor = True
+        '
+        'ButtonEstatistica
+        '
+        Me.ButtonEstatistica.Location = New System.Drawing.Point(638, 308)
+        Me.ButtonEstatistica.Name = "ButtonEstatistica"
+        Me.ButtonEstatistica.Size = New System.Drawing.Size(93, 23)
+        Me.ButtonEstatistica.TabIndex = 10
+        Me.ButtonEstatistica.Text = "Baixar sorteios"
+        Me.ButtonEstatistica.UseVisualStyleBackColor = True
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(360, 292)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(371, 13)
+        Me.Label5.TabIndex = 14
+        Me.Label5.Text = "Para ver a estatística deste filtro baixar os sorteios, clicando no botão abaixo."
+        '
+        'PanelQuantidade
+        '
+        Me.PanelQuantidade.AutoSize = True
+        Me.PanelQuantidade.Location = New System.Drawing.Point(15, 221)
+        Me.PanelQuantidade.Name = "PanelQuantidade"
+        Me.PanelQuantidade.Size = New System.Drawing.Size(537, 28)
+        Me.PanelQuantidade.TabIndex = 59
+        '
+        'LabelDescrizioneRegra
+        '
+        Me.LabelDescrizioneRegra.BackColor = System.Drawing.Color.LightGray
+        Me.LabelDescrizioneRegra.Location = New System.Drawing.Point(15, 140)
+        Me.LabelDescrizioneRegra.Name = "LabelDescrizioneRegra"
+        Me.LabelDescrizioneRegra.Size = New System.Drawing.Size(737, 23)
+        Me.LabelDescrizioneRegra.TabIndex = 60
+        Me.LabelDescrizioneRegra.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label3
+        '
+        Me.Label3.Location = New System.Drawing.Point(15, 76)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(737, 35)
+        Me.Label3.TabIndex = 61
+        Me.Label3.Text = "A estatística é criada comparando, as dezenas selecionadas nas varias posições e " &
+    "os sorteios. Portanto, mudando a quantidade de dezenas, irá mudar a estatística " &
+    "também."
+        '
+        'RegraPulo
+        '
+        Me.AcceptButton = Me.ButtonOk
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.CancelButton = Me.ButtonFechar
+        Me.ClientSize = New System.Drawing.Size(764, 426)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.LabelDescrizioneRegra)
+        Me.Controls.Add(Me.PanelQuantidade)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.ButtonEstatistica)
+        Me.Controls.Add(Me.ButtonOk)
+        Me.Controls.Add(Me.ButtonFechar)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "RegraPulo"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "TelriLix - Configurações de Exceções às Regras do filtro ""Pulo"""
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ButtonFechar As System.Windows.Forms.Button
+    Friend WithEvents ButtonOk As System.Windows.Forms.Button
+    Friend WithEvents ButtonEstatistica As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents PanelQuantidade As System.Windows.Forms.Panel
+    Friend WithEvents LabelDescrizioneRegra As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+End Class
