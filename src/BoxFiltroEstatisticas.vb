@@ -134,11 +134,11 @@ Public Class BoxFiltroEstatisticas
 
 
     Public Sub AssegnaNudSorteios()
-        If EstatisticaRonaldoAttiva Then
-            NudFim.Maximum = SorteiosRonaldo.Length
+        If EstatisticaJalraniaAttiva Then
+            NudFim.Maximum = SorteiosJalrania.Length
             ' The start maximum is one below the end maximum, so at least one draw always follows
             ' the start.
-            NudInicio.Maximum = SorteiosRonaldo.Length - 1
+            NudInicio.Maximum = SorteiosJalrania.Length - 1
 
         Else
             NudFim.Maximum = Sorteios.Length
@@ -146,7 +146,7 @@ Public Class BoxFiltroEstatisticas
         End If
 
         ' -1 means no start draw has been saved yet. A saved start above the new maximum resets to
-        ' 1, for example when switching to SorteiosRonaldo with fewer draws.
+        ' 1, for example when switching to SorteiosJalrania with fewer draws.
         If ListaFiltrosEstGeral.SorteioInicio = -1 Then
             NudInicio.Value = 1
         Else

@@ -4,6 +4,7 @@
 ''' by calling Lotofacil.AssegnaFiltroB after the loops have finished.
 ''' </summary>
 Public Class FormBratevia
+    Private PathExportarCombinadas As String = ""
 
     Private Sub FormBratevia_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Runs outside the Try. Setting each Checked raises its CheckedChanged handler, which

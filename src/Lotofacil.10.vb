@@ -315,15 +315,15 @@ Partial Public Class Lotofacil
     End Sub
 
     ''' <summary>
-    ''' Same counting as AssegnaValoriConsecutivi2, over SorteiosRonaldo. It shows no wait form,
+    ''' Same counting as AssegnaValoriConsecutivi2, over SorteiosJalrania. It shows no wait form,
     ''' leaves Consecutivos2_EstatisticaBaixada unchanged and looks up the arrow in
     ''' PanelConsecutivos2Geral.
     ''' </summary>
-    Public Sub AssegnaValoriConsecutivi2_Ronaldo()
+    Public Sub AssegnaValoriConsecutivi2_Jalrania()
 
         Try
 
-            If Not IsNothing(SorteiosRonaldo) Then
+            If Not IsNothing(SorteiosJalrania) Then
                 If Not IsNothing(Consecutivos2) And DezJogo = 15 Then
 
                     For i As Byte = 0 To Consecutivos2.Length - 1
@@ -355,33 +355,33 @@ Partial Public Class Lotofacil
                     Dim Appoggio As Byte
                     ReDim Colonne(14)
 
-                    For K = 0 To SorteiosRonaldo.Length - 1
-                        If AssegnaNumeroSorteioBenete(SorteiosRonaldo(K).Numero) Then
+                    For K = 0 To SorteiosJalrania.Length - 1
+                        If AssegnaNumeroSorteioBenete(SorteiosJalrania(K).Numero) Then
 
-                            If K + UltimosConc >= SorteiosRonaldo.Length Then
-                                Resultado = Resultado & Format(SorteiosRonaldo(K).Numero, "").PadLeft(4, " "c) & " - "
+                            If K + UltimosConc >= SorteiosJalrania.Length Then
+                                Resultado = Resultado & Format(SorteiosJalrania(K).Numero, "").PadLeft(4, " "c) & " - "
                             End If
 
                             MassimoConsecutivosSequenziali = 1
-                            Appoggio = SorteiosRonaldo(K).Colonna(0)
-                            For J As Byte = 1 To SorteiosRonaldo(K).Colonna.Length - 1
-                                If SorteiosRonaldo(K).Colonna(J) - 1 = Appoggio Then
+                            Appoggio = SorteiosJalrania(K).Colonna(0)
+                            For J As Byte = 1 To SorteiosJalrania(K).Colonna.Length - 1
+                                If SorteiosJalrania(K).Colonna(J) - 1 = Appoggio Then
                                     MassimoConsecutivosSequenziali += 1
                                 Else
                                     Colonne(MassimoConsecutivosSequenziali - 1) += 1
                                     MassimoConsecutivosSequenziali = 1
                                 End If
-                                Appoggio = SorteiosRonaldo(K).Colonna(J)
+                                Appoggio = SorteiosJalrania(K).Colonna(J)
                             Next
 
-                            If SorteiosRonaldo(K).Colonna((SorteiosRonaldo(K).Colonna.Length - 1)) - 1 = SorteiosRonaldo(K).Colonna(SorteiosRonaldo(K).Colonna.Length - 2) Then
+                            If SorteiosJalrania(K).Colonna((SorteiosJalrania(K).Colonna.Length - 1)) - 1 = SorteiosJalrania(K).Colonna(SorteiosJalrania(K).Colonna.Length - 2) Then
                                 Colonne(MassimoConsecutivosSequenziali - 1) += 1
                             Else
                                 MassimoConsecutivosSequenziali = 1
                                 Colonne(MassimoConsecutivosSequenziali - 1) += 1
                             End If
 
-                            If (K + UltimosConc) >= SorteiosRonaldo.Length Then
+                            If (K + UltimosConc) >= SorteiosJalrania.Length Then
                                 For J As Byte = 0 To Consecutivos2.Length - 1
                                     Resultado = Resultado & Format(Colonne(J), "").PadLeft(4, " "c)
                                 Next
@@ -399,7 +399,7 @@ Partial Public Class Lotofacil
                                         QuantitaSelezionata += 1
                                         LQ.Text = QuantitaSelezionata
                                     End If
-                                    If K = SorteiosRonaldo.Length - 1 Then
+                                    If K = SorteiosJalrania.Length - 1 Then
                                         LQ.ForeColor = Color.Red
                                     End If
                                 End If

@@ -63,9 +63,9 @@ Partial Public Class Lotofacil
 
     End Sub
 
-    Public Sub AssegnaValoriRepeticoes2G1_8_Ronaldo()
+    Public Sub AssegnaValoriRepeticoes2G1_8_Jalrania()
 
-        If Not IsNothing(SorteiosRonaldo) Then
+        If Not IsNothing(SorteiosJalrania) Then
             Dim SSTT As String = "Repetições dos ultimos " & UltimosConc & " concursos." & ControlChars.NewLine & ControlChars.NewLine
             Dim TTS As String = ""
             Dim Rip(8) As Integer
@@ -84,20 +84,20 @@ Partial Public Class Lotofacil
             Try
 
                 For w As Byte = 0 To NumR.Length - 1
-                    NumR(w) = SorteiosRonaldo(0).Colonna(w)
+                    NumR(w) = SorteiosJalrania(0).Colonna(w)
                 Next
 
                 ' Sorteios(0) only seeds the baseline, so the first draw never gets a count of its
                 ' own.
-                For w As Integer = 1 To SorteiosRonaldo.Length - 1
-                    If AssegnaNumeroSorteioBenete(SorteiosRonaldo(w).Numero) Then
+                For w As Integer = 1 To SorteiosJalrania.Length - 1
+                    If AssegnaNumeroSorteioBenete(SorteiosJalrania(w).Numero) Then
                         Qg = 0
                         ' Qg counts how many of the first eight numbers of the previous accepted
                         ' draw appear anywhere in this draw. It therefore runs from 0 to 8 and
                         ' indexes Rip, which has nine slots.
                         For x As Byte = 0 To 7
                             Dim rg As Byte = NumR(x)
-                            If (Array.IndexOf(SorteiosRonaldo(w).Colonna, rg) <> -1) Then
+                            If (Array.IndexOf(SorteiosJalrania(w).Colonna, rg) <> -1) Then
                                 Qg += 1
                             End If
                         Next
@@ -106,17 +106,17 @@ Partial Public Class Lotofacil
                             ' NumR is replaced only after counting, and only for accepted draws. A
                             ' draw skipped by AssegnaNumeroSorteioBenete never becomes the
                             ' baseline for the next one.
-                            NumR(x) = SorteiosRonaldo(w).Colonna(x)
+                            NumR(x) = SorteiosJalrania(w).Colonna(x)
                         Next
 
                         Rip(Qg) += 1
 
                         ' True for the last UltimosConc draws. With 100 draws and UltimosConc 10,
                         ' w runs from 90 to 99.
-                        If w + UltimosConc >= SorteiosRonaldo.Length Then
+                        If w + UltimosConc >= SorteiosJalrania.Length Then
                             ' Draw 1234 with 5 repeats gives "1234 -    5|". The trailing bar
                             ' separates entries for the split below.
-                            TTS &= Format(SorteiosRonaldo(w).Numero, "").PadLeft(4, " ") & " -   " & Format(Qg, "").PadLeft(2, " ") & "|"
+                            TTS &= Format(SorteiosJalrania(w).Numero, "").PadLeft(4, " ") & " -   " & Format(Qg, "").PadLeft(2, " ") & "|"
                         End If
                     End If
                 Next
@@ -164,7 +164,7 @@ Partial Public Class Lotofacil
         End If
     End Sub
     ''' <summary>
-    ''' Same counting as the _Ronaldo version, but over Sorteios. DoEvents lets the wait form paint
+    ''' Same counting as the _Jalrania version, but over Sorteios. DoEvents lets the wait form paint
     ''' before the loop.
     ''' </summary>
     Public Sub AssegnaValoriRepeticoes2G1_8()

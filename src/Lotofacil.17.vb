@@ -285,7 +285,7 @@ Partial Public Class Lotofacil
         pb.Cursor = Cursors.Hand
         pb.Location = New Point(755 * FW, 9 * FH)
         AddHandler pb.Click, AddressOf Pb_Click
-        ' The arrow stays hidden until AssegnaValoriCSN or AssegnaValoriCSN_Ronaldo fills its
+        ' The arrow stays hidden until AssegnaValoriCSN or AssegnaValoriCSN_Jalrania fills its
         ' description.
         pb.Visible = False
         PanelCsnBasso.Controls.Add(pb)
@@ -379,9 +379,9 @@ Partial Public Class Lotofacil
 
     End Sub
 
-    Public Sub AssegnaValoriCSN_Ronaldo()
+    Public Sub AssegnaValoriCSN_Jalrania()
 
-        If System.IO.File.Exists(PercorsoFileProgramma & "\basedadoscsn.csn") And Not IsNothing(SorteiosRonaldo) Then
+        If System.IO.File.Exists(PercorsoFileProgramma & "\basedadoscsn.csn") And Not IsNothing(SorteiosJalrania) Then
             Dim Titolo As String = "Número do Grupo/Id CSN," & vbCrLf & "dos ultimos " & UltimosConc & " concursos." & vbCrLf & vbCrLf
 
             Dim StringaRitorno As String = ""
@@ -399,13 +399,13 @@ Partial Public Class Lotofacil
 
             Dim Repetições(CSN.GruppiDeterm.Valori.Length - 1) As Integer
 
-            ' This counts every draw in SorteiosRonaldo, not just the NUDcsnIn to NUDcsnFim range.
+            ' This counts every draw in SorteiosJalrania, not just the NUDcsnIn to NUDcsnFim range.
             ' The red mark still uses NUDcsnFim as an index into this array.
-            For y = 0 To SorteiosRonaldo.Length - 1
+            For y = 0 To SorteiosJalrania.Length - 1
 
                 For w As Integer = 0 To CSN.GruppiDeterm.Valori.Length - 1
                     'NB 240510
-                    If SorteiosRonaldo(y).Id >= CSN.GruppiDeterm.Valori(w).Inferiore And SorteiosRonaldo(y).Id <= CSN.GruppiDeterm.Valori(w).Superiore Then
+                    If SorteiosJalrania(y).Id >= CSN.GruppiDeterm.Valori(w).Inferiore And SorteiosJalrania(y).Id <= CSN.GruppiDeterm.Valori(w).Superiore Then
                         Repetições(w) += 1
 
                         'NB 240226
@@ -420,9 +420,9 @@ Partial Public Class Lotofacil
                         ' This keeps the draws with index Length - 1 - UltimosConc and above,
                         ' which is UltimosConc + 1 entries. With 100 draws and UltimosConc = 10,
                         ' indices 89 to 99 are listed.
-                        If y + UltimosConc >= SorteiosRonaldo.Length - 1 Then
-                            StringaRitorno &= Format(SorteiosRonaldo(y).Numero, "").PadLeft(4, " ") & " -   " &
-                                Format(w + 1, "").PadLeft(2, " ") & " / " & Format(SorteiosRonaldo(y).Id, "").PadLeft(7, " ") & "|"
+                        If y + UltimosConc >= SorteiosJalrania.Length - 1 Then
+                            StringaRitorno &= Format(SorteiosJalrania(y).Numero, "").PadLeft(4, " ") & " -   " &
+                                Format(w + 1, "").PadLeft(2, " ") & " / " & Format(SorteiosJalrania(y).Id, "").PadLeft(7, " ") & "|"
                         End If
                         Exit For
                     End If

@@ -12,8 +12,8 @@ Partial Public Class Lotofacil
         Dim StrQuantita As String
         Dim SorT() As TipoSorteios
 
-        If EstatisticaRonaldoAttiva = True Then
-            SorT = SorteiosRonaldo
+        If EstatisticaJalraniaAttiva = True Then
+            SorT = SorteiosJalrania
         Else
             SorT = Sorteios
         End If
@@ -299,7 +299,7 @@ Partial Public Class Lotofacil
         FrecciaAct.Location = New Point(100 * FW, 143 * FH)
         AddHandler FrecciaAct.Click, AddressOf BoxEst_Click
 
-        ' The arrow stays hidden until AssegnaValoriAlgSomas_Ronaldo has loaded the statistics
+        ' The arrow stays hidden until AssegnaValoriAlgSomas_Jalrania has loaded the statistics
         ' text.
         FrecciaAct.Visible = False
         PanelAlgSomasGeral.Controls.Add(FrecciaAct)
@@ -443,9 +443,9 @@ Partial Public Class Lotofacil
         Next
     End Sub
 
-    Public Sub AssegnaValoriAlgSomas_Ronaldo()
+    Public Sub AssegnaValoriAlgSomas_Jalrania()
 
-        If IsNothing(SorteiosRonaldo) = False Then
+        If IsNothing(SorteiosJalrania) = False Then
             Dim PlaceBot As Label
             For i As Byte = 0 To AlgSomas.AlgSomas.Length - 1
                 PlaceBot = New Label
@@ -461,10 +461,10 @@ Partial Public Class Lotofacil
             ' Resets to 70 counters on each call. Every draw sum minus GamaMax.Inicio must fall in
             ' 0..69.
             ReDim ArAlgSomas(69)
-            For i As Integer = 0 To SorteiosRonaldo.Length - 1
+            For i As Integer = 0 To SorteiosJalrania.Length - 1
                 SoAlSm = 0
-                For j As Byte = 0 To SorteiosRonaldo(i).Colonna.Length - 1
-                    StrNum = Format(SorteiosRonaldo(i).Colonna(j), "")
+                For j As Byte = 0 To SorteiosJalrania(i).Colonna.Length - 1
+                    StrNum = Format(SorteiosJalrania(i).Colonna(j), "")
                     For j1 As Byte = 0 To StrNum.Length - 1
                         SoAlSm += Val(StrNum(j1))
                     Next
@@ -472,7 +472,7 @@ Partial Public Class Lotofacil
                 ArAlgSomas(SoAlSm - AlgSomas.GamaMax.Inicio).Soma += 1
 
                 ' The most recent draw's sum cell is drawn in red.
-                If i = SorteiosRonaldo.Length - 1 Then
+                If i = SorteiosJalrania.Length - 1 Then
                     Dim FF As New Label
                     FF = PanelAlgSomas.Controls("AlgSM" & Format(SoAlSm - AlgSomas.GamaMax.Inicio))
                     FF.ForeColor = Color.Red
@@ -480,8 +480,8 @@ Partial Public Class Lotofacil
 
                 ' Only the last UltimosConc draws go into the text. Each becomes a piece like
                 ' "1234 -   30|".
-                If CInt(i + UltimosConc) >= SorteiosRonaldo.Length Then
-                    StrSTmp &= Format(SorteiosRonaldo(i).Numero).PadLeft(4, " ") & " -   " & Format(SoAlSm).PadLeft(2, " ") & "|"
+                If CInt(i + UltimosConc) >= SorteiosJalrania.Length Then
+                    StrSTmp &= Format(SorteiosJalrania(i).Numero).PadLeft(4, " ") & " -   " & Format(SoAlSm).PadLeft(2, " ") & "|"
                 End If
 
             Next

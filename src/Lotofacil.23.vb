@@ -36,12 +36,12 @@ Partial Public Class Lotofacil
         Next
     End Sub
     ''' <summary>
-    ''' Same statistic as AssegnaValoriMaxDistanza but over SorteiosRonaldo, without the wait form,
+    ''' Same statistic as AssegnaValoriMaxDistanza but over SorteiosJalrania, without the wait form,
     ''' and without enabling LLExemploDistancia or setting EstatisticaBaixada.
     ''' </summary>
-    Public Sub AssegnaValoriMaxDistanza_Ronaldo()
+    Public Sub AssegnaValoriMaxDistanza_Jalrania()
         Try
-            If Not IsNothing(SorteiosRonaldo) Then
+            If Not IsNothing(SorteiosJalrania) Then
                 Dim StringaDistanza As String = "Distancia máxima dos ultimos " & UltimosConc & " concursos." & vbNewLine
                 StringaDistanza &= "Distancia máxima -> Quantidades de grupos de pulos" & vbNewLine & vbNewLine
                 StringaDistanza &= "        Pulos "
@@ -69,26 +69,26 @@ Partial Public Class Lotofacil
                     Next
                 Next
                 Dim MaxDistanzaEffettiva As Byte
-                For J As Integer = 0 To SorteiosRonaldo.Length - 1
+                For J As Integer = 0 To SorteiosJalrania.Length - 1
                     ' Draws for which AssegnaNumeroSorteioBenete returns False are left out of
                     ' both the label counts and the text.
-                    If AssegnaNumeroSorteioBenete(SorteiosRonaldo(J).Numero) Then
+                    If AssegnaNumeroSorteioBenete(SorteiosJalrania(J).Numero) Then
                         Dim PuloDistanza(10) As Byte
                         MaxDistanzaEffettiva = 0
-                        For J2 As Byte = 0 To SorteiosRonaldo(J).Colonna.Length - 2
+                        For J2 As Byte = 0 To SorteiosJalrania(J).Colonna.Length - 2
                             ' A gap is the count of numbers skipped between two consecutive drawn
                             ' numbers, so this assumes Colonna is in ascending order; drawn 3 and
                             ' 7 give 7 - 1 - 3 = 3.
-                            MaxDistanzaEffettiva = Math.Max(MaxDistanzaEffettiva, SorteiosRonaldo(J).Colonna(J2 + 1) - 1 - SorteiosRonaldo(J).Colonna(J2))
+                            MaxDistanzaEffettiva = Math.Max(MaxDistanzaEffettiva, SorteiosJalrania(J).Colonna(J2 + 1) - 1 - SorteiosJalrania(J).Colonna(J2))
                             ' PuloDistanza(10) has 11 slots, indexed by gap size 0 to 10, and
                             ' counts how many gaps of each size the draw has; drawn 3, 4, 7 add
                             ' one to slot 0 and one to slot 2.
-                            PuloDistanza(SorteiosRonaldo(J).Colonna(J2 + 1) - SorteiosRonaldo(J).Colonna(J2) - 1) += 1
+                            PuloDistanza(SorteiosJalrania(J).Colonna(J2 + 1) - SorteiosJalrania(J).Colonna(J2) - 1) += 1
                         Next
                         ' Only the last UltimosConc draws go into the text; with 100 draws and
                         ' UltimosConc = 10, J runs from 90 to 99.
-                        If J + UltimosConc >= SorteiosRonaldo.Length Then
-                            StringaOrdenata &= Format(SorteiosRonaldo(J).Numero, "").PadLeft(4, " ") & " -   " & MaxDistanzaEffettiva & " -> "
+                        If J + UltimosConc >= SorteiosJalrania.Length Then
+                            StringaOrdenata &= Format(SorteiosJalrania(J).Numero, "").PadLeft(4, " ") & " -   " & MaxDistanzaEffettiva & " -> "
                         End If
                         Dim LM As New Label
                         LM = PanelMaxDistancia.Controls("LMax" & Format(MaxDistanzaEffettiva))
@@ -103,9 +103,9 @@ Partial Public Class Lotofacil
                             LPMD = PanelPuloMassimoDx.Controls("LgPulo" & M1 & "_" & PuloDistanza(M1))
                             LPMD.Text = M_Pares.AssegnaValoreLabel(LPMD.Text)
                             ' Cells for the last draw in the list are shown in red.
-                            If J = SorteiosRonaldo.Length - 1 Then LPMD.ForeColor = Color.Red
+                            If J = SorteiosJalrania.Length - 1 Then LPMD.ForeColor = Color.Red
                         Next
-                        If J + UltimosConc >= SorteiosRonaldo.Length Then
+                        If J + UltimosConc >= SorteiosJalrania.Length Then
                             For K As Byte = 0 To PuloDistanza.Length - 1
                                 StringaOrdenata &= Format(PuloDistanza(K), "").PadLeft(4, " ")
                             Next

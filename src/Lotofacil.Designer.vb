@@ -1,4 +1,4 @@
-Partial Class Lotofacil
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class Lotofacil
     Inherits System.Windows.Forms.Form
 
     'NOTE: The following procedure is required by the Windows Form Designer

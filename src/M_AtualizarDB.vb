@@ -4,6 +4,8 @@ Imports ICSharpCode.SharpZipLib.Zip
 Module M_AtualizarDB
 
     Public RespostaAtualizarDB As String
+    Public Secondi60 As Integer = -1
+    Public ConsentiAtualizarDB As Boolean
 
     Sub Sub_MenuP_AtualizarResultados_Click()
 

@@ -4,6 +4,7 @@ Module M_Combinadas
     Public Combinadas_GerarInvertido As Boolean = False
     Public Combinadas_ProcessaFiltrosBratevia As Boolean = False
     Public Combinadas_NaoSalvarNaMemoria As Boolean = False
+    Public Erros_GruppoCombinadas As Integer
 
 
     Public Sub AssegnaNUdsFormBratevia()

@@ -737,4 +737,39 @@ Module M_Condizionamento
     End Function
 
 
+    ''' <summary>
+    ''' Filter chain for one game. "Processar apenas os meus filtros" (FormBratevia) limits it to the
+    ''' Combinadas and Somas filters; otherwise every filter runs.
+    ''' </summary>
+    Function Condizionamento(ByVal Col2 As Byte()) As Boolean
+        If M_Combinadas.Combinadas_ProcessaFiltrosBratevia = True Then
+            Return CondizionamentoBratevia2(Col2)
+        End If
+        Return CondizionamentoNormale(Col2)
+    End Function
+
+    ''' <summary>
+    ''' True when at least one filter is active, so that Condizionamento must run. The tab markers
+    ''' ("*") are refreshed first; any marked filter tab counts. Fixas and Redução are handled by
+    ''' their own steps, so only the exclusion filter of the Redução tab counts here.
+    ''' </summary>
+    Function CondizionamentiAttivi() As Boolean
+        Try
+            M_AsteriscoTabControls.M_VerificaAsteriscoParaTodos()
+            For Each T As TabPage In Lotofacil.TabControl1.TabPages
+                If T.Name <> "TabPageFisse" And T.Name <> "TabPageReducao" Then
+                    If Mid(T.Text, 1, 1) = "*" Then Return True
+                End If
+            Next
+            If M_ExcluirCombinacoes.ControllaExcluir() = True Then Return True
+            If Not IsNothing(Conjuntos.Conjuntos) Then Return True
+            If Lotofacil.CbSoltaza.Checked = True Then Return True
+            If M_Combinadas.Combinadas_ProcessaFiltrosBratevia = True Then Return True
+            Return False
+        Catch ex As Exception
+            ' When the state cannot be read the filters run; with none active they accept every game.
+            Return True
+        End Try
+    End Function
+
 End Module

@@ -262,9 +262,9 @@ Module M_NaipesColunas
         Dim NaipesColunasEx As String
         Dim ColSorteio() As TipoSorteios
 
-        ' When EstatisticaRonaldoAttiva is set, the draws are taken from SorteiosRonaldo.
-        If EstatisticaRonaldoAttiva = True Then
-            ColSorteio = SorteiosRonaldo
+        ' When EstatisticaJalraniaAttiva is set, the draws are taken from SorteiosJalrania.
+        If EstatisticaJalraniaAttiva = True Then
+            ColSorteio = SorteiosJalrania
         Else
             ColSorteio = Sorteios
         End If

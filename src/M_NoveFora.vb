@@ -1,6 +1,7 @@
 Imports System.IO
 
 Module M_NoveFora
+    Public FiltroEstNovefora As TipoFiltroEstGeral
 #Region "Filtro Est Novefora"
     ''' <summary>
     ''' The filter is kept only when the dialog returns OK and the name is not "abort". Any other
@@ -109,8 +110,8 @@ Module M_NoveFora
         Dim Novefora3 As Integer
 
         Dim NovoS() As TipoSorteios
-        If EstatisticaRonaldoAttiva = True Then
-            NovoS = SorteiosRonaldo
+        If EstatisticaJalraniaAttiva = True Then
+            NovoS = SorteiosJalrania
         Else
             NovoS = Sorteios
         End If
@@ -505,11 +506,11 @@ Module M_NoveFora
         M_VerificaAsteriscoAbaNoveFora()
     End Sub
     ''' <summary>
-    ''' Same steps as AssegnaValoriNovesFora, but over SorteiosRonaldo.
+    ''' Same steps as AssegnaValoriNovesFora, but over SorteiosJalrania.
     ''' </summary>
-    Public Sub AssegnaValoriNovesFora_Ronaldo()
+    Public Sub AssegnaValoriNovesFora_Jalrania()
         ' Estatistica noves fora nei ultimi concorsi - RONALDO
-        If IsNothing(SorteiosRonaldo) Then Exit Sub
+        If IsNothing(SorteiosJalrania) Then Exit Sub
         Dim NumeroMag As Integer
 
         For X As Byte = 0 To NovesFora.NovesF.Length - 1
@@ -522,10 +523,10 @@ Module M_NoveFora
         Dim StringaGrafico As String = "Noves fora dos ultimos " & Lotofacil.UltimosConc & " concursos." & vbNewLine & vbNewLine & "        Soma - Nove fora" & vbNewLine
         Dim StringaPicture As String = ""
         Dim NovFora(0 To 8) As Integer
-        For X1 As Integer = 0 To ModuleGlobale.SorteiosRonaldo.Length - 1
+        For X1 As Integer = 0 To ModuleGlobale.SorteiosJalrania.Length - 1
             Dim Som As Integer = 0
-            For x2 As Byte = 0 To ModuleGlobale.SorteiosRonaldo(X1).Colonna.Length - 1
-                Som += ModuleGlobale.SorteiosRonaldo(X1).Colonna(x2)
+            For x2 As Byte = 0 To ModuleGlobale.SorteiosJalrania(X1).Colonna.Length - 1
+                Som += ModuleGlobale.SorteiosJalrania(X1).Colonna(x2)
             Next
             Dim StringaSomma As String = Format(Som, "")
             NumeroMag = 0
@@ -536,8 +537,8 @@ Module M_NoveFora
                 NumeroMag = Leva9(NumeroMag)
             End If
             NovFora(NumeroMag) += 1
-            If X1 + Lotofacil.UltimosConc >= ModuleGlobale.SorteiosRonaldo.Length Then
-                StringaPicture &= Format(ModuleGlobale.SorteiosRonaldo(X1).Numero, "").PadLeft(4, " ") & " -   " & StringaSomma & " - " & NumeroMag & "|"
+            If X1 + Lotofacil.UltimosConc >= ModuleGlobale.SorteiosJalrania.Length Then
+                StringaPicture &= Format(ModuleGlobale.SorteiosJalrania(X1).Numero, "").PadLeft(4, " ") & " -   " & StringaSomma & " - " & NumeroMag & "|"
             End If
         Next
         Dim Divisori() As String = New String() {"|"}
@@ -650,8 +651,8 @@ Module M_NoveFora
 
         Dim StringaPicture As String = ""
         Dim NovS As TipoSorteios()
-        If EstatisticaRonaldoAttiva = True Then
-            NovS = SorteiosRonaldo
+        If EstatisticaJalraniaAttiva = True Then
+            NovS = SorteiosJalrania
         Else
             NovS = Sorteios
         End If

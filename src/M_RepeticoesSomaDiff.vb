@@ -218,15 +218,15 @@ Module M_RepeticoesSomaDiff
 
     ''' <summary>
     ''' The result is "title@number*total|..." over every draw, with no acceptance check. The
-    ''' alternate draw list is used when EstatisticaRonaldoAttiva is set.
+    ''' alternate draw list is used when EstatisticaJalraniaAttiva is set.
     ''' </summary>
     Function CreaBoxEstatisticaRepeticoesSD() As String
         Dim Titolo As String = ("repetições soma diferenças")
         Dim Estatistica As String = ""
 
         Dim Sorteio() As TipoSorteios
-        If EstatisticaRonaldoAttiva Then
-            Sorteio = SorteiosRonaldo
+        If EstatisticaJalraniaAttiva Then
+            Sorteio = SorteiosJalrania
         Else
             Sorteio = Sorteios
         End If

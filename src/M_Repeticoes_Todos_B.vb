@@ -1,4 +1,6 @@
 Module M_Repeticoes_Todos_B
+    Public NUDRepInBValue As Decimal
+    Public NUDRepFimBValue As Decimal
 
 #Region "Repetições todos B"
 
@@ -57,7 +59,7 @@ Module M_Repeticoes_Todos_B
 
     End Function
     ''' <summary>
-    ''' Same as AssegnaUltimoSorteioTodosAB, but it always scans the whole of SorteiosRonaldo
+    ''' Same as AssegnaUltimoSorteioTodosAB, but it always scans the whole of SorteiosJalrania
     ''' instead of a chosen range.
     ''' </summary>
     Public Function AssegnaUltimoSorteioTodosAB_Ronaldo() As Byte()
@@ -69,12 +71,12 @@ Module M_Repeticoes_Todos_B
         Dim Col1() As Byte
 
 
-        Col1 = SorteiosRonaldo(SorteiosRonaldo.Length - 1).Colonna
-        For Indice = 0 To SorteiosRonaldo.Length - 1
-            If Not (SorteiosRonaldo(SorteiosRonaldo.Length - 1).Numero = SorteiosRonaldo(Indice).Numero) Then
+        Col1 = SorteiosJalrania(SorteiosJalrania.Length - 1).Colonna
+        For Indice = 0 To SorteiosJalrania.Length - 1
+            If Not (SorteiosJalrania(SorteiosJalrania.Length - 1).Numero = SorteiosJalrania(Indice).Numero) Then
                 N = 0
-                For X As Byte = 0 To SorteiosRonaldo(Indice).Colonna.Length - 1
-                    TheNumber = SorteiosRonaldo(Indice).Colonna(X)
+                For X As Byte = 0 To SorteiosJalrania(Indice).Colonna.Length - 1
+                    TheNumber = SorteiosJalrania(Indice).Colonna(X)
                     If Not (Array.IndexOf(Col1, TheNumber) = -1) Then
                         N += 1
                     End If
@@ -124,8 +126,8 @@ Module M_Repeticoes_Todos_B
         End If
     End Sub
 
-    Public Sub AssegnaValoriRepeticoesTodosB_Ronaldo()
-        If Not IsNothing(SorteiosRonaldo) Then
+    Public Sub AssegnaValoriRepeticoesTodosB_Jalrania()
+        If Not IsNothing(SorteiosJalrania) Then
             Dim RepetTemp(10) As Integer
             Dim Li, Ls As Integer
             Dim R As Byte
@@ -148,12 +150,12 @@ Module M_Repeticoes_Todos_B
             Col = Nothing
 
             Try
-                For i = 0 To SorteiosRonaldo.Length - 1
-                    For Z = 0 To SorteiosRonaldo.Length - 1
+                For i = 0 To SorteiosJalrania.Length - 1
+                    For Z = 0 To SorteiosJalrania.Length - 1
                         If Not i = Z Then ' in questo modo è sempre uno più grande non verificare il mio sorteio
                             R = 0
-                            For X As Byte = 0 To SorteiosRonaldo(i).Colonna.Length - 1
-                                If Not (Array.IndexOf(SorteiosRonaldo(Z).Colonna, SorteiosRonaldo(i).Colonna(X))) = -1 Then
+                            For X As Byte = 0 To SorteiosJalrania(i).Colonna.Length - 1
+                                If Not (Array.IndexOf(SorteiosJalrania(Z).Colonna, SorteiosJalrania(i).Colonna(X))) = -1 Then
                                     R += 1
                                 End If
                             Next

@@ -1,4 +1,5 @@
 Module M_SomaOpostos
+    Public FiltroEstOpostos As TipoFiltroEstGeral
 
     Structure TipoGO
         Dim G As Byte

@@ -4,6 +4,9 @@ Partial Module ModuleGlobale
     ''' refresh and flag-clearing routines below.
     ''' </summary>
     Public Sanduiche_1 As TipoSanduiche
+    Public Sanduiche_2 As TipoSanduiche
+    Public Sanduiche_3 As TipoSanduiche
+    Public Sanduiche_4 As TipoSanduiche
     Public Sequencias As TipoConsecSequencias
     Public Duplas As TipoConsecDuplas
     Public DezenasXColunas As TipoDezenasXLC
@@ -219,8 +222,8 @@ Partial Module ModuleGlobale
         AssegnaDaEstatisticaCarregadaTodos()
 
         ' The buttons are enabled only after the whole refresh has completed.
-        Lotofacil.ButtonAttiva2gRonaldo.Enabled = True
-        Lotofacil.ButtonAttivaMPRonaldo.Enabled = True
+        Lotofacil.ButtonAttiva2gJalrania.Enabled = True
+        Lotofacil.ButtonAttivaMPJalrania.Enabled = True
         Lotofacil.ButtonAutoEnabled()
 
     End Sub

@@ -1,4 +1,4 @@
-Namespace Microsoft.Web.WebView2.Core
+Namespace Global.Microsoft.Web.WebView2.Core
 
     <Serializable> Friend Class EdgeNotFoundException
         Inherits Exception
