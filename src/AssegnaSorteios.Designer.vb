@@ -52,7 +52,6 @@ Partial Class AssegnaSorteios
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Sorteios"
-        Me.TopMost = True
         Me.ResumeLayout(False)
 
     End Sub

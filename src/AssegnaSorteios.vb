@@ -12,10 +12,12 @@ Public Class AssegnaSorteios
         Me.Cursor = Cursors.WaitCursor
         Me.Refresh()
         Application.DoEvents()
-        Call Sub4()
+        ' Sub4 shows its own message when the download fails; without a connection it returns
+        ' True and leaves Sorteios empty.
+        Dim Scaricato As Boolean = Sub4()
         Me.Cursor = Cursors.Default
         If IsNothing(Sorteios) Then
-            MsgBox("Não foi possível baixar os sorteios.", MsgBoxStyle.Exclamation)
+            If Scaricato Then MsgBox("Sem conexão com o servidor: não foi possível baixar os sorteios.", MsgBoxStyle.Exclamation)
         Else
             AggiornaFormArrivo()
         End If
@@ -23,7 +25,7 @@ Public Class AssegnaSorteios
     End Sub
 
     ''' <summary>
-    ''' Forms opened with ShowDialog (ConjuntoEstatistica, ConjuntoLimitacoes) carry on by
+    ''' Forms opened with ShowDialog (ConjuntoEstatistica, ConjuntoLimitacoes, ConjuntosChaves) carry on by
     ''' themselves after this window closes; those opened with Show are refreshed here.
     ''' </summary>
     Private Sub AggiornaFormArrivo()
@@ -41,6 +43,8 @@ Public Class AssegnaSorteios
                 CType(F, RegraPulo).AssegnaValoriRegra()
             Case "RegraTrios"
                 CType(F, RegraTrios).AssegnaValoriRegra()
+            Case "RegraDuques"
+                CType(F, RegraDuques).AssegnaValoriRegra()
         End Select
     End Sub
 

@@ -62,7 +62,7 @@ Public Class ExportaTxt
                 For m As Byte = 0 To ListaColonne.Item(i).Colonna.Length - 1
                     ' Format with "0#" pads every number to two digits, so 5 becomes "05" and 12
                     ' stays "12".
-                    listaDeStringheDaEsportare &= Format(ListaColonne.Item(i).Colonna.Item(m), "0#")
+                    listaDeStringheDaEsportare &= Format(ListaColonne.Item(i).Colonna(m), "0#")
                     ' The delimiter goes only between numbers, so lines never end with one.
                     If m <> ListaColonne.Item(i).Colonna.Length - 1 Then listaDeStringheDaEsportare &= delimitatore
                 Next

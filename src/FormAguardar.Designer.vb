@@ -46,7 +46,6 @@ Partial Class FormAguardar
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "TelriLix"
-        Me.TopMost = True
         Me.ResumeLayout(False)
 
     End Sub

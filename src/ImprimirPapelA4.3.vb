@@ -518,7 +518,7 @@ Partial Public Class ImprimirPapelA4
 
         Dim VolanteW2 As Integer = MK(2)
 
-        Dim tipoColNum(1) As TipoCol
+        Dim tipoColNum(1) As ImprimirVolantes.TipoCol
         ' Fixed test game of 18 numbers from 1 to 25. It is sorted so it prints in ascending
         ' order, and both bet lines on every slip show it.
         Dim LCol As Byte() = {1, 2, 3, 4, 5, 6, 11, 16, 21, 22, 23, 24, 25, 10, 15, 20, 17, 9}
@@ -559,7 +559,7 @@ Partial Public Class ImprimirPapelA4
     End Sub
 
     Public Sub DisegnaApostasEmNumerosCom(ByVal e As Object, ByVal PosX As Integer, ByVal PosY As Integer, _
-                                             ByVal Col() As TipoCol, ByVal Ncol As Integer)
+                                             ByVal Col() As ImprimirVolantes.TipoCol, ByVal Ncol As Integer)
 
 
         ' The width of the "n -" label is measured with the same font, so the numbers start just

@@ -23,7 +23,7 @@ Partial Public Class ImprimirPapelA4
     Private LunghezzaRigaInAltoCom As Single
     Private DistanzaDalBordoCom As Single
 
-    Public Sub DisegnaRiferimentiCom(ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByVal PosX As Integer, ByVal PosY As Integer)
+    Public Sub DisegnaRiferimentiCom(ByVal e As Object, ByVal PosX As Integer, ByVal PosY As Integer)
 
         ' Riferimenti in corrispondenza delle delimitazioni delle righe delle Dezene e della linea del Volante.
 

@@ -428,11 +428,11 @@ Partial Public Class Lotofacil
         Next
         SW.WriteLine(SS)
     End Sub
-    Private Sub CbAtivarFiltroEstPontuacao50_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CbAtivarFiltroEstPontuacao50_CheckedChanged(sender As Object, e As EventArgs) Handles CbAtivarFiltroEstPontuacao50.CheckedChanged
         M_ControllaPontuacaoNova()
     End Sub
 
-    Private Sub ButtonFiltroEstPontuacao50_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonFiltroEstPontuacao50_Click(sender As Object, e As EventArgs) Handles ButtonFiltroEstPontuacao50.Click
         ButtonFiltroEstPontuacao50_Click_Sub()
     End Sub
 
@@ -487,11 +487,11 @@ Partial Public Class Lotofacil
     Private Sub ButtonFiltroEstDuques_Click(sender As Object, e As EventArgs) Handles ButtonFiltroEstDuques.Click
         ButtonFiltroEstDuques_Click_Sub()
     End Sub
-    Private Sub CbAtivarFiltroestDuquesGeral_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CbAtivarFiltroestDuquesGeral_CheckedChanged(sender As Object, e As EventArgs) Handles CbAtivarFiltroEstDuquesGeral.CheckedChanged
         M_ControllaDuques()
     End Sub
 
-    Private Sub ButtonFiltroEstDuquesGeral_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonFiltroEstDuquesGeral_Click(sender As Object, e As EventArgs) Handles ButtonFiltroEstDuquesGeral.Click
         ButtonFiltroEstDuquesGeral_Click_Sub()
     End Sub
 
@@ -515,23 +515,23 @@ Partial Public Class Lotofacil
         ButtonFiltroEstTrios_Click_Sub()
     End Sub
 
-    Private Sub CbAtivarFiltroestTriosGeral_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CbAtivarFiltroestTriosGeral_CheckedChanged(sender As Object, e As EventArgs) Handles CbAtivarFiltroEstTriosGeral.CheckedChanged
         M_ControllaTrios()
     End Sub
 
-    Private Sub ButtonFiltroEstTriosGeral_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonFiltroEstTriosGeral_Click(sender As Object, e As EventArgs) Handles ButtonFiltroEstTriosGeral.Click
         ButtonFiltroEstTriosGeral_Click_Sub()
     End Sub
     ''' <summary>
     ''' Recomputes only after Pontuacao50.EstatisticaBaixada is set.
     ''' </summary>
-    Private Sub NudP50Fim_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NudP50Fim_ValueChanged(sender As Object, e As EventArgs) Handles NudP50Fim.ValueChanged
         If Pontuacao50.EstatisticaBaixada Then
             AssegnaValoriPontuacao50()
         End If
     End Sub
 
-    Private Sub NudP50Intervalo_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NudP50Intervalo_ValueChanged(sender As Object, e As EventArgs) Handles NudP50Intervalo.ValueChanged
         If Pontuacao50.EstatisticaBaixada Then
             AssegnaValoriPontuacao50()
         End If
@@ -570,7 +570,7 @@ Partial Public Class Lotofacil
     Private Sub TabControlRepeticoes_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControlRepeticoes.SelectedIndexChanged
         Sub_TabControlRepeticoes_SelectedIndexChanged(sender)
     End Sub
-    Private Sub TabControlPontuacao_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TabControlPontuacao_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControlPontuacao.SelectedIndexChanged
         Sub_TabControlPontuacao_SelectedIndexChanged(sender)
     End Sub
 End Class

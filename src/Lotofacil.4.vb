@@ -6,7 +6,7 @@ Partial Public Class Lotofacil
     Inherits System.Windows.Forms.Form
 
     Dim Termina As Boolean
-    Private ListaColRid As List(Of TipoColonna)
+    Private ListaColRid As New List(Of TipoColonna)
     Private TbModificato As Boolean
 
     'Esta parte do processamento procura as combinações no sistema reduzido e processa os filtros.

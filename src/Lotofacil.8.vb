@@ -12,7 +12,6 @@ Imports Microsoft.Win32
 Imports Microsoft.Web.WebView2.Core
 Imports Microsoft.Web.WebView2.WinForms
 
-Imports System.Reflection.Emit
 Imports System.Security.Claims
 
 Imports System.Threading.Timer

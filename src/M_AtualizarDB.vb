@@ -5,7 +5,7 @@ Module M_AtualizarDB
 
     Public RespostaAtualizarDB As String
     Public Secondi60 As Integer = -1
-    Public ConsentiAtualizarDB As Boolean
+    Public ConsentiAtualizarDB As Boolean = True
 
     Sub Sub_MenuP_AtualizarResultados_Click()
 

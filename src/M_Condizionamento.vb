@@ -756,20 +756,25 @@ Module M_Condizionamento
     Function CondizionamentiAttivi() As Boolean
         Try
             M_AsteriscoTabControls.M_VerificaAsteriscoParaTodos()
-            For Each T As TabPage In Lotofacil.TabControl1.TabPages
-                If T.Name <> "TabPageFisse" And T.Name <> "TabPageReducao" Then
-                    If Mid(T.Text, 1, 1) = "*" Then Return True
-                End If
-            Next
-            If M_ExcluirCombinacoes.ControllaExcluir() = True Then Return True
-            If Not IsNothing(Conjuntos.Conjuntos) Then Return True
-            If Lotofacil.CbSoltaza.Checked = True Then Return True
-            If M_Combinadas.Combinadas_ProcessaFiltrosBratevia = True Then Return True
-            Return False
         Catch ex As Exception
-            ' When the state cannot be read the filters run; with none active they accept every game.
+            ' The markers could not all be refreshed: the filters run, and with none active they
+            ' accept every game.
             Return True
         End Try
+        For Each T As TabPage In Lotofacil.TabControl1.TabPages
+            If T.Name <> "TabPageFisse" And T.Name <> "TabPageReducao" Then
+                If Mid(T.Text, 1, 1) = "*" Then Return True
+            End If
+        Next
+        Try
+            If M_ExcluirCombinacoes.ControllaExcluir() = True Then Return True
+        Catch ex As Exception
+            ' No exclusion list yet: that filter is off.
+        End Try
+        If Not IsNothing(Conjuntos.Conjuntos) Then Return True
+        If Lotofacil.CbSoltaza.Checked = True Then Return True
+        If M_Combinadas.Combinadas_ProcessaFiltrosBratevia = True Then Return True
+        Return False
     End Function
 
 End Module

@@ -36,7 +36,7 @@ Module M_Conjuntos_Limitacoes
             If Not IsNothing(S) Then
                 Dim Arti() As Integer
                 For K1 As Integer = 0 To S.Length - 1
-                    Arti = Lotofacil.RitornaArrayDaValore(S(K1))
+                    Arti = M_Conjuntos_QuantidadesDeGrupos.RitornaArrayDaValoreQuantidadeDeGrupos(S(K1))
                     For K2 As Integer = 0 To Arti.Length - 1
                         ' Values repeated across pieces are kept once, and the list ends sorted
                         ' ascending.

@@ -1,7 +1,7 @@
 Imports System.IO
 
 Module M_NoveFora
-    Public FiltroEstNovefora As TipoFiltroEstGeral
+    Public FiltroEstNovefora As TipoFiltroEstGeral = NuovoFiltroEstGeral()
 #Region "Filtro Est Novefora"
     ''' <summary>
     ''' The filter is kept only when the dialog returns OK and the name is not "abort". Any other

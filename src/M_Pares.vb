@@ -1,7 +1,7 @@
 Imports System.IO
 
 Module M_Pares
-    Public FiltroEstPares As TipoFiltroEstGeral
+    Public FiltroEstPares As TipoFiltroEstGeral = NuovoFiltroEstGeral()
     Public Sub ButtonFiltroEstPares_Click_Sub()
         ListaFiltrosEstGeral = FiltroEstPares
         BoxFiltroEstatisticas.PropertyNomeFiltro = "Pares"

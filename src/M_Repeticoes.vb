@@ -1,7 +1,7 @@
 Imports System.IO
 
 Module M_Repeticoes
-    Public FiltroEstRepeticoes As TipoFiltroEstGeral
+    Public FiltroEstRepeticoes As TipoFiltroEstGeral = NuovoFiltroEstGeral()
 
     '****sub*************M_Repeticoes.ButtonFiltroEstRepeticoes_Click_Sub********************************
     Sub ButtonFiltroEstRepeticoes_Click_Sub()

@@ -1,5 +1,5 @@
 Module M_Repeticoes_Grupos_B
-    Public FiltroEstRepeticoesGruposB As TipoFiltroEstGeral
+    Public FiltroEstRepeticoesGruposB As TipoFiltroEstGeral = NuovoFiltroEstGeral()
 
     Public Sub Sub_PbSetaRepeticoesB_Click(sender As PictureBox, e As System.EventArgs)
         Lotofacil.Pb_Click(sender, e)

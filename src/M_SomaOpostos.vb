@@ -1,5 +1,5 @@
 Module M_SomaOpostos
-    Public FiltroEstOpostos As TipoFiltroEstGeral
+    Public FiltroEstOpostos As TipoFiltroEstGeral = NuovoFiltroEstGeral()
 
     Structure TipoGO
         Dim G As Byte

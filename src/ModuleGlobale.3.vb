@@ -157,7 +157,7 @@ Partial Module ModuleGlobale
         Catch ex As Exception
         End Try
     End Sub
-    Public Sub InviaEmailErrori(ByVal er As Exception, ByVal Var As String, ByVal VediVarFechamento As Boolean)
+    Public Sub InviaEmailErrori(ByVal er As Exception, Optional ByVal Var As String = "", Optional ByVal VediVarFechamento As Boolean = False)
         Try
             If Connessione() = False Then Exit Sub
             Dim Corpo As String = "<br />"

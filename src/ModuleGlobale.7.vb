@@ -11,14 +11,9 @@ Partial Module ModuleGlobale
     End Sub
 
     ''' <summary>
-    ''' True when the network is up and the WSlf service answers; False otherwise.
+    ''' True when the WSlf service answers (see ConnessioneConWebException); False otherwise.
     ''' </summary>
     Public Function Connessione() As Boolean
-        Try
-            If Not My.Computer.Network.IsAvailable Then Return False
-        Catch ex As Exception
-            ' Mono may not report the interfaces: the service check below decides.
-        End Try
         Return ConnessioneConWebException()
     End Function
 

@@ -1,7 +1,12 @@
 #!/bin/bash
-# Builds TelriLix and its tests, then runs the tests under Mono and Xvfb.
+# Builds TelriLix, its tests and the stand-in server, starts the stand-in on localhost:8089,
+# runs the tests under Mono and Xvfb, then stops the stand-in.
 set -euo pipefail
-cd "$(dirname "$0")"
-dotnet build TelriLix.Tests.vbproj -nologo -v q
+cd "$(dirname "$0")/.."
+dotnet build stubs/StandInServer/StandInServer.vbproj -nologo -v q
+dotnet build tests/TelriLix.Tests.vbproj -nologo -v q
+mono stubs/StandInServer/bin/Debug/net48/StandInServer.exe 8089 >/tmp/StandInServer.log 2>&1 &
+STUB=$!
+trap 'kill $STUB 2>/dev/null || true' EXIT
 export MONO_IOMAP=all
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" bin/Debug/net48/TelriLix.Tests.dll
+xvfb-run -a -s "-screen 0 1280x1024x24" mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/bin/Debug/net48/TelriLix.Tests.dll
