@@ -85,6 +85,7 @@ Public Class ExcluirCombinacoes
                 End If
             Next
         Next
+        DGVexcluir.Invalidate()
     End Sub
 
     ''' <summary>

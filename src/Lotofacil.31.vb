@@ -1,4 +1,3 @@
-Imports System.IO
 Imports Microsoft.Win32
 
 Partial Public Class Lotofacil
@@ -2049,6 +2048,8 @@ Partial Public Class Lotofacil
             T.Estatistica = P(1)
             Lista.Add(T)
         Next
+        ' The statistics run oldest first; the box lists the newest draw first.
+        Lista.Reverse()
         If BoxEstatisticas.Created Then BoxEstatisticas.Close()
         BoxEstatisticas.Lista = Lista
         BoxEstatisticas.Text = Parti(0)

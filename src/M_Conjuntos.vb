@@ -1,6 +1,6 @@
 Module M_Conjuntos
-    Public FiltroEstConjuntosExce As TipoFiltroEstGeral
-    Public FiltroEstConjuntosSomas As TipoFiltroEstGeral
+    Public FiltroEstConjuntosExce As TipoFiltroEstGeral = NuovoFiltroEstGeral()
+    Public FiltroEstConjuntosSomas As TipoFiltroEstGeral = NuovoFiltroEstGeral()
     Public TabPageConjuntosCopia As TabPage = New TabPage
     ''' <summary>
     ''' The copy must run before the removal, since it keeps the only reference that

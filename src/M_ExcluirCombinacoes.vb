@@ -12,7 +12,7 @@ Module M_ExcluirCombinacoes
         Dim Colonna As String
     End Structure
 
-    Public ListaExcluir As TipoListaExcluir
+    Public ListaExcluir As TipoListaExcluir = New TipoListaExcluir With {.IndexColInicio = -1, .IndexColFim = -1, .ListaExcluir = New List(Of TipoListaExcluirLista)}
 
     Public ExcluirCombPosExata As Boolean = True
 

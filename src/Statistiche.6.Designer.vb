@@ -1,4 +1,3 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class Statistiche
     Inherits System.Windows.Forms.Form
 
@@ -2421,7 +2420,7 @@ Partial Public Class Statistiche
         Me.GroupBoxVerificarDaFile.Size = New System.Drawing.Size(450, 80)
         Me.GroupBoxVerificarDaFile.TabIndex = 8
         Me.GroupBoxVerificarDaFile.TabStop = False
-        Me.GroupBoxVerificarDaFile.Text = "Verificar as apostas de um arquivo"
+        Me.GroupBoxVerificarDaFile.Text = "Grupo de dezenas de um arquivo"
         '
         'CheckBoxVerificarDaFile
         '
@@ -2714,6 +2713,9 @@ Partial Public Class Statistiche
         Me.DGVafinidade.BackgroundColor = System.Drawing.Color.White
         Me.DGVafinidade.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DGVafinidade.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Num, Me.D1, Me.D2, Me.D3, Me.D4, Me.D5, Me.D6, Me.D7, Me.D8, Me.D9, Me.D10, Me.D11, Me.D12, Me.D13, Me.D14, Me.D15, Me.D16, Me.D17, Me.D18, Me.D19, Me.D20, Me.D21, Me.D22, Me.D23, Me.D24, Me.D25})
+        Me.DGVafinidade.DefaultCellStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DGVafinidade.DefaultCellStyle.Padding = New System.Windows.Forms.Padding(0)
+        Me.DGVafinidade.DefaultCellStyle.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         Me.DGVafinidade.Location = New System.Drawing.Point(6, 40)
         Me.DGVafinidade.Name = "DGVafinidade"
         Me.DGVafinidade.Size = New System.Drawing.Size(854, 446)
