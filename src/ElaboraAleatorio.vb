@@ -31,14 +31,16 @@ Module ElaboraAleatorio
         Else
             ListaColonne.Clear()
             Dim Filtri As Boolean = CondizionamentiAttivi()
+            ' An accepted bet goes into ListaColonne at once: the reduction compares the next
+            ' ones with it.
             Dim Accetta As Func(Of Byte(), Boolean) =
                 Function(C)
                     If LivelloRiduzioneLF > 0 AndAlso Not F.RiduzioneRidCond(C) Then Return False
-                    Return Not Filtri OrElse Condizionamento(C)
+                    If Filtri AndAlso Not Condizionamento(C) Then Return False
+                    AggiungeColonna(C)
+                    Return True
                 End Function
-            For Each C As Byte() In GeraApostasCasuali(Quante, Accetta)
-                AggiungeColonna(C)
-            Next
+            GeraApostasCasuali(Quante, Accetta)
         End If
         CombinazioniElaborateLF = ListaColonne.Count
     End Sub
@@ -117,7 +119,7 @@ Module ElaboraAleatorio
         Return R
     End Function
 
-    ''' <summary>Adds a bet to ListaColonne (ListaColonne is read by the generation in method 3).</summary>
+    ''' <summary>Adds a bet to ListaColonne.</summary>
     Private Sub AggiungeColonna(C As Byte())
         Dim T As TipoColonna
         T.Colonna = C

@@ -8,7 +8,7 @@ Imports Microsoft.Win32
 Partial Public Class Lotofacil
     Inherits System.Windows.Forms.Form
 
-    Public ListaCsn As List(Of String)
+    Public ListaCsn As New List(Of String)
 
 
     ''' <summary>

@@ -16,17 +16,17 @@ Partial Public Class Lotofacil
     Private Sub Lotofacil_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         InizializzaWebService()
         InizializzaStatoLF()
+        DezJogo = DezJogoSelezionato()
+        Div2345 = 1
         DisegnaDezenas()
-        DisegnaFisse()
         DisegnaSomas2()
         DisegnaSomaPares()
         DisegnaAlgSomas()
         DisegnaPari()
+        DisegnaFisse()
         InicioEventiTabControl1_TabPageConjuntos()
         PanelDezenas.ContextMenuStrip = MenuContestuale
         LeggeRegistroFontB()
-        DezJogo = DezJogoSelezionato()
-        Div2345 = 1
         AssegnaImageDezenas()
         ContaDezenas()
         AssegnaRiduzione()
@@ -55,18 +55,18 @@ Partial Public Class Lotofacil
 
         ' Sums of 15..20 distinct numbers (Somas2), of their even numbers (SomaPares) and of
         ' their digits (AlgSomas): Gama(n - 15) is the range for n numbers per bet.
-        Dim Numeri(24) As Integer, Cifre(24) As Integer
+        Dim Numeri(24) As Integer, SommeCifre(24) As Integer
         For d As Integer = 1 To 25
             Numeri(d - 1) = d
-            Cifre(d - 1) = (d \ 10) + (d Mod 10)
+            SommeCifre(d - 1) = (d \ 10) + (d Mod 10)
         Next
-        Array.Sort(Cifre)
+        Array.Sort(SommeCifre)
         ReDim Somas2.Gama(5) : ReDim AlgSomas.Gama(5) : ReDim SomaPares.Gama(5)
         For n As Integer = 15 To 20
             Somas2.Gama(n - 15).Inicio = Numeri.Take(n).Sum()
             Somas2.Gama(n - 15).Fim = Numeri.Skip(25 - n).Sum()
-            AlgSomas.Gama(n - 15).Inicio = Cifre.Take(n).Sum()
-            AlgSomas.Gama(n - 15).Fim = Cifre.Skip(25 - n).Sum()
+            AlgSomas.Gama(n - 15).Inicio = SommeCifre.Take(n).Sum()
+            AlgSomas.Gama(n - 15).Fim = SommeCifre.Skip(25 - n).Sum()
             ' At least n - 13 even numbers (there are 13 odd ones), at most all 12.
             Dim MinPari As Integer = 0
             For p As Integer = 1 To n - 13
@@ -208,18 +208,30 @@ Partial Public Class Lotofacil
 
     Private Sub RadioButtonNormale_Click(sender As Object, e As EventArgs) Handles RadioButtonNormale.Click
         Div2345 = 1
-        PanelDezenas.Enabled = True
-        AssegnaReduzidosInizio()
+        AbilitaPannelliNormale()
         ContaDezenas()
     End Sub
 
+    ''' <summary>The panels that a reduced system locks (AssegnaReduzidosAttivo) open again.</summary>
+    Private Sub AbilitaPannelliNormale()
+        PanelReducaoGeral.Enabled = True
+        PanelRiduzioneSx.Enabled = True
+        PanelRidJS.Enabled = True
+        PanelSelTodos.Enabled = True
+        PanelProcessamentoNumDez.Enabled = True
+        PanelDezenas.Enabled = True
+    End Sub
+
     Private Sub RadioButtonReduzidos_Click(sender As Object, e As EventArgs) Handles RadioButtonReduzidos.Click
+        ' Reduced systems hold 15-number bets; their total is the file's (Div2345 = 3).
+        Div2345 = 3
+        ImpostaDezJogo(15)
         If Not CaricaConfigurazioneFileReduzido() Then
+            Div2345 = 1
             AssegnaReduzidosInizio()
+            ContaDezenas()
             Exit Sub
         End If
-        ImpostaDezJogo(15)
-        Div2345 = 3
         AssegnaReduzidosAttivo()
         RadioButtonReduzidos.Checked = True
     End Sub
@@ -228,6 +240,7 @@ Partial Public Class Lotofacil
         ControllaSeColonneExcelIsNothing()
         If ColonneExcelList.Count = 0 Then Exit Sub
         Div2345 = 2
+        AbilitaPannelliNormale()
         AssegnaArrayDezDaExcel()
         AssegnaImageDezenas()
         AssegnaFisseExcel()
@@ -694,6 +707,81 @@ Partial Public Class Lotofacil
         Add("naipescolunas", Sub(W) SalvaNaipesColunas(W), Sub(R, V) CaricaNaipesColunas(R, V, SS1))
         Add("excluircombinacoes", Sub(W) SalvaExcluirCombinacoes(W), Sub(R, V) CaricaExcluirCombinacoes(R, V, SS1))
         Add("pontuacao", Sub(W) SalvaPontuacao(W), Sub(R, V) CaricaPontuacao(R, V, SS1))
+        ' Sections of Fechamento() that have no Salva*/Carica* routine: one line of digits per row.
+        Add("consecutivos", Sub(W) ScriveMatrice(W, Consecutivos2.Length, Function(k) Consecutivos2(k).Quantita),
+                            Sub(R, V) LeggeMatrice(R, Consecutivos2.Length, Sub(k, a) Consecutivos2(k).Quantita = a))
+        Add("linhas/colunas", Sub(W) ScriveMatrice(W, LinhasColunas.Linhas.Length, Function(k) LinhasColunas.Linhas(k).Colunas),
+                              Sub(R, V) LeggeMatrice(R, LinhasColunas.Linhas.Length, Sub(k, a) LinhasColunas.Linhas(k).Colunas = a))
+        Add("RegraL", Sub(W) ScriveRegra(W, RegraLinhas), Sub(R, V) LeggeRegra(R, RegraLinhas))
+        Add("RegraC", Sub(W) ScriveRegra(W, RegraColunas), Sub(R, V) LeggeRegra(R, RegraColunas))
+        Add("RepMesmaP", Sub(W)
+                             W.WriteLine(RepMesmaP.SorteioDeReferencia)
+                             ScriveMatrice(W, 2, Function(k) If(k = 0, RepMesmaP.Rep1.Rep, RepMesmaP.Rep2.Rep))
+                         End Sub,
+                         Sub(R, V)
+                             RepMesmaP.SorteioDeReferencia = Val(R.ReadLine())
+                             LeggeMatrice(R, 2, Sub(k, a)
+                                                    If k = 0 Then RepMesmaP.Rep1.Rep = a Else RepMesmaP.Rep2.Rep = a
+                                                End Sub)
+                         End Sub)
+        Add("repeticoes em grupos", Sub(W)
+                                        W.WriteLine(SorteioDeReferenciaRepGA)
+                                        ScriveMatrice(W, RepeticoesGruposA.Repetidos.Length, Function(k) RepeticoesGruposA.Repetidos(k).Grupo)
+                                        ScriveMatrice(W, RepeticoesGruposA.NonRepetidos.Length, Function(k) RepeticoesGruposA.NonRepetidos(k).Grupo)
+                                    End Sub,
+                                    Sub(R, V)
+                                        SorteioDeReferenciaRepGA = Val(R.ReadLine())
+                                        LeggeMatrice(R, RepeticoesGruposA.Repetidos.Length, Sub(k, a) RepeticoesGruposA.Repetidos(k).Grupo = a)
+                                        LeggeMatrice(R, RepeticoesGruposA.NonRepetidos.Length, Sub(k, a) RepeticoesGruposA.NonRepetidos(k).Grupo = a)
+                                    End Sub)
+        Add("distancia", Sub(W)
+                             ScriveMatrice(W, 1, Function(k) MaxDistanza.MaxD)
+                             ScriveMatrice(W, MaxDistanza.PulosM.Length, Function(k) MaxDistanza.PulosM(k).GruposPulo)
+                         End Sub,
+                         Sub(R, V)
+                             LeggeMatrice(R, 1, Sub(k, a) MaxDistanza.MaxD = a)
+                             LeggeMatrice(R, MaxDistanza.PulosM.Length, Sub(k, a) MaxDistanza.PulosM(k).GruposPulo = a)
+                         End Sub)
+        Add("Pulo", Sub(W) ScriveMatrice(W, Pulo.Pulo.Length, Function(k) Pulo.Pulo(k).Matrice),
+                    Sub(R, V) LeggeMatrice(R, Pulo.Pulo.Length, Sub(k, a) Pulo.Pulo(k).Matrice = a))
+        Add("Pulo3x5", Sub(W)
+                           ScriveMatrice(W, Pulo3x5.Pulo.Length, Function(k) Pulo3x5.Pulo(k).Matrice)
+                           ScriveMatrice(W, 1, Function(k) Pulo3x5.Totais)
+                       End Sub,
+                       Sub(R, V)
+                           LeggeMatrice(R, Pulo3x5.Pulo.Length, Sub(k, a) Pulo3x5.Pulo(k).Matrice = a)
+                           LeggeMatrice(R, 1, Sub(k, a) Pulo3x5.Totais = a)
+                       End Sub)
+        Add("posiçao", Sub(W) ScriveMatrice(W, Posizione.Length, Function(k) Posizione(k).Posizione),
+                       Sub(R, V) LeggeMatrice(R, Posizione.Length, Sub(k, a) Posizione(k).Posizione = a))
+        Add("RegraPosições", Sub(W) ScriveMatrice(W, 1, Function(k) RegraPosizione.Quantita),
+                             Sub(R, V) LeggeMatrice(R, 1, Sub(k, a) RegraPosizione.Quantita = a))
+        Add("Repetições L/C", Sub(W)
+                                  W.WriteLine(RepeticoesLC.SorteioDeReferencia)
+                                  ScriveMatrice(W, 2, Function(k) If(k = 0, RepeticoesLC.RepeticoesL.Repeticoes, RepeticoesLC.RepeticoesC.Repeticoes))
+                              End Sub,
+                              Sub(R, V)
+                                  RepeticoesLC.SorteioDeReferencia = Val(R.ReadLine())
+                                  LeggeMatrice(R, 2, Sub(k, a)
+                                                         If k = 0 Then RepeticoesLC.RepeticoesL.Repeticoes = a Else RepeticoesLC.RepeticoesC.Repeticoes = a
+                                                     End Sub)
+                              End Sub)
+        Add("Algarismos", Sub(W) ScriveMatrice(W, Algarismos.Algarismo.Length, Function(k) Algarismos.Algarismo(k).Matrice.Select(Function(x) CByte(x)).ToArray()),
+                          Sub(R, V) LeggeMatrice(R, Algarismos.Algarismo.Length, Sub(k, a) Algarismos.Algarismo(k).Matrice = a.Select(Function(x) CInt(x)).ToArray()))
+        Add("Quadrantes", Sub(W) ScriveMatrice(W, 1, Function(k) Quadrantes.Quad),
+                          Sub(R, V) LeggeMatrice(R, 1, Sub(k, a) Quadrantes.Quad = a))
+        Add("PulosInternosC", Sub(W) ScrivePulos(W, PulosInternosColunas), Sub(R, V) LeggePulos(R, PulosInternosColunas))
+        Add("PulosExternosC", Sub(W) ScrivePulos(W, PulosExternosColunas), Sub(R, V) LeggePulos(R, PulosExternosColunas))
+        Add("PulosInternosL", Sub(W) ScrivePulos(W, PulosInternosLinhas), Sub(R, V) LeggePulos(R, PulosInternosLinhas))
+        Add("PulosExternosL", Sub(W) ScrivePulos(W, PulosExternosLinhas), Sub(R, V) LeggePulos(R, PulosExternosLinhas))
+        Add("ParesC", Sub(W) ScriveMatrice(W, ParesConsecutivos.Grupos.Length, Function(k) ParesConsecutivos.Grupos(k).Matrice),
+                      Sub(R, V) LeggeMatrice(R, ParesConsecutivos.Grupos.Length, Sub(k, a) ParesConsecutivos.Grupos(k).Matrice = a))
+        Add("ImparesC", Sub(W) ScriveMatrice(W, ImparesConsecutivos.Grupos.Length, Function(k) ImparesConsecutivos.Grupos(k).Matrice),
+                        Sub(R, V) LeggeMatrice(R, ImparesConsecutivos.Grupos.Length, Sub(k, a) ImparesConsecutivos.Grupos(k).Matrice = a))
+        Add("DezenasXlinhas", Sub(W) ScriveMatrice(W, DezenasXLinhas.Grupos.Length, Function(k) DezenasXLinhas.Grupos(k).Quantidade),
+                              Sub(R, V) LeggeMatrice(R, DezenasXLinhas.Grupos.Length, Sub(k, a) DezenasXLinhas.Grupos(k).Quantidade = a))
+        Add("DezenasXcolunas", Sub(W) ScriveMatrice(W, DezenasXColunas.Grupos.Length, Function(k) DezenasXColunas.Grupos(k).Quantidade),
+                               Sub(R, V) LeggeMatrice(R, DezenasXColunas.Grupos.Length, Sub(k, a) DezenasXColunas.Grupos(k).Quantidade = a))
         Return L
     End Function
 
@@ -912,6 +1000,56 @@ Partial Public Class Lotofacil
             Return False
         End Try
     End Function
+
+    ''' <summary>A count, then one line of digits per row; a row that is not set up stops the section.</summary>
+    Private Shared Sub ScriveMatrice(W As StreamWriter, N As Integer, Riga As Func(Of Integer, Byte()))
+        W.WriteLine(N)
+        For k As Integer = 0 To N - 1
+            Dim A() As Byte = Riga(k)
+            If IsNothing(A) Then Throw New ArgumentNullException("Riga " & k)
+            W.WriteLine(Cifre(A))
+        Next
+    End Sub
+
+    Private Shared Sub LeggeMatrice(R As StreamReader, N As Integer, Assegna As Action(Of Integer, Byte()))
+        Dim Q As Integer = Val(R.ReadLine())
+        For k As Integer = 0 To Q - 1
+            Dim A() As Byte = DaCifre(R.ReadLine())
+            If k < N Then Assegna(k, A)
+        Next
+    End Sub
+
+    Private Shared Sub ScriveRegra(W As StreamWriter, Regra As TipoRegraLinhasColunas)
+        W.WriteLine(Regra.Regra.Length)
+        For Each G As TipoRegraLinhasColunasRegra In Regra.Regra
+            W.WriteLine(G.Pares & "|" & G.Impares & "|" & G.Igual & "|" & G.Ativo)
+        Next
+        W.WriteLine(Cifre(Regra.QuebraRegra))
+    End Sub
+
+    Private Shared Sub LeggeRegra(R As StreamReader, ByRef Regra As TipoRegraLinhasColunas)
+        Dim Q As Integer = Val(R.ReadLine())
+        For k As Integer = 0 To Q - 1
+            Dim P() As String = R.ReadLine().Split("|"c)
+            If k >= Regra.Regra.Length Then Continue For
+            Regra.Regra(k).Pares = CByte(Val(P(0)))
+            Regra.Regra(k).Impares = CByte(Val(P(1)))
+            Regra.Regra(k).Igual = CByte(Val(P(2)))
+            Regra.Regra(k).Ativo = CBool(P(3))
+        Next
+        Regra.QuebraRegra = DaCifre(R.ReadLine())
+    End Sub
+
+    Private Shared Sub ScrivePulos(W As StreamWriter, P As TipoPulos_LCIE)
+        ScriveMatrice(W, P.Grupos.Length, Function(k) P.Grupos(k).QuantidadeDeGrupos)
+        ScriveMatrice(W, 1, Function(k) P.Totais.Totais)
+    End Sub
+
+    Private Shared Sub LeggePulos(R As StreamReader, ByRef P As TipoPulos_LCIE)
+        Dim Grupos = P.Grupos
+        LeggeMatrice(R, Grupos.Length, Sub(k, a) Grupos(k).QuantidadeDeGrupos = a)
+        If Val(R.ReadLine()) >= 1 Then P.Totais.Totais = DaCifre(R.ReadLine())
+    End Sub
 
     ''' <summary>The lines that a Salva* routine writes; none when its filter is not set up.</summary>
     Private Shared Function RigheSezione(Scrive As Action(Of StreamWriter)) As List(Of String)

@@ -26,14 +26,14 @@ Partial Module ModuleGlobale
     Public Pontuacao As TipoPontuacao
     Public NaipesColunas As TipoNaipesColunas
     Public ArNaipes As TipoNaipes
-    Public Posizione() As TipoPosizione
+    Public Posizione() As TipoPosizione = Enumerable.Range(0, 15).Select(Function(Y) New TipoPosizione With {.Posizione = New Byte(24) {}}).ToArray()
     Public Consecutivos2() As TipoConsecutivos
     Public Algarismos As TipoAlgarismos
     Public NovesFora As TipoNovesFora
     Public RegraLinhas As TipoRegraLinhasColunas
     Public RegraColunas As TipoRegraLinhasColunas
-    Public RegrasPulo As TipoRegra
-    Public RegraPosizione As TipoRegra
+    Public RegrasPulo As TipoRegra = New TipoRegra With {.Quantita = New Byte(14) {}}
+    Public RegraPosizione As TipoRegra = New TipoRegra With {.Quantita = New Byte(15) {}}
     Public FisseLF As TipoFisse
     Public RisultatoLF As TipoResultado
 

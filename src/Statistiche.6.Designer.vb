@@ -2473,7 +2473,7 @@ Partial Public Class Statistiche
         '
         Me.Label28.Location = New System.Drawing.Point(6, 10)
         Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(600, 13)
+        Me.Label28.Size = New System.Drawing.Size(500, 13)
         Me.Label28.TabIndex = 0
         Me.Label28.Text = "Grupos de dezenas num intervalo de concursos"
         '
@@ -3112,7 +3112,7 @@ Partial Public Class Statistiche
         '
         Me.LabelFracoesQuantidadeDeCombinacoes.Location = New System.Drawing.Point(120, 278)
         Me.LabelFracoesQuantidadeDeCombinacoes.Name = "LabelFracoesQuantidadeDeCombinacoes"
-        Me.LabelFracoesQuantidadeDeCombinacoes.Size = New System.Drawing.Size(100, 13)
+        Me.LabelFracoesQuantidadeDeCombinacoes.Size = New System.Drawing.Size(80, 13)
         Me.LabelFracoesQuantidadeDeCombinacoes.TabIndex = 7
         Me.LabelFracoesQuantidadeDeCombinacoes.Text = "0"
         '

@@ -547,12 +547,18 @@ Partial Public Class Statistiche
     ''' <summary>The bets of the fechamento in memory, one row each; the whole bet sits in the row's Tag.</summary>
     Public Sub CaricaJogos()
         DGVJogos.Rows.Clear()
+        Dim Righe As New Generic.List(Of DataGridViewRow)
         For Each C As TipoColonna In ListaColonne
-            AggiungiJogo(C.Colonna)
+            If Not IsNothing(C.Colonna) Then Righe.Add(RigaJogo(C.Colonna))
         Next
+        DGVJogos.Rows.AddRange(Righe.ToArray)
     End Sub
 
     Private Sub AggiungiJogo(ByVal Colonna() As Byte)
+        DGVJogos.Rows.Add(RigaJogo(Colonna))
+    End Sub
+
+    Private Function RigaJogo(ByVal Colonna() As Byte) As DataGridViewRow
         Dim Col() As Byte = Colonna.Where(Function(x) x > 0).ToArray
         Array.Sort(Col)
         Dim Row As New DataGridViewRow
@@ -568,8 +574,8 @@ Partial Public Class Statistiche
         Row.Cells(16).Value = My.Resources.CancellaRosso16
         Row.Cells(16).ToolTipText = "Tirar a aposta"
         Row.Tag = Col
-        DGVJogos.Rows.Add(Row)
-    End Sub
+        Return Row
+    End Function
 
     Private Function JogosDaGriglia() As Generic.List(Of Byte())
         Dim L As New Generic.List(Of Byte())
