@@ -137,12 +137,15 @@ Partial Public Class Lotofacil
         Return 15
     End Function
 
-    ''' <summary>The menus that need a fechamento are enabled only when it holds bets.</summary>
+    ''' <summary>
+    ''' The menus that need a fechamento are enabled only when it holds bets; the export of the
+    ''' draws only when there are draws.
+    ''' </summary>
     Public Sub AggiornaMenuFechamento()
         Dim Ha As Boolean = ListaColonne.Count > 0
         MenuP_Combinacoes.Enabled = Ha
         MenuP_Comparar.Enabled = Ha
-        MenuP_Baixar_Exportar.Enabled = Ha
+        MenuP_Baixar_Exportar.Enabled = Not IsNothing(Sorteios)
     End Sub
 
     Private Sub TimerVerifica_Tick(sender As Object, e As EventArgs) Handles TimerVerifica.Tick

@@ -23,7 +23,7 @@ Partial Module ModuleGlobale
     Public SomasED As TipoSomasED
     Public SomaPares As TipoSomaPares
     Public SomaDigitos As TipoSomaDigitos
-    Public Pontuacao As TipoPontuacao
+    Public Pontuacao As TipoPontuacao = New TipoPontuacao With {.Pontuacao = Enumerable.Range(9, 7).Select(Function(P) New TipoPontuacaoElemento With {.Pontos = P}).ToArray()}
     Public NaipesColunas As TipoNaipesColunas
     Public ArNaipes As TipoNaipes
     Public Posizione() As TipoPosizione = Enumerable.Range(0, 15).Select(Function(Y) New TipoPosizione With {.Posizione = New Byte(24) {}}).ToArray()
