@@ -168,6 +168,31 @@ Partial Public Class Lotofacil
     End Function
 #End Region
 
+#Region "Duplas (grade)"
+    ''' <summary>
+    ''' The Duplas grid of the Consecutivos tab, laid out like DisegnaConsecutivosSequencias: label
+    ''' Lduplas&amp;T for T adjacent pairs, its title LduplaT&amp;T and the statistics arrow FrecciaDuplas.
+    ''' </summary>
+    Public Sub DisegnaConsecutivosDuplas()
+        If Not IsNothing(PanelConsecDuplas.Controls("Lduplas0")) Then Exit Sub
+        Dim Dx As Integer = 40, DY As Integer = 25, x As Integer = 1, y As Integer = 1
+        Dim Fr As New PictureBox With {.Name = "FrecciaDuplas", .Image = My.Resources.freccia, .Size = New Size(Dx * FW, 16 * FH),
+            .SizeMode = PictureBoxSizeMode.CenterImage, .Cursor = Cursors.Hand, .Location = New Point(x * FW, (y + DY + DY + 3) * FH), .Visible = False}
+        AddHandler Fr.Click, AddressOf BoxEst_Click
+        PanelConsecDuplas.Controls.Add(Fr)
+        For T As Byte = 0 To Duplas.Duplas.Length - 1
+            PanelConsecDuplas.Controls.Add(New Label With {.Name = "LduplaT" & T, .Text = T, .AutoSize = False, .TextAlign = ContentAlignment.MiddleCenter,
+                .Size = New Size(Dx * FW, DY * FH), .Location = New Point(x * FW, y * FH)})
+            Dim L As New Label With {.Name = "Lduplas" & T, .AccessibleName = T, .AutoSize = False, .TextAlign = ContentAlignment.MiddleCenter,
+                .Size = New Size(Dx * FW, DY * FH), .Location = New Point(x * FW, (y + DY) * FH), .BorderStyle = BorderStyle.FixedSingle,
+                .Cursor = Cursors.Hand, .BackColor = If(Duplas.Duplas(T) = 0, Color.Bisque, Color.Tomato)}
+            AddHandler L.Click, AddressOf LDuplas_Click
+            PanelConsecDuplas.Controls.Add(L)
+            x += Dx + 2
+        Next
+    End Sub
+#End Region
+
 #Region "Pulo (espaços por posição)"
     ' Pulo.Pulo(n) is the gap between drawn positions n+1 and n+2 (numbers skipped between them),
     ' 0 to 10; Matrice(gap) = 1 selects the gap.
@@ -437,6 +462,7 @@ Partial Public Class Lotofacil
             If IsNothing(Sorteios) = False Then
                 AssegnaValoriPulo3x5Da(Sorteios, True)
                 Pulo3x5.EstatisticaBaixada = True
+                LLexemploPulo3x5.Enabled = True
             End If
         Catch ex As Exception
             InviaEmailErrori(ex, "", False)
@@ -652,6 +678,7 @@ Partial Public Class Lotofacil
             If IsNothing(Sorteios) = False Then
                 AssegnaValoriConsecutivosDa(True, Sorteios, True)
                 ParesConsecutivos.EstatisticaBaixada = True
+                LLexemploParesConsecutivos.Enabled = True
             End If
         Catch ex As Exception
             InviaEmailErrori(ex, "", False)
@@ -663,6 +690,7 @@ Partial Public Class Lotofacil
             If IsNothing(Sorteios) = False Then
                 AssegnaValoriConsecutivosDa(False, Sorteios, True)
                 ImparesConsecutivos.EstatisticaBaixada = True
+                LLexemploImparesConsecutivos.Enabled = True
             End If
         Catch ex As Exception
             InviaEmailErrori(ex, "", False)
@@ -1875,6 +1903,7 @@ Partial Public Class Lotofacil
                 Freccia.AccessibleDescription = z
                 Freccia.Visible = True
             End If
+            LinkLabelExemploQuadRewpMP.Enabled = True
         Catch ex As Exception
             InviaEmailErrori(ex, "", False)
         End Try

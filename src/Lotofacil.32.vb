@@ -22,6 +22,17 @@ Partial Public Class Lotofacil
         DisegnaSomas2()
         DisegnaSomaPares()
         DisegnaAlgSomas()
+        M_Soma_ED.DisegnaSomasED()
+        DisegnaSomaDigitos()
+        DisegnaNovesFora()
+        M_Repeticoes.DisegnaRepeticoes() : DisegnaRepeticoesSomaDiff()
+        DisegnaRepeticoes2G1_8() : DisegnaRepeticoes2G9_15()
+        DisegnaRepeticoesMesmaP1() : DisegnaRepeticoesMesmaP2()
+        DisegnaPuloPosTotais() : DisegnaPontuacao()
+        DisegnaPosizioniSX() : DisegnaPosizioniDX()
+        DisegnaNaipes()
+        DisegnaConsecutivosDuplas() : DisegnaConsecutivosSequencias()
+        DisegnaAlgarismosSX() : DisegnaAlgarismosDX()
         DisegnaPari()
         DisegnaFisse()
         InicioEventiTabControl1_TabPageConjuntos()
@@ -61,7 +72,7 @@ Partial Public Class Lotofacil
             SommeCifre(d - 1) = (d \ 10) + (d Mod 10)
         Next
         Array.Sort(SommeCifre)
-        ReDim Somas2.Gama(5) : ReDim AlgSomas.Gama(5) : ReDim SomaPares.Gama(5)
+        ReDim Somas2.Gama(5) : ReDim AlgSomas.Gama(5) : ReDim SomaPares.Gama(5) : ReDim SomaDigitos.Gama(5)
         For n As Integer = 15 To 20
             Somas2.Gama(n - 15).Inicio = Numeri.Take(n).Sum()
             Somas2.Gama(n - 15).Fim = Numeri.Skip(25 - n).Sum()
@@ -74,12 +85,34 @@ Partial Public Class Lotofacil
             Next
             SomaPares.Gama(n - 15).Inicio = MinPari
             SomaPares.Gama(n - 15).Fim = 156
+            ' Digits of the numbers (Soma dígitos): 9 one-digit numbers at most, and at least n - 16.
+            SomaDigitos.Gama(n - 15).Inicio = 2 * n - 9 : SomaDigitos.Gama(n - 15).Fim = 2 * n - Math.Max(0, n - 16)
         Next
         Somas2.GamaMax.Inicio = Somas2.Gama(0).Inicio : Somas2.GamaMax.Fim = Somas2.Gama(5).Fim
         AlgSomas.GamaMax.Inicio = AlgSomas.Gama(0).Inicio : AlgSomas.GamaMax.Fim = AlgSomas.Gama(5).Fim
         ReDim Somas2.Somas(Somas2.GamaMax.Fim - Somas2.GamaMax.Inicio)
         ReDim AlgSomas.AlgSomas(AlgSomas.GamaMax.Fim - AlgSomas.GamaMax.Inicio)
         ReDim SomaPares.Somas(SomaPares.Gama(0).Fim - SomaPares.Gama(0).Inicio)
+        ReDim SomaDigitos.Soma(SomaDigitos.Gama(5).Fim - 21)
+        ReDim NovesFora.NovesF(8)
+        ' The statistics grids that Load draws: repetitions 5-15, sum differences 0-150, 2G halves,
+        ' same-position repetitions 0-15, the 59 naipes and the Pulo totals.
+        ReDim Repeticoes.Repet(10) : ReDim RepeticoesSomaDiff.Repet(150)
+        ReDim Repeticoes2G.Grupo1_8.Repet(8) : ReDim Repeticoes2G.Grupo9_15.Repet(7)
+        ReDim RepMesmaP.Rep1.Rep(15) : ReDim RepMesmaP.Rep2.Rep(15)
+        ReDim ArNaipes.Naipe(58) : ReDim ArNaipes.Titolo(58) : ReDim ArNaipes.Estat(58)
+        InizializzaPulo()
+        ' Duplas 0-14 and sequences 0-8 of consecutive numbers; the ten digits, each with its counts.
+        ReDim Duplas.Duplas(14) : ReDim Sequencias.Sequencias(8)
+        Algarismos.Algarismo = New TipoAlgarismosMatrice(0 To 9) {}
+        For A As Byte = 0 To 9
+            ReDim Algarismos.Algarismo(A).Matrice(0 To TrovaAlgarismoDaNumero(A.ToString))
+        Next
+        ' Somas ED: units digits minus tens digits of the numbers, from the 15 lowest to the 20
+        ' highest.
+        Dim ED() As Integer = Numeri.Select(Function(d) (d Mod 10) - (d \ 10)).OrderBy(Function(v) v).ToArray()
+        SomasED.ElMin = ED.Take(15).Sum() : SomasED.ElMax = ED.Skip(5).Sum()
+        ReDim SomasED.SomasEd(SomasED.ElMax - SomasED.ElMin)
     End Sub
 
     ''' <summary>The fixed-number grid of the Fixas tab: labels Lfisse0..Lfisse24, five to a row.</summary>

@@ -257,7 +257,7 @@ Module M_DezenasXColunas
     End Sub
 
     Public Sub AssegnaValoriDezenasXColunas()
-        If AssegnaValoriDezenasXColunasDa(Sorteios, True) Then DezenasXColunas.EstatisticaBaixada = True
+        If AssegnaValoriDezenasXColunasDa(Sorteios, True) Then DezenasXColunas.EstatisticaBaixada = True : Lotofacil.LLexemploDezenasXColunas.Enabled = True
     End Sub
 
     Public Sub AssegnaValoriDezenasXColunas_Jalrania()

@@ -256,7 +256,7 @@ Module M_DezenasXLinhas
     End Sub
 
     Public Sub AssegnaValoriDezenasXLinhas()
-        If AssegnaValoriDezenasXLinhasDa(Sorteios, True) Then DezenasXLinhas.EstatisticaBaixada = True
+        If AssegnaValoriDezenasXLinhasDa(Sorteios, True) Then DezenasXLinhas.EstatisticaBaixada = True : Lotofacil.LLexemploDezenasXLinhas.Enabled = True
     End Sub
 
     Public Sub AssegnaValoriDezenasXLinhas_Jalrania()

@@ -245,7 +245,7 @@ Module M_LinhasColunas
     End Sub
 
     Public Sub AssegnaValoriLinhasColunas()
-        If AssegnaValoriLinhasColunasDa(Sorteios, True) Then LinhasColunas.EstatisticaBaixada = True
+        If AssegnaValoriLinhasColunasDa(Sorteios, True) Then LinhasColunas.EstatisticaBaixada = True : Lotofacil.LinkLabelExemploLinhasColunas.Enabled = True
     End Sub
 
     Public Sub AssegnaValoriLinhasColunas_Jalrania()

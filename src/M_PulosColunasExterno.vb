@@ -285,7 +285,7 @@ Module M_PulosColunasExterno
     End Sub
 
     Public Sub AssegnaValoriPulosExternosColunas()
-        If AssegnaValoriPulosExternosColunasDa(Sorteios, True) Then PulosExternosColunas.EstatisticaBaixada = True
+        If AssegnaValoriPulosExternosColunasDa(Sorteios, True) Then PulosExternosColunas.EstatisticaBaixada = True : Lotofacil.LLexemploPulosColunasExterno.Enabled = True
     End Sub
 
     Public Sub AssegnaValoriPulosExternosColunas_Jalrania()

@@ -281,7 +281,7 @@ Module M_PulosColunasInterno
     End Sub
 
     Public Sub AssegnaValoriPulosInternosColunas()
-        If AssegnaValoriPulosInternosColunasDa(Sorteios, True) Then PulosInternosColunas.EstatisticaBaixada = True
+        If AssegnaValoriPulosInternosColunasDa(Sorteios, True) Then PulosInternosColunas.EstatisticaBaixada = True : Lotofacil.LLexemploPulosColunasInternos.Enabled = True
     End Sub
 
     Public Sub AssegnaValoriPulosInternosColunas_Jalrania()

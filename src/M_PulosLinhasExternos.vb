@@ -285,7 +285,7 @@ Module M_PulosLinhasExternos
     End Sub
 
     Public Sub AssegnaValoriPulosExternosLinhas()
-        If AssegnaValoriPulosExternosLinhasDa(Sorteios, True) Then PulosExternosLinhas.EstatisticaBaixada = True
+        If AssegnaValoriPulosExternosLinhasDa(Sorteios, True) Then PulosExternosLinhas.EstatisticaBaixada = True : Lotofacil.LLexemploPulosLinhasExterno.Enabled = True
     End Sub
 
     Public Sub AssegnaValoriPulosExternosLinhas_Jalrania()

@@ -281,7 +281,7 @@ Module M_PulosLinhasInterno
     End Sub
 
     Public Sub AssegnaValoriPulosInternosLinhas()
-        If AssegnaValoriPulosInternosLinhasDa(Sorteios, True) Then PulosInternosLinhas.EstatisticaBaixada = True
+        If AssegnaValoriPulosInternosLinhasDa(Sorteios, True) Then PulosInternosLinhas.EstatisticaBaixada = True : Lotofacil.LLexemploPulosLinhasInternos.Enabled = True
     End Sub
 
     Public Sub AssegnaValoriPulosInternosLinhas_Jalrania()

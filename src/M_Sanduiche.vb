@@ -202,6 +202,8 @@ Module M_Sanduiche
             Sanduiche_2.EstatisticaBaixada = True
             Sanduiche_3.EstatisticaBaixada = True
             Sanduiche_4.EstatisticaBaixada = True
+            Lotofacil.LLexemploSanduiche_1.Enabled = True : Lotofacil.LLexemploSanduiche_2.Enabled = True
+            Lotofacil.LLexemploSanduiche_3.Enabled = True : Lotofacil.LLexemploSanduiche_4.Enabled = True
         Catch ex As Exception
             InviaEmailErrori(ex, "", False)
         End Try

@@ -129,6 +129,30 @@ Public Class ServicosWebTests
         ModuleGlobale.WebService.Url = Fx.Url
     End Sub
 
+    ''' <summary>
+    ''' Sub4 with a timer that closes (and records) the message box its error path shows, so a
+    ''' failure ends the test instead of blocking it.
+    ''' </summary>
+    Private Function Sub4SenzaMessaggi() As Boolean
+        Dim Messaggi As New List(Of String)
+        Dim Tm As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Tm.Tick, Sub()
+                                For Each F As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().ToList()
+                                    If F.InvokeRequired OrElse Not F.Modal Then Continue For
+                                    Messaggi.Add(F.Text)
+                                    F.DialogResult = Windows.Forms.DialogResult.OK
+                                Next
+                            End Sub
+        Tm.Start()
+        Try
+            Sub4SenzaMessaggi = ModuleGlobale.Sub4()
+        Finally
+            Tm.Stop()
+            Tm.Dispose()
+        End Try
+        Assert.Empty(Messaggi)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         ModuleGlobale.Sorteios = VecchiSorteios
         ModuleGlobale.TipoUtente = VecchioTipoUtente
@@ -137,7 +161,7 @@ Public Class ServicosWebTests
 
     <Fact>
     Public Sub Sub4CaricaISorteiosDelServizioPaginaPerPagina()
-        Assert.True(ModuleGlobale.Sub4())
+        Assert.True(Sub4SenzaMessaggi())
 
         Dim S() As TipoSorteios = ModuleGlobale.Sorteios
         Assert.NotNull(S)
@@ -153,7 +177,7 @@ Public Class ServicosWebTests
 
     <Fact>
     Public Sub Sub4LasciaFuoriPerIlNonAbbonatoISorteiosDellUltimoAnno()
-        Assert.True(ModuleGlobale.Sub4())
+        Assert.True(Sub4SenzaMessaggi())
 
         Dim S() As TipoSorteios = ModuleGlobale.Sorteios
         Dim UnAnnoFa As Date = Now.AddYears(-1)
@@ -166,12 +190,13 @@ Public Class ServicosWebTests
     <Fact>
     Public Sub RapportoDiErroreArrivaAlServizioEConnessioneFalsaAPortaChiusa()
         ' Report sent: it lands in the stand-in's e-mail folder, with message and variables.
-        Dim Prima As Integer = Directory.GetFiles(Fx.CartellaEmail).Length
+        Dim Prima() As String = Directory.GetFiles(Fx.CartellaEmail)
         Assert.True(ModuleGlobale.Connessione())
         ModuleGlobale.InviaEmailErrori(New InvalidOperationException("errore di prova H14"), "Var1=7&Var2=x")
-        Dim Rapporti() As String = Directory.GetFiles(Fx.CartellaEmail, "*_EmailErrore.txt")
-        Assert.Equal(Prima + 1, Directory.GetFiles(Fx.CartellaEmail).Length)
-        Dim Testo As String = File.ReadAllText(Rapporti.Single())
+        Dim Nuovi() As String = Directory.GetFiles(Fx.CartellaEmail).Except(Prima).ToArray()
+        Assert.Single(Nuovi)
+        Assert.EndsWith("_EmailErrore.txt", Nuovi(0))
+        Dim Testo As String = File.ReadAllText(Nuovi(0))
         Assert.Contains("Msg: errore di prova H14", Testo)
         Assert.Contains("Var1=7<br />", Testo)
         Assert.Contains("Var2=x<br />", Testo)
@@ -180,7 +205,7 @@ Public Class ServicosWebTests
         ModuleGlobale.WebService.Url = "http://localhost:" & StandInServerFixture.PortaLibera() & "/WsLf.asmx"
         Assert.False(ModuleGlobale.Connessione())
         ModuleGlobale.InviaEmailErrori(New InvalidOperationException("non inviato"))
-        Assert.Equal(Prima + 1, Directory.GetFiles(Fx.CartellaEmail).Length)
+        Assert.Equal(Prima.Length + 1, Directory.GetFiles(Fx.CartellaEmail).Length)
     End Sub
 
 End Class
