@@ -381,7 +381,7 @@ Public Class BoxFiltroEstatisticas
             Dim Tabelle As New DataGridViewRow
             Tabelle.CreateCells(DGV)
             ' Crea Header Cell
-            Tabelle.HeaderCell.Value = n
+            Tabelle.HeaderCell.Value = CStr(n)
 
             If ListaFiltrosEstGeral.ListaFiltro(n).ListaSorteios.Count > 0 Then
                 Tabelle.Cells(0).Value = ListaFiltrosEstGeral.ListaFiltro(n).ListaSorteios(0)

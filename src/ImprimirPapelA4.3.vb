@@ -47,6 +47,7 @@ Partial Public Class ImprimirPapelA4
             ' Carries the printer and range the user picked in the dialog over to the document
             ' that will print.
             PrintDocumentTestA4.PrinterSettings = PrintDialogA4.PrinterSettings
+            PrintDocumentTestA4.PrintController = New StandardPrintController ' fresh: Mono's dialog wraps it, and its preview then prints
 
             ' When preview is checked nothing goes to the printer. The preview dialog renders the
             ' same document instead.
@@ -201,6 +202,7 @@ Partial Public Class ImprimirPapelA4
                 If ListaColonne.Count <> 0 Then
 
                     PrintDocumentSistemaA4.PrinterSettings = PrintDialogA4.PrinterSettings
+                    PrintDocumentSistemaA4.PrintController = New StandardPrintController ' fresh: Mono's dialog wraps it, and its preview then prints
 
 
                     '************************************************************

@@ -287,6 +287,8 @@ Partial Public Class ImprimirVolantes
 
         If PrintDialog1.ShowDialog = DialogResult.OK Then
             PrintDocumentTest.PrinterSettings = PrintDialog1.PrinterSettings
+            ' A fresh controller (see Lotofacil MenuP_Imprimir_Fechamento_AntePrima_Click).
+            PrintDocumentTest.PrintController = New System.Drawing.Printing.StandardPrintController
             If CbPreView.Checked Then
                 PrintPreviewDialog1.Document = PrintDocumentTest
                 PrintPreviewDialog1.ShowDialog()
@@ -353,6 +355,7 @@ Partial Public Class ImprimirVolantes
                     End If
                     IncInizio = Inc
                     NumVolInizio = NumVol
+                    PrintDocumentSistema.PrintController = New System.Drawing.Printing.StandardPrintController
 
                     If CbPreView.Checked Then
                         PrintPreviewDialog1.Document = PrintDocumentSistema

@@ -22,17 +22,27 @@ Partial Public Class Lotofacil
         DisegnaSomas2()
         DisegnaSomaPares()
         DisegnaAlgSomas()
-        M_Soma_ED.DisegnaSomasED()
-        DisegnaSomaDigitos()
-        DisegnaNovesFora()
-        M_Repeticoes.DisegnaRepeticoes() : DisegnaRepeticoesSomaDiff()
-        DisegnaRepeticoes2G1_8() : DisegnaRepeticoes2G9_15()
-        DisegnaRepeticoesMesmaP1() : DisegnaRepeticoesMesmaP2()
-        DisegnaPuloPosTotais() : DisegnaPontuacao()
-        DisegnaPosizioniSX() : DisegnaPosizioniDX()
-        DisegnaNaipes()
-        DisegnaConsecutivosDuplas() : DisegnaConsecutivosSequencias()
-        DisegnaAlgarismosSX() : DisegnaAlgarismosDX()
+        ' The statistics grids; each one fills in from draws already loaded, and one that cannot
+        ' must not stop the start-up.
+        Try
+            M_Soma_ED.DisegnaSomasED()
+            DisegnaSomaDigitos()
+            DisegnaNovesFora()
+            M_Repeticoes.DisegnaRepeticoes() : DisegnaRepeticoesSomaDiff()
+            DisegnaRepeticoes2G1_8() : DisegnaRepeticoes2G9_15()
+            DisegnaRepeticoesMesmaP1() : DisegnaRepeticoesMesmaP2()
+            DisegnaPuloPosTotais() : DisegnaPontuacao()
+            DisegnaPosizioniSX() : DisegnaPosizioniDX()
+            ' The three naipes run 1..A2-1, A2..B2 and B2+1..25, as the arrows next to them show.
+            NaipeB1 = NudNaipeA2.Value - 1 : NaipeA2 = NudNaipeA2.Value : NaipeB2 = NudNaipeB2.Value : NaipeA3 = NudNaipeB2.Value + 1
+            DisegnaNaipes()
+            DisegnaConsecutivosDuplas() : DisegnaConsecutivosSequencias()
+            DisegnaAlgarismosSX() : DisegnaAlgarismosDX()
+            DisegnaConsecutivos2()
+            DisegnaRepeticoesGruposB()
+        Catch ex As Exception
+            InviaEmailErrori(ex, "", False)
+        End Try
         DisegnaPari()
         DisegnaFisse()
         InicioEventiTabControl1_TabPageConjuntos()
@@ -107,6 +117,14 @@ Partial Public Class Lotofacil
         Algarismos.Algarismo = New TipoAlgarismosMatrice(0 To 9) {}
         For A As Byte = 0 To 9
             ReDim Algarismos.Algarismo(A).Matrice(0 To TrovaAlgarismoDaNumero(A.ToString))
+        Next
+        ' Consecutivos: row i counts the runs of i + 1 numbers, from 0 to 10 runs.
+        Consecutivos2 = Enumerable.Range(0, 15).Select(Function(i) New TipoConsecutivos With {.Numero = i + 1, .Quantita = New Byte(10) {}}).ToArray()
+        ' Repetições grupos B, as grupos A: three groups repeated and two not, counts 0 to 5, six exceptions.
+        ReDim RepeticoesGruposB.Repetidos(2) : ReDim RepeticoesGruposB.NonRepetidos(1) : ReDim RepeticoesGruposB.Excecoes(5)
+        For k As Integer = 0 To 2
+            ReDim RepeticoesGruposB.Repetidos(k).Grupo(5)
+            If k < 2 Then ReDim RepeticoesGruposB.NonRepetidos(k).Grupo(5)
         Next
         ' Somas ED: units digits minus tens digits of the numbers, from the 15 lowest to the 20
         ' highest.

@@ -13,6 +13,13 @@ Module M_LinhasColunas
     ''' </summary>
     Public FiltroEstLinhasColunas As TipoFiltroEstGeral
 
+    Private ReadOnly FiltroEst As New FiltroEstChiave With {
+        .Nome = "Linhas/Colunas",
+        .Chiave = AddressOf ChiaveLinhasColunas,
+        .Inizializza = AddressOf InizializzaLinhasColunas,
+        .Attiva = Function() Lotofacil.CbAtivarFiltroEstLinhasColunas,
+        .Bottone = Function() Lotofacil.ButtonFiltroEstLinhasColunas}
+
     Private Sub InizializzaLinhasColunas()
         If IsNothing(LinhasColunas.Linhas) Then
             ReDim LinhasColunas.Linhas(9)
@@ -22,11 +29,7 @@ Module M_LinhasColunas
                 ReDim LinhasColunas.Linhas(L).Colunas(5)
             End If
         Next
-        If IsNothing(FiltroEstLinhasColunas.ListaFiltro) Then
-            FiltroEstLinhasColunas.ListaFiltro = New List(Of TipoFiltroEstatisticas)
-            FiltroEstLinhasColunas.SorteioInicio = -1
-            FiltroEstLinhasColunas.SorteioFim = -1
-        End If
+        FiltroEstChiave.InizializzaEst(FiltroEstLinhasColunas)
     End Sub
 
     ''' <summary>
@@ -61,70 +64,19 @@ Module M_LinhasColunas
     ''' ButtonFiltroEstDezenasXLinhas_Click_Sub.
     ''' </summary>
     Public Sub ButtonFiltroEstLinhasColunas_Click_Sub()
-        InizializzaLinhasColunas()
-        ListaFiltrosEstGeral = FiltroEstLinhasColunas
-        BoxFiltroEstatisticas.PropertyNomeFiltro = "Linhas/Colunas"
-        If BoxFiltroEstatisticas.ShowDialog() = DialogResult.OK And BoxFiltroEstatisticas.PropertyNomeFiltro <> "abort" Then
-            FiltroEstLinhasColunas = ListaFiltrosEstGeral
-            If FiltroEstLinhasColunas.ListaFiltro.Count > 0 Then
-                FiltroEstLinhasColunas.Ativa = True
-                Lotofacil.CbAtivarFiltroEstLinhasColunas.Enabled = True
-                Lotofacil.CbAtivarFiltroEstLinhasColunas.Checked = True
-            End If
-        Else
-            FiltroEstLinhasColunas.Ativa = False
-            Lotofacil.CbAtivarFiltroEstLinhasColunas.Enabled = False
-            Lotofacil.CbAtivarFiltroEstLinhasColunas.Checked = False
-            FiltroEstLinhasColunas.SorteioInicio = -1
-            FiltroEstLinhasColunas.SorteioFim = -1
-            FiltroEstLinhasColunas.ListaFiltro.Clear()
-        End If
-        BoxFiltroEstatisticas.Dispose()
+        FiltroEst.Bottone_Click(FiltroEstLinhasColunas)
     End Sub
 
-    ''' <summary>
-    ''' Draws SorF down to SorI (0-based) go to BoxFiltroEstatisticas one by one, so the list holds
-    ''' only the keys that came out, each with its draws, newest first.
-    ''' </summary>
     Public Sub CreaFiltroEstLinhasColunas(SorI As Integer, SorF As Integer)
-        Dim NovoS() As TipoSorteios
-        If EstatisticaJalraniaAttiva = True Then
-            NovoS = SorteiosJalrania
-        Else
-            NovoS = Sorteios
-        End If
-        Dim W As Integer = 0
-        For x1 As Integer = SorF To SorI Step -1
-            If W Mod 10 = 0 And W <= BoxFiltroEstatisticas.Barra.Maximum Then BoxFiltroEstatisticas.Barra.Value = W
-            W += 1
-            BoxFiltroEstatisticas.VerificaFiltroEstGeral(ChiaveLinhasColunas(NovoS(x1).Colonna), NovoS(x1).Numero)
-        Next
+        FiltroEst.Crea(SorI, SorF)
     End Sub
 
     Public Function ElaboraFiltroEstatisticasLinhasColunas(ByVal Col() As Byte) As [Boolean]
-        Dim ElaboraSistema As Boolean = True
-        If Lotofacil.CbAtivarFiltroEstLinhasColunas.Checked Then
-            InizializzaLinhasColunas()
-            Dim TopF As String = ChiaveLinhasColunas(Col)
-            For k = 0 To FiltroEstLinhasColunas.ListaFiltro.Count - 1
-                If FiltroEstLinhasColunas.ListaFiltro(k).StringaEst = TopF Then
-                    ' Only a key that has an entry and is not selected rejects the game.
-                    If FiltroEstLinhasColunas.ListaFiltro(k).Selecionado = 0 Then
-                        ElaboraSistema = False : Exit For
-                    End If
-                End If
-            Next
-        End If
-        Return ElaboraSistema
+        Return FiltroEst.Elabora(FiltroEstLinhasColunas, Col)
     End Function
 
     Public Sub AssegnaDaEstatisticaCarregadaEstLinhasColunas()
-        InizializzaLinhasColunas()
-        If FiltroEstLinhasColunas.ListaFiltro.Count = 0 Then
-            Lotofacil.CbAtivarFiltroEstLinhasColunas.Checked = False
-            Lotofacil.CbAtivarFiltroEstLinhasColunas.Enabled = False
-        End If
-        Lotofacil.ButtonFiltroEstLinhasColunas.Enabled = True
+        FiltroEst.AssegnaDaEstatisticaCarregada(FiltroEstLinhasColunas)
     End Sub
 
     Public Function ControllaLinhaColunas() As Boolean

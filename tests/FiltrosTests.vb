@@ -152,4 +152,24 @@ Public Class FiltrosTests
         ModuleGlobale.ListaColonne.Clear()
     End Sub
 
+    <Fact>
+    Public Sub SomasEDDoLoadMostraOsSorteiosEFiltra()
+        Dim L = Form()
+        If Not L.Visible Then L.Show()
+        Application.DoEvents()
+        ImpostaSorteios(Da(1, 15), Da(11, 25))
+        ' Load sizes the scores (units minus tens digits) and draws their grid: 1-15 scores 54.
+        M_Soma_ED.AssegnaValoriSomasED()
+        Dim Nome As String = "LsomasED" & (54 - ModuleGlobale.SomasED.ElMin)
+        Assert.Equal("1", L.PanelSomasED.Controls(Nome).Text)
+        Assert.True(L.LLexemploSomasED.Enabled)
+        Clicca(L.PanelSomasED, Nome, AddressOf M_Soma_ED.LabSomasED_Click)
+        Assert.True(M_Soma_ED.ElaboraSoma_ED(Da(1, 15)))
+        Assert.False(M_Soma_ED.ElaboraSoma_ED(Da(2, 16)))
+
+        Clicca(L.PanelSomasED, Nome, AddressOf M_Soma_ED.LabSomasED_Click)
+        Assert.False(M_Soma_ED.ControllaSoma_ED())
+        Assert.True(M_Soma_ED.ElaboraSoma_ED(Da(2, 16)))
+    End Sub
+
 End Class

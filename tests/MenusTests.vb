@@ -314,6 +314,53 @@ Public Class MenusTests
         Assert.Equal("007  ------  01  -  05  -  25", Lotofacil.RigaFechamento(6, 250, New Byte() {1, 5, 25}))
     End Sub
 
+    ' J22: a row of 20 numbers fits the width of the page (the font shrinks): nothing past the margin.
+    <Fact>
+    Public Sub FechamentoCabeNaLarguraDaPagina()
+        SuUI(Sub()
+                 Fechamento(Bet(Enumerable.Range(1, 20).ToArray()))
+                 Principale.InizioStampaFechamento()
+                 Using B As New System.Drawing.Bitmap(827, 1169), G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(B)
+                     G.Clear(System.Drawing.Color.White)
+                     Principale.StampaPaginaFechamento(G, New System.Drawing.Rectangle(100, 100, 627, 969))
+                     For X As Integer = 740 To 826 Step 2
+                         For Y As Integer = 100 To 300
+                             Assert.True(B.GetPixel(X, Y).R > 128, "drawn past the right margin at x=" & X)
+                         Next
+                     Next
+                 End Using
+             End Sub)
+    End Sub
+
+    ' J24: the preview draws on the preview even after Mono's print dialog left a
+    ' PrintControllerWithStatusDialog on the document (Mono's preview would print with it).
+    <Fact>
+    Public Sub VisualizarDepoisDoDialogoNaoImprime()
+        If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 Then Return
+        SuUI(Sub()
+                 Fechamento(Bet(1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15))
+                 Dim F As Lotofacil = Principale
+                 Dim Anteprima As New List(Of Boolean)
+                 Dim H As System.Drawing.Printing.PrintPageEventHandler = Sub(s, e) Anteprima.Add(F.PrintDocumentFechamento.PrintController.IsPreview)
+                 F.PrintDocumentFechamento.PrintController = New PrintControllerWithStatusDialog(New System.Drawing.Printing.StandardPrintController)
+                 AddHandler F.PrintDocumentFechamento.PrintPage, H
+                 Try
+                     ConDialogo(Of PrintPreviewDialog)(Sub() F.MenuP_Imprimir_Fechamento_AntePrima.PerformClick(),
+                                                       Sub(D)
+                                                           Dim Fine As Date = Now.AddSeconds(20)
+                                                           Do While Anteprima.Count = 0 And Now < Fine
+                                                               Application.DoEvents()
+                                                               System.Threading.Thread.Sleep(20)
+                                                           Loop
+                                                       End Sub)
+                 Finally
+                     RemoveHandler F.PrintDocumentFechamento.PrintPage, H
+                 End Try
+                 Assert.NotEmpty(Anteprima)
+                 Assert.True(Anteprima.All(Function(x) x), "the preview printed on the printer")
+             End Sub)
+    End Sub
+
     ' J26: Resultado counts the hits of each bet for the latest draw (11 to 15 points only).
     <Fact>
     Public Sub ResultadoContaOsAcertosDoUltimoSorteio()

@@ -4,8 +4,9 @@ Imports TelriLix
 
 ''' <summary>
 ''' An instance of the stand-in server (stubs/StandInServer) of its own, on a free port, with a
-''' draws file and an e-mail folder in a temp folder: draws 1 to 510 are years old, 511 and 512
-''' fall inside the last year. Shared by the tests of ServicosWebTests, stopped at their end.
+''' draws file and an e-mail folder in a temp folder: draws 1 to 509 from 2001 on, 510 a year and
+''' two days old, 511 and 512 inside the last year. Shared by the tests of ServicosWebTests,
+''' stopped at their end.
 ''' </summary>
 Public Class StandInServerFixture
     Implements IDisposable
@@ -119,11 +120,14 @@ Public Class ServicosWebTests
     Private ReadOnly VecchiSorteios() As TipoSorteios = ModuleGlobale.Sorteios
     Private ReadOnly VecchioTipoUtente As String = ModuleGlobale.TipoUtente
     Private ReadOnly VecchioWebService As com.telmetec.www.WSlf = ModuleGlobale.WebService
+    Private ReadOnly VecchioUserName As String = ModuleGlobale.UserName
 
     Public Sub New(ByVal Fx As StandInServerFixture)
         Me.Fx = Fx
         ModuleGlobale.Sorteios = Nothing
         ModuleGlobale.TipoUtente = ""
+        ' The report goes to the service for every user but the developer's ("user1").
+        ModuleGlobale.UserName = ""
         ModuleGlobale.WebService = Nothing
         ModuleGlobale.InizializzaWebService()
         ModuleGlobale.WebService.Url = Fx.Url
@@ -157,6 +161,7 @@ Public Class ServicosWebTests
         ModuleGlobale.Sorteios = VecchiSorteios
         ModuleGlobale.TipoUtente = VecchioTipoUtente
         ModuleGlobale.WebService = VecchioWebService
+        ModuleGlobale.UserName = VecchioUserName
     End Sub
 
     <Fact>
