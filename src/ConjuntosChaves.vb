@@ -520,48 +520,14 @@ Public Class ConjuntosChaves
     ''' </summary>
     Private Sub ButtonFiltroEstConjuntosExce_Click(sender As Object, e As EventArgs) Handles ButtonFiltroEstConjuntosExce.Click
         If Not ProntoPerEstatistica() Then Exit Sub
-        ListaFiltrosEstGeral = FiltroEstConjuntosExce
-        BoxFiltroEstatisticas.PropertyNomeFiltro = "Conjuntos Exceções"
-        If BoxFiltroEstatisticas.ShowDialog() = DialogResult.OK And BoxFiltroEstatisticas.PropertyNomeFiltro <> "abort" Then
-            FiltroEstConjuntosExce = ListaFiltrosEstGeral
-            If FiltroEstConjuntosExce.ListaFiltro.Count > 0 Then
-                FiltroEstConjuntosExce.Ativa = True
-                CbAtivarFiltroEstConjuntosExce.Enabled = True
-                CbAtivarFiltroEstConjuntosExce.Checked = True
-            End If
-        Else
-            FiltroEstConjuntosExce.Ativa = False
-            CbAtivarFiltroEstConjuntosExce.Enabled = False
-            CbAtivarFiltroEstConjuntosExce.Checked = False
-            FiltroEstConjuntosExce.SorteioInicio = -1
-            FiltroEstConjuntosExce.SorteioFim = -1
-            FiltroEstConjuntosExce.ListaFiltro.Clear()
-        End If
-        BoxFiltroEstatisticas.Dispose()
+        FiltroEstConjuntosExce = M_Trios.ApreBoxFiltroEst(FiltroEstConjuntosExce, "Conjuntos Exceções", CbAtivarFiltroEstConjuntosExce)
         SistemaModificatoLF = True
         M_AsteriscoTabControls.M_VerificaAsteriscoAbaConjuntos()
     End Sub
 
     Private Sub ButtonFiltroEstConjuntosSomas_Click(sender As Object, e As EventArgs) Handles ButtonFiltroEstConjuntosSomas.Click
         If Not ProntoPerEstatistica() Then Exit Sub
-        ListaFiltrosEstGeral = FiltroEstConjuntosSomas
-        BoxFiltroEstatisticas.PropertyNomeFiltro = "Conjuntos Somas"
-        If BoxFiltroEstatisticas.ShowDialog() = DialogResult.OK And BoxFiltroEstatisticas.PropertyNomeFiltro <> "abort" Then
-            FiltroEstConjuntosSomas = ListaFiltrosEstGeral
-            If FiltroEstConjuntosSomas.ListaFiltro.Count > 0 Then
-                FiltroEstConjuntosSomas.Ativa = True
-                CbAtivarFiltroEstConjuntosSomas.Enabled = True
-                CbAtivarFiltroEstConjuntosSomas.Checked = True
-            End If
-        Else
-            FiltroEstConjuntosSomas.Ativa = False
-            CbAtivarFiltroEstConjuntosSomas.Enabled = False
-            CbAtivarFiltroEstConjuntosSomas.Checked = False
-            FiltroEstConjuntosSomas.SorteioInicio = -1
-            FiltroEstConjuntosSomas.SorteioFim = -1
-            FiltroEstConjuntosSomas.ListaFiltro.Clear()
-        End If
-        BoxFiltroEstatisticas.Dispose()
+        FiltroEstConjuntosSomas = M_Trios.ApreBoxFiltroEst(FiltroEstConjuntosSomas, "Conjuntos Somas", CbAtivarFiltroEstConjuntosSomas)
         SistemaModificatoLF = True
         M_AsteriscoTabControls.M_VerificaAsteriscoAbaConjuntos()
     End Sub

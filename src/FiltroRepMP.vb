@@ -26,27 +26,7 @@ Public Class FiltroRepMP
     ''' One clickable cell per repetition count 0 to Ultimo, named Prefisso &amp; count.
     ''' </summary>
     Sub DisegnaCelle(P As Panel, Prefisso As String, Ultimo As Integer)
-        Dim X As Integer = 0
-        For K As Integer = 0 To Ultimo
-            Dim Lt As New Label
-            Lt.Text = K
-            Lt.Size = New Size(24, 16)
-            Lt.Location = New Point(X, 0)
-            Lt.TextAlign = ContentAlignment.MiddleCenter
-            P.Controls.Add(Lt)
-
-            Dim L As New Label
-            L.Name = Prefisso & K
-            L.AccessibleName = K
-            L.Size = New Size(24, 22)
-            L.Location = New Point(X, 17)
-            L.BorderStyle = BorderStyle.FixedSingle
-            L.BackColor = Color.LightGray
-            L.Cursor = Cursors.Hand
-            AddHandler L.Click, AddressOf LRepet_Click
-            P.Controls.Add(L)
-            X += 26
-        Next
+        DisegnaCelleRepeticoes(P, Prefisso, Ultimo, AddressOf LRepet_Click)
     End Sub
 
     Sub AggiornaLista(Sel As Integer)
@@ -81,18 +61,7 @@ Public Class FiltroRepMP
     End Sub
 
     Sub ColoraCelle(P As Panel, Prefisso As String, Ar As Byte())
-        For Each Ct As Control In P.Controls
-            If Ct.Name.StartsWith(Prefisso) Then
-                Dim K As Integer = Val(Ct.AccessibleName)
-                If IsNothing(Ar) Then
-                    Ct.BackColor = Color.LightGray
-                ElseIf Ar(K) = 1 Then
-                    Ct.BackColor = Color.Tomato
-                Else
-                    Ct.BackColor = Color.Bisque
-                End If
-            End If
-        Next
+        ColoraCelleRepeticoes(P, Prefisso, Ar)
     End Sub
 
     Sub LRepet_Click(sender As Object, e As EventArgs)

@@ -250,7 +250,7 @@ Partial Public Class Lotofacil
                 FormAguardar.Dispose()
             End If
         Catch ex As Exception
-            InviaEmailErrori(ex, "", False)
+            InviaEmailErrori(ex, "", False) : FormAguardar.Dispose()
         End Try
     End Sub
     ''' <summary>

@@ -207,6 +207,43 @@ Partial Public Class Lotofacil
         If IsNothing(Pulo.Totais) Then ReDim Pulo.Totais(10)
     End Sub
 
+    ''' <summary>
+    ''' A row of Righe is active when at least one of its values is selected; True when any row is.
+    ''' Pulo and Pulo3x5 share it.
+    ''' </summary>
+    Private Shared Function ControllaRigheMatrice(Righe() As TipoPuloMatrice) As Boolean
+        Dim OK As Boolean = False
+        For n As Integer = 0 To Righe.Length - 1
+            Righe(n).Attivo = False
+            For v As Integer = 0 To Righe(n).Matrice.Length - 1
+                If Righe(n).Matrice(v) = 1 Then
+                    Righe(n).Attivo = True
+                    OK = True
+                    Exit For
+                End If
+            Next
+        Next
+        Return OK
+    End Function
+
+    ''' <summary>
+    ''' Turns over the selection of the clicked cell of Righe (Tomato selected, Bisque not); False,
+    ''' with nothing changed, when the sender is not a cell.
+    ''' </summary>
+    Private Function CambiaCellaMatrice(sender As Object, Righe() As TipoPuloMatrice) As Boolean
+        Dim r, c As Integer
+        If Not RigaColonnaDaNome(sender, r, c) Then Return False
+        If Righe(r).Matrice(c) > 0 Then
+            Righe(r).Matrice(c) = 0
+            sender.BackColor = Color.Bisque
+        Else
+            Righe(r).Matrice(c) = 1
+            sender.BackColor = Color.Tomato
+        End If
+        SistemaModificatoLF = True
+        Return True
+    End Function
+
     Public Sub DisegnaPulo()
         InizializzaPulo()
         Dim Titoli(Pulo.Pulo.Length - 1) As String
@@ -223,17 +260,7 @@ Partial Public Class Lotofacil
     End Sub
 
     Public Sub LabPulo_Click(sender As Object, e As EventArgs)
-        Dim r, c As Integer
-        If Not RigaColonnaDaNome(sender, r, c) Then Exit Sub
-        If Pulo.Pulo(r).Matrice(c) > 0 Then
-            Pulo.Pulo(r).Matrice(c) = 0
-            sender.BackColor = Color.Bisque
-        Else
-            Pulo.Pulo(r).Matrice(c) = 1
-            sender.BackColor = Color.Tomato
-        End If
-        SistemaModificatoLF = True
-        M_ControllaPulosPosicoes()
+        If CambiaCellaMatrice(sender, Pulo.Pulo) Then M_ControllaPulosPosicoes()
     End Sub
 
     Private Shared Function PuliPosizione(Col() As Byte) As Integer()
@@ -281,20 +308,8 @@ Partial Public Class Lotofacil
     ''' </summary>
     Public Function ControllaPulo() As Boolean
         InizializzaPulo()
-        Dim OK As Boolean = False
-        Pulo.Attivo = False
-        For n As Integer = 0 To Pulo.Pulo.Length - 1
-            Pulo.Pulo(n).Attivo = False
-            For v As Integer = 0 To Pulo.Pulo(n).Matrice.Length - 1
-                If Pulo.Pulo(n).Matrice(v) = 1 Then
-                    Pulo.Pulo(n).Attivo = True
-                    Pulo.Attivo = True
-                    OK = True
-                    Exit For
-                End If
-            Next
-        Next
-        Return OK
+        Pulo.Attivo = ControllaRigheMatrice(Pulo.Pulo)
+        Return Pulo.Attivo
     End Function
 
     ''' <summary>
@@ -381,17 +396,7 @@ Partial Public Class Lotofacil
     End Sub
 
     Public Sub LabPulo3x5_Click(sender As Object, e As EventArgs)
-        Dim r, c As Integer
-        If Not RigaColonnaDaNome(sender, r, c) Then Exit Sub
-        If Pulo3x5.Pulo(r).Matrice(c) > 0 Then
-            Pulo3x5.Pulo(r).Matrice(c) = 0
-            sender.BackColor = Color.Bisque
-        Else
-            Pulo3x5.Pulo(r).Matrice(c) = 1
-            sender.BackColor = Color.Tomato
-        End If
-        SistemaModificatoLF = True
-        M_ControllaPulo3x5()
+        If CambiaCellaMatrice(sender, Pulo3x5.Pulo) Then M_ControllaPulo3x5()
     End Sub
 
     Public Sub LabPulo3x5Totais_Click(sender As Object, e As EventArgs)
@@ -495,20 +500,8 @@ Partial Public Class Lotofacil
 
     Public Function ControllaPulo3x5() As Boolean
         InizializzaPulo3x5()
-        Dim OK As Boolean = False
-        Pulo3x5.Attivo = False
-        For g As Integer = 0 To Pulo3x5.Pulo.Length - 1
-            Pulo3x5.Pulo(g).Attivo = False
-            For v As Integer = 0 To Pulo3x5.Pulo(g).Matrice.Length - 1
-                If Pulo3x5.Pulo(g).Matrice(v) = 1 Then
-                    Pulo3x5.Pulo(g).Attivo = True
-                    Pulo3x5.Attivo = True
-                    OK = True
-                    Exit For
-                End If
-            Next
-        Next
-        Return OK
+        Pulo3x5.Attivo = ControllaRigheMatrice(Pulo3x5.Pulo)
+        Return Pulo3x5.Attivo
     End Function
 
     Public Function ControllaPulo3x5Totais() As Boolean
@@ -1119,11 +1112,7 @@ Partial Public Class Lotofacil
 
     ''' <summary>True unless the filter is checked and the bet's key is listed and not selected.</summary>
     Private Shared Function ElaboraFiltroEstDa(Attivo As Boolean, F As TipoFiltroEstGeral, Chiave As String) As Boolean
-        If Attivo = False Or IsNothing(F.ListaFiltro) Then Return True
-        For I As Integer = 0 To F.ListaFiltro.Count - 1
-            If F.ListaFiltro(I).StringaEst = Chiave AndAlso F.ListaFiltro(I).Selecionado = 0 Then Return False
-        Next
-        Return True
+        Return Attivo = False OrElse Not M_Trios.ChiaveScartata(F, Chiave)
     End Function
 
     ''' <summary>Largest gap of the bet: "3" when at most three numbers are skipped in a row.</summary>
@@ -1230,27 +1219,15 @@ Partial Public Class Lotofacil
     End Function
 
     Sub AssegnaDaEstatisticaCarregadaEstDistancia()
-        If FiltroEstDistancia.ListaFiltro.Count = 0 Then
-            CbAtivarFiltroEstDistancia.Checked = False
-            CbAtivarFiltroEstDistancia.Enabled = False
-        End If
-        ButtonFiltroEstDistancia.Enabled = True
+        M_Trios.AssegnaDaEstatisticaCarregada(FiltroEstDistancia, CbAtivarFiltroEstDistancia, ButtonFiltroEstDistancia)
     End Sub
 
     Sub AssegnaDaEstatisticaCarregadaEstRegrasL()
-        If FiltroEstRegrasL.ListaFiltro.Count = 0 Then
-            CbAtivarFiltroEstRegrasL.Checked = False
-            CbAtivarFiltroEstRegrasL.Enabled = False
-        End If
-        ButtonFiltroEstRegrasL.Enabled = True
+        M_Trios.AssegnaDaEstatisticaCarregada(FiltroEstRegrasL, CbAtivarFiltroEstRegrasL, ButtonFiltroEstRegrasL)
     End Sub
 
     Sub AssegnaDaEstatisticaCarregadaEstConsecutivos()
-        If FiltroEstConsecutivos.ListaFiltro.Count = 0 Then
-            CbAtivarFiltroEstConsecutivos.Checked = False
-            CbAtivarFiltroEstConsecutivos.Enabled = False
-        End If
-        ButtonFiltroEstConsecutivos.Enabled = True
+        M_Trios.AssegnaDaEstatisticaCarregada(FiltroEstConsecutivos, CbAtivarFiltroEstConsecutivos, ButtonFiltroEstConsecutivos)
     End Sub
 #End Region
 

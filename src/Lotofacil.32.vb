@@ -40,6 +40,10 @@ Partial Public Class Lotofacil
             DisegnaAlgarismosSX() : DisegnaAlgarismosDX()
             DisegnaConsecutivos2()
             DisegnaRepeticoesGruposB()
+            DisegnaQuadrantes() : DisegnaQuadrantes_Repeticoes_QualquerP() : DisegnaQuadrantes_Repeticoes_MesmaP()
+            M_limitador.DisegnaLimitador()
+            M_SomaOpostos.DisegnaOpostos()
+            DisegnaMassimaDistanza()
         Catch ex As Exception
             InviaEmailErrori(ex, "", False)
         End Try
@@ -131,6 +135,33 @@ Partial Public Class Lotofacil
         Dim ED() As Integer = Numeri.Select(Function(d) (d Mod 10) - (d \ 10)).OrderBy(Function(v) v).ToArray()
         SomasED.ElMin = ED.Take(15).Sum() : SomasED.ElMax = ED.Skip(5).Sum()
         ReDim SomasED.SomasEd(SomasED.ElMax - SomasED.ElMin)
+        ' Quadrantes: the 16 squares of 2 x 2 numbers on the 5 x 5 card, named by their top-left
+        ' number (01 02 06 07 ... 19 20 24 25); 15 numbers fill 0 to 8 of them whole.
+        Quadrantes.Numeros = New List(Of TipoNumerosQuadrantes)
+        For n As Byte = 1 To 19
+            If n Mod 5 <> 0 Then Quadrantes.Numeros.Add(New TipoNumerosQuadrantes With {.Ar = {n, CByte(n + 1), CByte(n + 5), CByte(n + 6)}})
+        Next
+        ReDim Quadrantes.Quad(8) : ReDim QuadrantesRep_QualquerP.Repeticoes(8) : ReDim QuadrantesRep_MesmaP.Repeticoes(8)
+        ' Limitador: one slot per total of its criteria (pares 12 + noves fora 9 + quadrantes 8 +
+        ' repetições 15 + 15 + duplas 14 + sequências 7 = 80).
+        Limitador.ArLimitador = Enumerable.Range(0, 81).Select(Function(t) New TipoLimitadorAr With {.Soma = t}).ToArray()
+        ' Opostos: pairs of positions 1+n, 2+(n-1)... (10 for 20 numbers, 7 for 15), sums 16 to 36.
+        Opostos.Grupos.SmMin15 = 16 : Opostos.Grupos.SmMax15 = 36 : Opostos.Grupos.Op15 = 6
+        ReDim Opostos.Grupos.Grupos(9)
+        For G As Integer = 0 To 9
+            ReDim Opostos.Grupos.Grupos(G).Oposto(Opostos.Grupos.SmMax15 - Opostos.Grupos.SmMin15)
+        Next
+        ' Distância: largest gap 0 to 10 and, per gap, how often it occurs (0 to 19); MaxDP(n - 15,
+        ' gap) is the most a gap can occur among n numbers (n - 1 gaps, 25 - n numbers left out).
+        ReDim MaxDistanza.MaxD(10) : ReDim MaxDistanza.PulosM(10) : ReDim MaxDP(5, 10)
+        For g As Integer = 0 To 10
+            ReDim MaxDistanza.PulosM(g).GruposPulo(19)
+            For n As Integer = 15 To 20
+                MaxDP(n - 15, g) = If(g = 0, n - 1, Math.Min(n - 1, (25 - n) \ g))
+            Next
+        Next
+        ' Naipes colunas: the 59 split slots (their three column groups are set nowhere).
+        ReDim NaipesColunas.Filtro(58)
     End Sub
 
     ''' <summary>The fixed-number grid of the Fixas tab: labels Lfisse0..Lfisse24, five to a row.</summary>

@@ -881,6 +881,57 @@ Partial Public Class Lotofacil
     End Sub
 
     ''' <summary>
+    ''' Grids of the Quadrantes tab, as in ExemploQuadRepMP: the 16 quadrants (QuadN0..15, eight to a
+    ''' column) and, for each count of whole quadrants 0 to 8, its caption and the label Lquad that
+    ''' holds the statistic and is clicked to keep that count; the arrow FrecciaQuad goes under them.
+    ''' </summary>
+    Public Sub DisegnaQuadrantes()
+        If Not IsNothing(PanelQuadrantesFiltro.Controls("Lquad0")) Then Exit Sub
+        For H As Integer = 0 To Quadrantes.Numeros.Count - 1
+            Dim L As New Label
+            L.Name = "QuadN" & H
+            L.AccessibleName = Quadrantes.Numeros(H).Ar(0)
+            L.Text = String.Join(" ", Quadrantes.Numeros(H).Ar.Select(Function(n) Format(n, "0#")))
+            L.TextAlign = ContentAlignment.MiddleCenter
+            L.AutoSize = False
+            L.Size = New Size(100 * FW, 20 * FH)
+            L.Location = New Point((6 + (H \ 8) * 104) * FW, (6 + (H Mod 8) * 24) * FH)
+            L.BackColor = Color.LightCyan
+            PanelQuadrantesNumeros.Controls.Add(L)
+        Next
+        For H As Integer = 0 To Quadrantes.Quad.Length - 1
+            Dim L As New Label
+            L.Text = H
+            L.TextAlign = ContentAlignment.MiddleCenter
+            L.AutoSize = False
+            L.Size = New Size(40 * FW, 25 * FH)
+            L.Location = New Point((1 + H * 42) * FW, 1 * FH)
+            PanelQuadrantesFiltro.Controls.Add(L)
+            Dim Lq As New Label
+            Lq.Name = "Lquad" & H
+            Lq.AccessibleName = H
+            Lq.TextAlign = ContentAlignment.MiddleCenter
+            Lq.AutoSize = False
+            Lq.Size = New Size(40 * FW, 25 * FH)
+            Lq.Location = New Point((1 + H * 42) * FW, 26 * FH)
+            Lq.BorderStyle = BorderStyle.FixedSingle
+            AddHandler Lq.Click, AddressOf Quadrante_Click
+            PanelQuadrantesFiltro.Controls.Add(Lq)
+        Next
+        Dim Pb As New PictureBox
+        Pb.Name = "FrecciaQuad"
+        Pb.Image = My.Resources.freccia
+        Pb.Size = New Size(40 * FW, 16 * FH)
+        Pb.SizeMode = PictureBoxSizeMode.CenterImage
+        Pb.Cursor = Cursors.Hand
+        Pb.Location = New Point(1 * FW, 54 * FH)
+        AddHandler Pb.Click, AddressOf BoxEst_Click
+        Pb.Visible = False
+        PanelQuadrantesFiltro.Controls.Add(Pb)
+        AssegnaQuadrantes()
+    End Sub
+
+    ''' <summary>
     ''' Card of the Quadrantes tab: the numbers of the draw NudConcursoQuadrantes_Q in blue and a
     ''' frame round each quadrant that came out whole in it.
     ''' </summary>

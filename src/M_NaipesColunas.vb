@@ -115,7 +115,7 @@ Module M_NaipesColunas
         Dim StringaSplit As String
         Dim JMax As Byte
 
-        If IsNothing(Sorteios) = False Then
+        If IsNothing(Sorteios) = False AndAlso Not IsNothing(NaipesColunas.DezCol1) Then
 
             Dim NaipeLab As Label
             For j As Byte = 0 To 58

@@ -501,24 +501,7 @@ Module M_Repeticoes_Grupos_A
     '   ********************************************************************************************
 
     Public Sub ButtonFiltroEstRepGA_Click_Sub()
-        ListaFiltrosEstGeral = FiltroEstRepeticoesGruposA
-        BoxFiltroEstatisticas.PropertyNomeFiltro = "Repetições Grupos A"
-        If BoxFiltroEstatisticas.ShowDialog() = DialogResult.OK And BoxFiltroEstatisticas.PropertyNomeFiltro <> "abort" Then
-            FiltroEstRepeticoesGruposA = ListaFiltrosEstGeral
-            If FiltroEstRepeticoesGruposA.ListaFiltro.Count > 0 Then
-                FiltroEstRepeticoesGruposA.Ativa = True
-                Lotofacil.CbAtivarFiltroEstRepGA.Enabled = True
-                Lotofacil.CbAtivarFiltroEstRepGA.Checked = True
-            End If
-        Else
-            FiltroEstRepeticoesGruposA.Ativa = False
-            Lotofacil.CbAtivarFiltroEstRepGA.Enabled = False
-            Lotofacil.CbAtivarFiltroEstRepGA.Checked = False
-            FiltroEstRepeticoesGruposA.SorteioInicio = -1
-            FiltroEstRepeticoesGruposA.SorteioFim = -1
-            FiltroEstRepeticoesGruposA.ListaFiltro.Clear()
-        End If
-        BoxFiltroEstatisticas.Dispose()
+        FiltroEstRepeticoesGruposA = M_Trios.ApreBoxFiltroEst(FiltroEstRepeticoesGruposA, "Repetições Grupos A", Lotofacil.CbAtivarFiltroEstRepGA)
     End Sub
 
     ''' <summary>
@@ -550,21 +533,13 @@ Module M_Repeticoes_Grupos_A
     Public Function ElaboraFiltroEstatisticasRepeticoesGruposA(Col() As Byte) As Boolean
         If Lotofacil.CbAtivarFiltroEstRepGA.Checked Then
             Dim StrCreaFiltro As String = UnisciGA(CalcolaGruposA(Sorteios(Lotofacil.NUDsorteioDeReferenciaGA.Value - 1).Colonna, Col))
-            For x As Integer = 0 To FiltroEstRepeticoesGruposA.ListaFiltro.Count - 1
-                If FiltroEstRepeticoesGruposA.ListaFiltro(x).StringaEst = StrCreaFiltro Then
-                    If FiltroEstRepeticoesGruposA.ListaFiltro(x).Selecionado = 0 Then Return False
-                End If
-            Next
+            If M_Trios.ChiaveScartata(FiltroEstRepeticoesGruposA, StrCreaFiltro) Then Return False
         End If
         Return True
     End Function
 
     Public Sub AssegnaDaEstatisticaCarregadaEstRepeticoesGruposA()
-        If FiltroEstRepeticoesGruposA.ListaFiltro.Count = 0 Then
-            Lotofacil.CbAtivarFiltroEstRepGA.Checked = False
-            Lotofacil.CbAtivarFiltroEstRepGA.Enabled = False
-        End If
-        Lotofacil.ButtonFiltroEstRepGA.Enabled = True
+        M_Trios.AssegnaDaEstatisticaCarregada(FiltroEstRepeticoesGruposA, Lotofacil.CbAtivarFiltroEstRepGA, Lotofacil.ButtonFiltroEstRepGA)
     End Sub
 
 End Module

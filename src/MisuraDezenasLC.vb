@@ -102,59 +102,13 @@ Friend NotInheritable Class MisuraDezenasLC
     ''' </summary>
     Private Sub Disegna(ByRef Dez As TipoDezenasXLC)
         Inizializza()
-        Dim P As Panel = Pannello()
-        P.Controls.Clear()
-        Dim W As Integer = 40
-        Dim H As Integer = 20
-        Dim Dp As Integer = 2
-        Dim Label1Width As Integer = 150
-        Dim X As Integer = Label1Width + 5
-        Dim Y As Integer = 1 + H + Dp
-
-        For Q As Byte = 0 To Dez.Grupos(0).Quantidade.Length - 1
-            Dim L As New Label
-            L.Text = Q
-            L.TextAlign = ContentAlignment.MiddleCenter
-            L.Size = New Size(W * FW, H * FH)
-            L.Location = New Point(X * FW, 1)
-            L.AutoSize = False
-            L.BorderStyle = BorderStyle.FixedSingle
-            L.BackColor = Color.LightGray
-            P.Controls.Add(L)
-            X += W + Dp
+        Dim Titoli(Dez.Grupos.Length - 1) As String
+        Dim Colonne(Dez.Grupos.Length - 1) As Integer
+        For G As Integer = 0 To Titoli.Length - 1
+            Titoli(G) = If(Linhas, "Linhas com ", "Colunas com ") & G & If(G = 1, " dezena", " dezenas")
+            Colonne(G) = Dez.Grupos(G).Quantidade.Length
         Next
-
-        For G As Byte = 0 To Dez.Grupos.Length - 1
-            Dim Linha As New Label
-            Linha.Text = If(Linhas, "Linhas com ", "Colunas com ") & G & If(G = 1, " dezena", " dezenas")
-            Linha.TextAlign = ContentAlignment.MiddleLeft
-            Linha.Padding = New Padding(10, 0, 0, 0)
-            Linha.Size = New Size(Label1Width * FW, H * FH)
-            Linha.Location = New Point(0, Y * FH)
-            Linha.AutoSize = False
-            Linha.BorderStyle = BorderStyle.FixedSingle
-            Linha.BackColor = Color.LightGray
-            P.Controls.Add(Linha)
-
-            X = Label1Width + 5
-            For Q As Byte = 0 To Dez.Grupos(G).Quantidade.Length - 1
-                Dim L As New Label
-                L.Name = NomeCella & G & Q
-                L.AccessibleName = G & Q
-                L.TextAlign = ContentAlignment.MiddleCenter
-                L.Size = New Size(W * FW, H * FH)
-                L.Location = New Point(X * FW, Y * FH)
-                L.AutoSize = False
-                L.BorderStyle = BorderStyle.FixedSingle
-                L.Cursor = Cursors.Hand
-                AddHandler L.Click, ClickCella
-                AddHandler L.MouseEnter, MouseSopra
-                AddHandler L.MouseLeave, MouseEsce
-                P.Controls.Add(L)
-                X += W + Dp
-            Next
-            Y += H + Dp
-        Next
+        DisegnaGrigliaConteggi(Pannello(), 150, Titoli, Colonne, NomeCella, ClickCella, MouseSopra, MouseEsce)
         Assegna(Dez)
     End Sub
 

@@ -200,56 +200,13 @@ Friend NotInheritable Class MisuraPulosLC
     ''' "LpulosE23", as in the Exemplo forms.
     ''' </summary>
     Private Sub Disegna(ByRef Pul As TipoPulos_LCIE)
-        Dim Pan As Panel = Pannello()
-        Pan.Controls.Clear()
-        Dim W As Integer = 40
-        Dim H As Integer = 20
-        Dim EW As Integer = 2
-        Dim MX As Integer = 215
-        Dim X As Integer = MX + 5
-        Dim Y As Integer = 1 + H + EW
-        For t As Byte = 0 To Pul.Grupos(0).QuantidadeDeGrupos.Length - 1
-            Dim Lc As New Label
-            Lc.Text = t
-            Lc.TextAlign = ContentAlignment.MiddleCenter
-            Lc.Size = New Size(W * FW, H * FH)
-            Lc.Location = New Point(X * FW, 1)
-            Lc.AutoSize = False
-            Lc.BorderStyle = BorderStyle.FixedSingle
-            Lc.BackColor = Color.LightGray
-            Pan.Controls.Add(Lc)
-            X = X + W + EW
+        Dim Titoli(Pul.Grupos.Length - 1) As String
+        Dim Colonne(Pul.Grupos.Length - 1) As Integer
+        For i As Integer = 0 To Titoli.Length - 1
+            Titoli(i) = "Quantidade de " & Riga & "s com " & i & If(i = 1, " pulo", " pulos")
+            Colonne(i) = Pul.Grupos(i).QuantidadeDeGrupos.Length
         Next
-        For i As Byte = 0 To Pul.Grupos.Length - 1
-            Dim Lc As New Label
-            Lc.Text = "Quantidade de " & Riga & "s com " & i & If(i = 1, " pulo", " pulos")
-            Lc.TextAlign = ContentAlignment.MiddleLeft
-            Lc.Padding = New Padding(10, 0, 0, 0)
-            Lc.Size = New Size(MX * FW, H * FH)
-            Lc.Location = New Point(0, Y * FH)
-            Lc.AutoSize = False
-            Lc.BorderStyle = BorderStyle.FixedSingle
-            Lc.BackColor = Color.LightGray
-            Pan.Controls.Add(Lc)
-            X = MX + 5
-            For j As Byte = 0 To Pul.Grupos(i).QuantidadeDeGrupos.Length - 1
-                Dim Lq As New Label
-                Lq.Name = NomeCella & i & j
-                Lq.AccessibleName = i & j
-                Lq.TextAlign = ContentAlignment.MiddleCenter
-                Lq.Size = New Size(W * FW, H * FH)
-                Lq.Location = New Point(X * FW, Y * FH)
-                Lq.AutoSize = False
-                Lq.BorderStyle = BorderStyle.FixedSingle
-                Lq.Cursor = Cursors.Hand
-                AddHandler Lq.Click, ClickGrupo
-                AddHandler Lq.MouseEnter, MouseSopra
-                AddHandler Lq.MouseLeave, MouseEsce
-                Pan.Controls.Add(Lq)
-                X = X + W + EW
-            Next
-            Y = Y + H + EW
-        Next
+        DisegnaGrigliaConteggi(Pannello(), 215, Titoli, Colonne, NomeCella, ClickGrupo, MouseSopra, MouseEsce)
         Assegna(Pul)
     End Sub
 

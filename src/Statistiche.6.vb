@@ -1112,12 +1112,15 @@ Partial Public Class Statistiche
 
 #Region "GruposDeDezenas"
 
-    ''' <summary>Labels Gdez0 to Gdez24 (numbers 1 to 25) of PanelGruposDezenas; a click picks or drops the number.</summary>
-    Public Sub CreaGruposDezenas()
-        PanelGruposDezenas.Controls.Clear()
+    ''' <summary>
+    ''' The labels Prefisso &amp; 0 to Prefisso &amp; 24 of Pan for the numbers 1 to 25 on a 5×5 board,
+    ''' Bisque, with the index in Tag; Click handles a click.
+    ''' </summary>
+    Private Sub CreaTabellone25(Pan As Panel, Prefisso As String, Click As EventHandler)
+        Pan.Controls.Clear()
         For I As Integer = 0 To 24
             Dim L As New Label
-            L.Name = "Gdez" & Format(I, "")
+            L.Name = Prefisso & Format(I, "")
             L.AutoSize = False
             L.Size = New Size(34, 34)
             L.Location = New Point((I Mod 5) * 37 + 2, (I \ 5) * 37 + 2)
@@ -1126,9 +1129,14 @@ Partial Public Class Statistiche
             L.BackColor = Color.Bisque
             L.Text = Format(I + 1, "00")
             L.Tag = I
-            AddHandler L.Click, AddressOf Gdez_Click
-            PanelGruposDezenas.Controls.Add(L)
+            AddHandler L.Click, Click
+            Pan.Controls.Add(L)
         Next
+    End Sub
+
+    ''' <summary>Labels Gdez0 to Gdez24 (numbers 1 to 25) of PanelGruposDezenas; a click picks or drops the number.</summary>
+    Public Sub CreaGruposDezenas()
+        CreaTabellone25(PanelGruposDezenas, "Gdez", AddressOf Gdez_Click)
     End Sub
 
     Private Sub Gdez_Click(sender As Object, e As EventArgs)
@@ -1378,21 +1386,7 @@ Partial Public Class Statistiche
 
     ''' <summary>Labels of PanelFracoesCombinacoes (numbers 1 to 25); a click picks or drops the number (ArFracoesComb).</summary>
     Public Sub CreaLabelsFracoes()
-        PanelFracoesCombinacoes.Controls.Clear()
-        For I As Integer = 0 To 24
-            Dim L As New Label
-            L.Name = "Frac" & I
-            L.AutoSize = False
-            L.Size = New Size(34, 34)
-            L.Location = New Point((I Mod 5) * 37 + 2, (I \ 5) * 37 + 2)
-            L.TextAlign = ContentAlignment.MiddleCenter
-            L.BorderStyle = BorderStyle.FixedSingle
-            L.BackColor = Color.Bisque
-            L.Text = Format(I + 1, "00")
-            L.Tag = I
-            AddHandler L.Click, AddressOf Frac_Click
-            PanelFracoesCombinacoes.Controls.Add(L)
-        Next
+        CreaTabellone25(PanelFracoesCombinacoes, "Frac", AddressOf Frac_Click)
     End Sub
 
     Private Sub Frac_Click(sender As Object, e As EventArgs)

@@ -9,7 +9,7 @@ Imports TelriLix
 Public Class FiltrosTests
 
     Private Shared Function Form() As Lotofacil
-        Return TelriLix.My.MyProject.Forms.Lotofacil
+        Return FormPrincipale()
     End Function
 
     Private Shared Function Aposta(ParamArray N() As Integer) As Byte()
@@ -170,6 +170,28 @@ Public Class FiltrosTests
         Clicca(L.PanelSomasED, Nome, AddressOf M_Soma_ED.LabSomasED_Click)
         Assert.False(M_Soma_ED.ControllaSoma_ED())
         Assert.True(M_Soma_ED.ElaboraSoma_ED(Da(2, 16)))
+    End Sub
+
+    <Fact>
+    Public Sub AtualizacaoDepoisDeBaixarChegaAoFimEHabilitaConfigurar()
+        ' As in the program, the form is made and loaded before any draw is in memory.
+        ModuleGlobale.Sorteios = Nothing
+        Dim L = Form()
+        If Not L.Visible Then L.Show()
+        Application.DoEvents()
+        ImpostaSorteios(Da(1, 15), Da(11, 25))
+        L.ButtonFiltroEstOpostos.Enabled = False
+        L.ButtonNaipesAuto.Enabled = False
+        ModuleGlobale.RiAssegnaStatisticheE_Filtri_Solo_Form_Lotofacil()
+        ' Both draws fill three rows of the card: 8 whole quadrants each.
+        Assert.Equal("2", L.PanelQuadrantesFiltro.Controls("Lquad8").Text)
+        Assert.True(L.ButtonFiltroEstOpostos.Enabled)
+        Assert.True(L.ButtonNaipesAuto.Enabled)
+        Clicca(L.PanelQuadrantesFiltro, "Lquad8", AddressOf L.Quadrante_Click)
+        Assert.True(L.ElaboraQuadrantes(Da(1, 15)))
+        Assert.False(L.ElaboraQuadrantes(Da(2, 16)))
+        Clicca(L.PanelQuadrantesFiltro, "Lquad8", AddressOf L.Quadrante_Click)
+        Assert.True(L.ElaboraQuadrantes(Da(2, 16)))
     End Sub
 
 End Class

@@ -17,9 +17,23 @@ Friend Module DadosDeTeste
     ''' <summary>The main form, as the modules see it (Lotofacil.X) on this thread.</summary>
     Friend ReadOnly Property LF As Lotofacil
         Get
-            Return TelriLix.My.MyProject.Forms.Lotofacil
+            Return FormPrincipale()
         End Get
     End Property
+
+    ''' <summary>
+    ''' The main form of this thread. As in the program, it is made with no draws in memory: made
+    ''' while draws are loaded, its designer's RbAntPost event would count a panel not yet drawn.
+    ''' </summary>
+    Friend Function FormPrincipale() As Lotofacil
+        Dim S() As ModuleGlobale.TipoSorteios = ModuleGlobale.Sorteios
+        ModuleGlobale.Sorteios = Nothing
+        Try
+            Return TelriLix.My.MyProject.Forms.Lotofacil
+        Finally
+            ModuleGlobale.Sorteios = S
+        End Try
+    End Function
 
     ''' <summary>
     ''' The start state that the main form's redraw routines need: the program's state sized and

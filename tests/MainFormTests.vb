@@ -12,7 +12,7 @@ Public Class MainFormTests
     Private Shared ReadOnly Bloqueio As New Object
 
     Private Shared Function Forma() As Lotofacil
-        Dim F As Lotofacil = TelriLix.My.MyProject.Forms.Lotofacil
+        Dim F As Lotofacil = FormPrincipale()
         If Not F.Visible Then F.Show()
         Application.DoEvents()
         F.NovoFechamentoLF()
