@@ -192,6 +192,4 @@ Partial Module ModuleGlobale
         End Select
     End Function
 
-    ' Connessione and ConnessioneConWebException: see ModuleGlobale.7.vb.
-
 End Module
