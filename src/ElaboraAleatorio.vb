@@ -40,7 +40,8 @@ Module ElaboraAleatorio
                     AggiungeColonna(C)
                     Return True
                 End Function
-            GeraApostasCasuali(Quante, Accetta)
+            ' With no reduction nor filter, the least used numbers first (Accetta would draw at random).
+            If LivelloRiduzioneLF > 0 Or Filtri Then GeraApostasCasuali(Quante, Accetta) Else GeraApostasCasuali(Quante, Nothing).ForEach(AddressOf AggiungeColonna)
         End If
         CombinazioniElaborateLF = ListaColonne.Count
     End Sub

@@ -696,14 +696,15 @@ Partial Public Class Lotofacil
 
     ''' <summary>
     ''' Reads a bet list, one bet per line, its numbers (01..25) split by tab , ; space - or any
-    ''' other non-digit. The first valid line sets the bet size (15..20); lines of another size,
-    ''' repeated numbers or numbers out of range are skipped. The bets go to ColonneExcelList and
-    ''' the mode "Texto" is chosen. Returns how many bets were read.
+    ''' other non-digit. The first valid line sets the bet size (15..20); lines with letters (a
+    ''' header), of another size, with repeated numbers or numbers out of range are skipped. The
+    ''' bets go to ColonneExcelList and the mode "Texto" is chosen. Returns how many bets were read.
     ''' </summary>
     Public Function ImportaFileTxt(NomeFile As String) As Integer
         Dim Lette As New List(Of TipoColonna)
         Dim Dimensione As Integer = 0
         For Each Riga As String In File.ReadAllLines(NomeFile)
+            If Riga.Any(AddressOf Char.IsLetter) Then Continue For
             Dim Parti() As String = System.Text.RegularExpressions.Regex.Split(Riga, "[^0-9]+").Where(Function(s) s <> "").ToArray()
             If Parti.Length < 15 Or Parti.Length > 20 Then Continue For
             If Dimensione <> 0 And Parti.Length <> Dimensione Then Continue For
@@ -952,6 +953,8 @@ Partial Public Class Lotofacil
     ''' <summary>Reads a .flt written by SalvaFechamento and shows its numbers, settings and bets.</summary>
     Public Function ApriFechamento(NomeFile As String) As Boolean
         Try
+            ' Not a fechamento (its second line is "DezJogos"): the current one stays as it is.
+            If File.ReadLines(NomeFile).ElementAtOrDefault(1) <> "DezJogos" Then Return False
             NovoFechamentoLF()
             Using SR As New StreamReader(NomeFile, System.Text.Encoding.UTF8)
                 Dim VerFile As Integer = TrasformaVersioneFile(SR.ReadLine())

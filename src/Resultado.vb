@@ -524,7 +524,7 @@ Public Class Resultado
                     DX = 32
                     DY = 22
                     MX = 2
-                    For Index As Byte = 0 To 14
+                    For Index As Byte = 0 To ListaColonne(N - 1).Colonna.Length - 1
                         Dim Ln As Label = New Label
                         Ln.Name = "Ln" & Index
                         Ln.AccessibleName = "Ln" & Index

@@ -484,7 +484,7 @@ Partial Public Class Statistiche
 #Region "Afinidade"
 
     Public Sub AssegnaInizioAffinidade()
-        CreaRowsAfinidade()
+        If DGVafinidade.Rows.Count = 0 Then CreaRowsAfinidade()
         AssegnaNudAfinidade()
         AtualizaAfinidade()
     End Sub
@@ -523,8 +523,8 @@ Partial Public Class Statistiche
     End Sub
 
     ''' <summary>
-    ''' Each call appends 25 more rows, and only the first 25 are filled later. The diagonal cell is
-    ''' tinted because it counts the number alone rather than a pair.
+    ''' Each call appends 25 more rows, so AssegnaInizioAffinidade makes them only the first time.
+    ''' The diagonal cell is tinted because it counts the number alone rather than a pair.
     ''' </summary>
     Public Sub CreaRowsAfinidade()
         Dim Row As DataGridViewRow

@@ -713,11 +713,12 @@ Partial Public Class Statistiche
 
     ''' <summary>
     ''' The combinations of a saved fechamento (.flt): after "combinaçoes" come their count and one
-    ''' line per combination, each number written as the character of code number + 33.
+    ''' line per combination, each number written as the character of code number + 33. Items end
+    ''' with a line break (SalvaFechamento) or, in older files, with "<br/>".
     ''' </summary>
     Friend Shared Function LeggiCombinacoesFlt(ByVal Path As String) As Generic.List(Of Byte())
         Dim L As New Generic.List(Of Byte())
-        Dim Parti() As String = System.IO.File.ReadAllText(Path).Split(New String() {"<br/>"}, StringSplitOptions.None)
+        Dim Parti() As String = System.IO.File.ReadAllText(Path).Split(New String() {"<br/>", vbCrLf, vbLf}, StringSplitOptions.None)
         Dim Pos As Integer = Array.LastIndexOf(Parti, "combinaçoes")
         If Pos = -1 OrElse Pos + 1 >= Parti.Length OrElse Not IsNumeric(Parti(Pos + 1)) Then Return L
         Dim N As Integer = CInt(Parti(Pos + 1))

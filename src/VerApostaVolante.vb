@@ -3,7 +3,7 @@ Imports System.Math
 
 Public Class VerApostaVolante
 
-    Private QuadNum As Byte
+    Friend QuadNum As Byte
     Private Col() As Byte
 
     Public WriteOnly Property Colonna() As String
