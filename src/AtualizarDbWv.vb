@@ -1,14 +1,13 @@
 ''' <summary>
-''' Stands in for the WebView2 window that loaded the results page of the Caixa site and sent its
-''' draws to the server. WebView2 is not available here, so this plain window only says so and
-''' offers the page in the system browser; RespostaLoteriasProperty answers "erro ..." so that
+''' The WebView2 window that opens the results page of the Caixa site and takes its reply from the
+''' page's message. Until a message comes, RespostaLoteriasProperty answers "erro ..." so that
 ''' AtualizarDbNovo reports the database as not updated.
 ''' </summary>
 Public Class AtualizarDbWv
 
     Private nomeJogo As String = ""
     Private icona As Icon
-    Private rispostaLoterie As String = "erro: navegador integrado não disponível"
+    Private rispostaLoterie As String = "erro: a página não respondeu"
 
     Public WriteOnly Property NomeJogoProperty() As String
         Set(value As String)
@@ -32,16 +31,16 @@ Public Class AtualizarDbWv
         End Get
     End Property
 
-    Private Sub AtualizarDbWv_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Async Sub AtualizarDbWv_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Text = "G." & nomeJogo & " - Atualizar database dos sorteios"
         If Not IsNothing(icona) Then Icon = icona
-        LabelMsg.Text = "O navegador integrado (WebView2) não está disponível neste sistema, " &
-            "por isso o database dos sorteios não pode ser atualizado daqui." & vbCrLf & vbCrLf &
-            "Os resultados podem ser vistos no site da Caixa, no navegador do sistema."
+        Await WebView21.EnsureCoreWebView2Async()
+        WebView21.Source = New Uri("https://loterias.caixa.gov.br/Paginas/default.aspx")
     End Sub
 
-    Private Sub ButtonAbrirSite_Click(sender As Object, e As EventArgs) Handles ButtonAbrirSite.Click
-        System.Diagnostics.Process.Start("https://loterias.caixa.gov.br/Paginas/default.aspx")
+    Private Sub WebView21_WebMessageReceived(sender As Object, e As Microsoft.Web.WebView2.Core.CoreWebView2WebMessageReceivedEventArgs) Handles WebView21.WebMessageReceived
+        rispostaLoterie = e.TryGetWebMessageAsString()
+        Close()
     End Sub
 
     Private Sub ButtonFechar_Click(sender As Object, e As EventArgs) Handles ButtonFechar.Click

@@ -16,34 +16,27 @@ Partial Class NavegadorWv
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.LabelMsg = New System.Windows.Forms.Label()
-        Me.ButtonAbrirSite = New System.Windows.Forms.Button()
+        Me.WebView21 = New Microsoft.Web.WebView2.WinForms.WebView2()
         Me.ButtonFechar = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
-        'LabelMsg
+        'WebView21
         '
-        Me.LabelMsg.Location = New System.Drawing.Point(12, 12)
-        Me.LabelMsg.Name = "LabelMsg"
-        Me.LabelMsg.Size = New System.Drawing.Size(400, 80)
-        Me.LabelMsg.TabIndex = 0
-        '
-        'ButtonAbrirSite
-        '
-        Me.ButtonAbrirSite.Location = New System.Drawing.Point(12, 100)
-        Me.ButtonAbrirSite.Name = "ButtonAbrirSite"
-        Me.ButtonAbrirSite.Size = New System.Drawing.Size(200, 23)
-        Me.ButtonAbrirSite.TabIndex = 1
-        Me.ButtonAbrirSite.Text = "Abrir Loterias Online no navegador"
-        Me.ButtonAbrirSite.UseVisualStyleBackColor = True
+        Me.WebView21.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.WebView21.Location = New System.Drawing.Point(0, 0)
+        Me.WebView21.Name = "WebView21"
+        Me.WebView21.Size = New System.Drawing.Size(784, 520)
+        Me.WebView21.TabIndex = 0
         '
         'ButtonFechar
         '
         Me.ButtonFechar.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.ButtonFechar.Location = New System.Drawing.Point(337, 100)
+        Me.ButtonFechar.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ButtonFechar.Location = New System.Drawing.Point(697, 526)
         Me.ButtonFechar.Name = "ButtonFechar"
         Me.ButtonFechar.Size = New System.Drawing.Size(75, 23)
-        Me.ButtonFechar.TabIndex = 2
+        Me.ButtonFechar.TabIndex = 1
         Me.ButtonFechar.Text = "Fechar"
         Me.ButtonFechar.UseVisualStyleBackColor = True
         '
@@ -52,13 +45,9 @@ Partial Class NavegadorWv
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.ButtonFechar
-        Me.ClientSize = New System.Drawing.Size(424, 135)
+        Me.ClientSize = New System.Drawing.Size(784, 561)
         Me.Controls.Add(Me.ButtonFechar)
-        Me.Controls.Add(Me.ButtonAbrirSite)
-        Me.Controls.Add(Me.LabelMsg)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
-        Me.MaximizeBox = False
-        Me.MinimizeBox = False
+        Me.Controls.Add(Me.WebView21)
         Me.Name = "NavegadorWv"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
@@ -66,7 +55,6 @@ Partial Class NavegadorWv
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents LabelMsg As System.Windows.Forms.Label
-    Friend WithEvents ButtonAbrirSite As System.Windows.Forms.Button
+    Friend WithEvents WebView21 As Microsoft.Web.WebView2.WinForms.WebView2
     Friend WithEvents ButtonFechar As System.Windows.Forms.Button
 End Class

@@ -3,10 +3,12 @@ Imports System.Xml.Serialization
 
 Namespace com.telmetec.sorteios
     ' Reply types of the Sorteios service that Sorteios.vb names (TagCarringo*, TagSeparatoriGiochi).
-    ' No code of the program reads their members, so they hold none; the reply's elements are skipped.
+    ' They hold only the members the program reads (NavegadorWv: the id of the cart's button); the
+    ' reply's other elements are skipped.
 
     <Serializable(), System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://telmetec2.com/")> _
     Public Class TipoCarrinhoLotofacil
+        Public Property Colocarnocarrinho As String
     End Class
 
     <Serializable(), System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://telmetec2.com/")> _
