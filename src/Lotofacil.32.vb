@@ -44,6 +44,7 @@ Partial Public Class Lotofacil
             M_limitador.DisegnaLimitador()
             M_SomaOpostos.DisegnaOpostos()
             DisegnaMassimaDistanza()
+            InicioInterrupcoes() : DisegnaRepeticoesTodosB() : DisegnaRepeticoesLC() : DisegnaNaipesColunas()
         Catch ex As Exception
             InviaEmailErrori(ex, "", False)
         End Try
@@ -160,8 +161,13 @@ Partial Public Class Lotofacil
                 MaxDP(n - 15, g) = If(g = 0, n - 1, Math.Min(n - 1, (25 - n) \ g))
             Next
         Next
-        ' Naipes colunas: the 59 split slots (their three column groups are set nowhere).
+        ' Naipes colunas: the 59 split slots; the three naipes of columns split the 5 x 5 card
+        ' symmetrically, columns 1-2 / 3 / 4-5 (column 1 = 01 06 11 16 21).
         ReDim NaipesColunas.Filtro(58)
+        NaipesColunas.DezCol1 = {1, 2, 6, 7, 11, 12, 16, 17, 21, 22} : NaipesColunas.DezCol2 = {3, 8, 13, 18, 23} : NaipesColunas.DezCol3 = {4, 5, 9, 10, 14, 15, 19, 20, 24, 25}
+        ' Espaços 0-10, Repetições todos B 5-15, Repetições de linhas/colunas 0-5.
+        DesinharVariaveisInterrupcoes() : ReDim Repeticoes.RepetTodosB(10)
+        ReDim RepeticoesLC.RepeticoesC.Repeticoes(5) : ReDim RepeticoesLC.RepeticoesL.Repeticoes(5)
     End Sub
 
     ''' <summary>The fixed-number grid of the Fixas tab: labels Lfisse0..Lfisse24, five to a row.</summary>
