@@ -123,6 +123,8 @@ Public Class SubAbasEstatisticasTests
         ' Three rows of the card give 6.3.6; columns 1-3 whole give 10.5.0.
         Dim Cols13 = {1, 2, 6, 7, 11, 12, 16, 17, 21, 22, 3, 8, 13, 18, 23}
         Sorteios = {Sorteio(1, DeAte(1, 15)), Sorteio(2, DeAte(11, 25)), Sorteio(3, Cols13.OrderBy(Function(n) n).ToArray())}
+        ' Titles follow the bet size (15 here), as the start-up and an opened file give them.
+        DezJogo = 15 : M_NaipesColunas.AssegnaTitoloNaipesColunas()
         M_NaipesColunas.AssegnaValoriNaipesColunas()
         Dim Slot = Function(t As String) F.PanelNaipesColunas.Controls("NaipeCo" & Array.FindIndex(NaipesColunas.Filtro, Function(x) x.Titolo = t))
         Assert.Equal("2", Slot("6.3.6").Text)
