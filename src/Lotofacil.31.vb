@@ -1309,6 +1309,7 @@ Partial Public Class Lotofacil
     Private Sub AssegnaFiltroBDa(SorT() As TipoSorteios, TuttiSorteios As Boolean)
         If IsNothing(PanelCondizionamentoB.Controls("boxB0")) Then DisegnaGruppiCondizionamentoB()
         AssegnaColoriFondoB()
+        ButtonEliminarGruposCombinadas.Enabled = Not IsNothing(GruppoCondB)
         If IsNothing(GruppoCondB) Then
             For K As Integer = 0 To 1
                 PanelCondizionamentoB.Controls("boxB" & K).Visible = False

@@ -217,6 +217,7 @@ Public Class Regra
         End If
 
         Lotofacil.ToolTipLabelRegra.SetToolTip(Lotofacil.LabelRegra, Lotofacil.LabelRegra.Text)
+        Lotofacil.ControllaRegraPosizioni()
 
     End Sub
 

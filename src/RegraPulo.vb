@@ -308,6 +308,7 @@ Public Class RegraPulo
             Lotofacil.LabelRegraPulo.Text = Mid(Lotofacil.LabelRegraPulo.Text, 1, Lotofacil.LabelRegraPulo.Text.Length - 1)
         End If
         Lotofacil.ToolTipLabelRegra.SetToolTip(Lotofacil.LabelRegraPulo, Lotofacil.LabelRegraPulo.Text)
+        Lotofacil.ControllaRegraPulo()
     End Sub
 
     Private Sub ButtonEstatistica_Click(sender As Object, e As EventArgs) Handles ButtonEstatistica.Click
