@@ -29,6 +29,10 @@ Module M_PosicoesSorteios
                 Next
             End With
         Next
+        ' The exceptions go too, as with Limpar of Espelho, Duques and Trios: left on with no
+        ' position active they would drop every bet.
+        Array.Clear(RegraPosizione.Quantita, 0, RegraPosizione.Quantita.Length)
+        Lotofacil.ControllaRegraPosizioni() : Lotofacil.AssegnaLabelRegraPosizioni()
 
         M_ControllaPosizioni()
     End Sub

@@ -81,6 +81,11 @@ Public Class ExcecoesEGruposTests
         Assert.Equal("1,2", F.LabelRegra.Text)
         Assert.True(F.Gerar())
         Assert.Equal(716, ModuleGlobale.ListaColonne.Count)
+
+        ' Limpar takes the exceptions away with the positions, so a bet no longer misses.
+        M_PosicoesSorteios.Sub_LinkLabelLimparPosizione_LinkClicked()
+        Assert.Equal("", F.LabelRegra.Text)
+        Assert.True(M_PosicoesSorteios.ElaboraPosizione(Aposta(DeAte(2, 16))))
     End Sub
 
     <Fact>
