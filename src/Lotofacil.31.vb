@@ -1972,6 +1972,73 @@ Partial Public Class Lotofacil
         Next
         Return Not ListaExcluirSoltaza.Contains(ChiaveCombinacao(Numeri))
     End Function
+
+    ''' <summary>
+    ''' The file chosen with ButtonExcluirDaFileSoltaza becomes the list that Gerar leaves out while
+    ''' CbAtivarExcluirDaFileSoltaza is ticked, and the check box is enabled. Returns how many bets
+    ''' were read; with none, the file chosen before stays.
+    ''' </summary>
+    Public Function ImportaExcluirSoltaza(NomeFile As String) As Integer
+        Dim Vecchio As String = LabelPathExcluirDaFileSoltaza.Text
+        LabelPathExcluirDaFileSoltaza.Text = NomeFile
+        CaricaExcluirSoltaza()
+        Dim N As Integer = ListaExcluirSoltaza.Count
+        If N = 0 Then
+            LabelPathExcluirDaFileSoltaza.Text = Vecchio
+            CaricaExcluirSoltaza()
+        Else
+            CbAtivarExcluirDaFileSoltaza.Enabled = True
+        End If
+        Return N
+    End Function
+
+    ''' <summary>
+    ''' Reads the draws of the file chosen with ButtonPathFileSoltaza into SorteiosN: lines as
+    ''' ImportaFileTxt reads them, of 15 different numbers from 01 to 25; other lines are skipped.
+    ''' The two options are enabled and the statistics follow the chosen one. Returns how many draws
+    ''' were read; with none, nothing changes.
+    ''' </summary>
+    Public Function ImportaFileSoltaza(NomeFile As String) As Integer
+        Dim Lette As New List(Of TipoSorteiosSoltaza)
+        For Each Riga As String In System.IO.File.ReadAllLines(NomeFile)
+            Dim Parti() As String = System.Text.RegularExpressions.Regex.Split(Riga, "[^0-9]+").Where(Function(s) s <> "").ToArray()
+            If Parti.Length <> 15 Then Continue For
+            Dim C As TipoColonna = AddColonnaExeclListString(Parti)
+            If C.Colonna.Any(Function(n) n < 1 Or n > 25) Then Continue For
+            If C.Colonna.Distinct().Count() <> C.Colonna.Length Then Continue For
+            Lette.Add(New TipoSorteiosSoltaza With {.Colonna = C.Colonna})
+        Next
+        If Lette.Count = 0 Then Return 0
+        SorteiosN = Lette.ToArray
+        LabelPathFileSoltaza.Text = NomeFile
+        RbEstSoltazaDaSorteios.Enabled = True
+        RbEstSoltazaDaFile.Enabled = True
+        AssegnaEstatisticheSoltaza()
+        Return Lette.Count
+    End Function
+
+    ''' <summary>
+    ''' Pares, Soma dos algarismos, Distância, Posições and Somas: over the file's draws (SorteiosN)
+    ''' with "Da File txt/csv", over the downloaded draws with "Da Sorteios Caixa". The file's counts
+    ''' stand as loaded, so opening those tabs does not count the downloaded draws over them.
+    ''' </summary>
+    Public Sub AssegnaEstatisticheSoltaza()
+        If IsNothing(SorteiosN) Then Exit Sub
+        If RbEstSoltazaDaFile.Checked Then
+            M_Pares.AssegnaValoriParesSoltaza()
+            AssegnaValoriAlgSomasSoltaza()
+            AssegnaValoriMaxDistanzaSoltaza()
+            M_PosicoesSorteios.AssegnaValoriPosizioneSoltaza()
+            M_Somas2.AssegnaValoriSomas2Soltaza()
+            PariLF.EstatisticaBaixada = True : MaxDistanza.EstatisticaBaixada = True : Posizione_EstatisticaBaixada = True
+        Else
+            M_Pares.AssegnaValoriPares()
+            AssegnaValoriAlgSomas()
+            AssegnaValoriMaxDistanza()
+            M_PosicoesSorteios.AssegnaValoriPosizione()
+            M_Somas2.AssegnaValoriSomas2()
+        End If
+    End Sub
 #End Region
 
 #Region "Varie"

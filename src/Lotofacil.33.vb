@@ -817,6 +817,31 @@ Partial Public Class Lotofacil
         CbNd3_CheckedChanged(sender, e)
     End Sub
 
+    ''' <summary>Soltaza: the draws of a txt/csv file, for the statistics of the option "Da File txt/csv".</summary>
+    Private Sub ButtonPathFileSoltaza_Click(sender As Object, e As EventArgs) Handles ButtonPathFileSoltaza.Click
+        Using D As New OpenFileDialog
+            D.Filter = "Texto (*.txt;*.csv)|*.txt;*.csv|Todos (*.*)|*.*"
+            D.InitialDirectory = PercorsoCartellaTxt
+            If D.ShowDialog() <> DialogResult.OK Then Exit Sub
+            If ImportaFileSoltaza(D.FileName) = 0 Then MsgBox("Nenhum sorteio válido (15 dezenas de 01 a 25 por linha) foi encontrado no arquivo.", MsgBoxStyle.Exclamation)
+        End Using
+    End Sub
+
+    ''' <summary>Soltaza: a txt/csv file of bets, one a line, that Gerar leaves out while its check box is ticked.</summary>
+    Private Sub ButtonExcluirDaFileSoltaza_Click(sender As Object, e As EventArgs) Handles ButtonExcluirDaFileSoltaza.Click
+        Using D As New OpenFileDialog
+            D.Filter = "Texto (*.txt;*.csv)|*.txt;*.csv|Todos (*.*)|*.*"
+            D.InitialDirectory = PercorsoCartellaTxt
+            If D.ShowDialog() <> DialogResult.OK Then Exit Sub
+            If ImportaExcluirSoltaza(D.FileName) = 0 Then MsgBox("Nenhuma aposta foi encontrada no arquivo.", MsgBoxStyle.Exclamation)
+        End Using
+    End Sub
+
+    ''' <summary>"Da File txt/csv" or "Da Sorteios Caixa" (the same panel, so this fires on either choice).</summary>
+    Private Sub RbEstSoltazaDaFile_CheckedChanged(sender As Object, e As EventArgs) Handles RbEstSoltazaDaFile.CheckedChanged
+        AssegnaEstatisticheSoltaza()
+    End Sub
+
     ''' <summary>
     ''' A criterion added to or taken from the limiter changes its sums: they are counted again now
     ''' on the open tab, otherwise when the tab is opened.

@@ -773,6 +773,7 @@ Module M_Condizionamento
         End Try
         If Not IsNothing(Conjuntos.Conjuntos) Then Return True
         If Lotofacil.CbSoltaza.Checked = True Then Return True
+        If Lotofacil.CbAtivarExcluirDaFileSoltaza.Checked = True Then Return True
         If M_Combinadas.Combinadas_ProcessaFiltrosBratevia = True Then Return True
         Return False
     End Function
