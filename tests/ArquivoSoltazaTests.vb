@@ -8,23 +8,24 @@ Imports TelriLix
 ''' </summary>
 <Collection("Lotofacil")>
 Public Class ArquivoSoltazaTests
-    Inherits StatoGlobaleDeTeste
+    Implements IDisposable
 
     Private ReadOnly Arquivo As String = Path.GetTempFileName()
+    Private ReadOnly VecchiSorteios() As TipoSorteios = ModuleGlobale.Sorteios
 
-    Public Overrides Sub Dispose()
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ModuleGlobale.Sorteios = VecchiSorteios
         LF.SorteiosN = Nothing
         LF.RbEstSoltazaDaFile.Checked = True
         LF.CbAtivarExcluirDaFileSoltaza.Checked = False
         LF.LabelPathExcluirDaFileSoltaza.Text = ""
         File.Delete(Arquivo)
-        MyBase.Dispose()
     End Sub
 
     Private Shared Function Forma() As Lotofacil
         If Not LF.Visible Then LF.Show()
         Application.DoEvents()
-        NovoFechamentoDeTeste()
+        LF.NovoFechamentoLF()
         Return LF
     End Function
 
