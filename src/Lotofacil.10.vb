@@ -2,9 +2,9 @@ Partial Public Class Lotofacil
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Number of most recent draws listed in the summary text.
+    ''' Number of most recent draws listed in the summary text: the last 10.
     ''' </summary>
-    Public UltimosConc As Integer
+    Public UltimosConc As Integer = 10
 
     Private Sub LLexemploDezenasXLinhas_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LLexemploDezenasXLinhas.LinkClicked
         ExemploDezenasXLinhas.ShowDialog()

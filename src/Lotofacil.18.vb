@@ -322,13 +322,14 @@ Partial Public Class Lotofacil
 
     ''' <summary>
     ''' Returns False when the column fails an active filter. It returns True when no group kind is
-    ''' active or the list is empty. When both kinds are active, the column must pass both. Within
-    ''' each kind, one matching range is enough.
+    ''' active or there is no list (read from basedadoscsn.csn the first time it is needed). When
+    ''' both kinds are active, the column must pass both. Within each kind, one matching range is
+    ''' enough.
     ''' </summary>
     Public Function ElaboraCsn(ByVal Col() As Byte) As Boolean
         ElaboraCsn = True
         If (CSN.GruppiLiberi.Attivo = True Or CSN.GruppiDeterm.Attivo = True) Then
-            If ListaCsn.Count <> 0 Then
+            If ListaCsn.Count <> 0 OrElse CaricaListaCsn() Then
                 Dim ValoreCsn As String = TrasformaColonnaDaByteAStringCsn(Col)
                 Dim Id As Integer
 

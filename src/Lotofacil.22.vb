@@ -121,7 +121,7 @@ Partial Public Class Lotofacil
             End Try
 
             Try
-                For K As Integer = 1 To Sorteios.Length - 1
+                For K As Integer = 0 To Sorteios.Length - 1
                     ' Only draws for which AssegnaNumeroSorteioBenete returns True are counted and
                     ' listed.
                     If AssegnaNumeroSorteioBenete(Sorteios(K).Numero) = True Then

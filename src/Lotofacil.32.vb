@@ -44,6 +44,8 @@ Partial Public Class Lotofacil
             M_limitador.DisegnaLimitador()
             M_SomaOpostos.DisegnaOpostos()
             DisegnaMassimaDistanza()
+            ' Grupos por posição (its slots and "Sem grupos ativos" label) and the CSN groups.
+            DisegnaGruposPares() : DesenharFiltroCSN()
         Catch ex As Exception
             InviaEmailErrori(ex, "", False)
         End Try
@@ -61,6 +63,8 @@ Partial Public Class Lotofacil
         PBelaborazione.Visible = False
         LabelElaborate.Text = 0
         AggiornaMenuFechamento()
+        ' The filters' tab marks, which size the filters not yet used (as NovoFechamento does).
+        M_AsteriscoTabControls.M_VerificaAsteriscoParaTodos()
         SistemaModificatoLF = False
         TimerVerifica.Start()
     End Sub
@@ -162,6 +166,18 @@ Partial Public Class Lotofacil
         Next
         ' Naipes colunas: the 59 split slots (their three column groups are set nowhere).
         ReDim NaipesColunas.Filtro(58)
+        ' CSN: the three free ranges (TextBoxCsnG1..G3) and the groups that DesenharFiltroCSN draws
+        ' five to a column: seven columns fill PanelCsnBasso, so 35 groups share out evenly the
+        ' 3,268,760 indexes (the bets of 15 of 25 numbers, one a line of basedadoscsn.csn).
+        ReDim CSN.GruppiLiberi.Valori(2) : ReDim CSN.GruppiDeterm.Valori(34) : ReDim CSN.GruppiDeterm.ArrayCsn(34)
+        For g As Integer = 0 To 34
+            CSN.GruppiDeterm.Valori(g).Inferiore = 3268760L * g \ 35 + 1 : CSN.GruppiDeterm.Valori(g).Superiore = 3268760L * (g + 1) \ 35
+        Next
+        ' Fechamento() writes these too: the column rules (as NovoFechamento sizes them), Repetições
+        ' todos A and B (5 to 15 numbers shared) and Repetições L/C (0 to 5).
+        InizializzaRegra(RegraColunas)
+        ReDim Repeticoes.RepetTodosA(10) : ReDim Repeticoes.RepetTodosB(10)
+        ReDim RepeticoesLC.RepeticoesL.Repeticoes(5) : ReDim RepeticoesLC.RepeticoesC.Repeticoes(5)
     End Sub
 
     ''' <summary>The fixed-number grid of the Fixas tab: labels Lfisse0..Lfisse24, five to a row.</summary>

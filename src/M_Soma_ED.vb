@@ -235,9 +235,9 @@ Module M_Soma_ED
         Dim Lab As Byte = Val(sender.AccessibleName)
 
         ' While a statistics box exists, a click lists the draws whose Estatistica equals this
-        ' label's index text, and the selection stays unchanged.
+        ' label's value (its index plus ElMin), and the selection stays unchanged.
         If BoxEstatisticas.Created = True Or BoxEstatisticasSorteios.Created = True Then
-            Dim stringa As String = Format(Lab, "")
+            Dim stringa As String = Format(Lab + SomasED.ElMin, "")
             Dim numero As String = ""
             For jj = 0 To BoxEstatisticas.Lista.Count - 1
 

@@ -550,7 +550,7 @@ Module M_Somas2
             If ArSomas2(J).Preso = False Then
                 ArSomas2(J).Preso = True
                 If ArSomas2(J).Soma = ArSomas2(C).Soma Then
-                    If C >= (CalcolaMinSomme2() - Somas2.GamaMax.Inicio) And C <= (CalcolaMaxSomme2() - Somas2.GamaMax.Inicio) Then
+                    If J >= (CalcolaMinSomme2() - Somas2.GamaMax.Inicio) And J <= (CalcolaMaxSomme2() - Somas2.GamaMax.Inicio) Then
                         SelezionaUnaLabelSomas2(J)
                     End If
                     PrendeSommaUguale(C)
