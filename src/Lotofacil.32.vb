@@ -44,13 +44,13 @@ Partial Public Class Lotofacil
             M_limitador.DisegnaLimitador()
             M_SomaOpostos.DisegnaOpostos()
             DisegnaMassimaDistanza()
-            ' Grupos por posição (its slots and "Sem grupos ativos" label) and the CSN groups.
-            DisegnaGruposPares() : DesenharFiltroCSN()
         Catch ex As Exception
             InviaEmailErrori(ex, "", False)
         End Try
         DisegnaPari()
         DisegnaFisse()
+        ' Grupos por posição (its slots and "Sem grupos ativos" label) and the CSN groups.
+        DisegnaGruposPares() : DesenharFiltroCSN()
         InicioEventiTabControl1_TabPageConjuntos()
         PanelDezenas.ContextMenuStrip = MenuContestuale
         LeggeRegistroFontB()
