@@ -261,7 +261,8 @@ Partial Public Class Lotofacil
     Public Sub DesenharFiltroCSN()
 
         Dim PercorsoFileSalvataggio As String = PercorsoFileProgramma & "\basedadoscsn.csn"
-        If Not System.IO.File.Exists(PercorsoFileSalvataggio) Then PanelCSNCriarBancoDados.Visible = True
+        ' The "Criar" bar comes in front of the groups panel, which a shorter tab page can lay over it.
+        If Not System.IO.File.Exists(PercorsoFileSalvataggio) Then PanelCSNCriarBancoDados.Visible = True : PanelCSNCriarBancoDados.BringToFront()
 
         Dim PuntoX As Integer = 10
         Dim PuntoY As Integer = 30
