@@ -231,7 +231,7 @@ Partial Public Class Lotofacil
                 RegrasPulo.Quantita(N) = 0
             Next
         End If
-        AssegnaLabelRegrasPulo()
+        ControllaRegraPulo() : AssegnaLabelRegrasPulo()
     End Sub
 
     Public Sub SalvaPuloRegra(SW As StreamWriter)

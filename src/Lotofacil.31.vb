@@ -1995,13 +1995,14 @@ Partial Public Class Lotofacil
 
     ''' <summary>
     ''' Reads the draws of the file chosen with ButtonPathFileSoltaza into SorteiosN: lines as
-    ''' ImportaFileTxt reads them, of 15 different numbers from 01 to 25; other lines are skipped.
+    ''' ImportaFileTxt reads them (no words), of 15 different numbers from 01 to 25; other lines are skipped.
     ''' The two options are enabled and the statistics follow the chosen one. Returns how many draws
     ''' were read; with none, nothing changes.
     ''' </summary>
     Public Function ImportaFileSoltaza(NomeFile As String) As Integer
         Dim Lette As New List(Of TipoSorteiosSoltaza)
         For Each Riga As String In System.IO.File.ReadAllLines(NomeFile)
+            If Riga.Any(AddressOf Char.IsLetter) Then Continue For
             Dim Parti() As String = System.Text.RegularExpressions.Regex.Split(Riga, "[^0-9]+").Where(Function(s) s <> "").ToArray()
             If Parti.Length <> 15 Then Continue For
             Dim C As TipoColonna = AddColonnaExeclListString(Parti)

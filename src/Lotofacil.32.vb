@@ -862,7 +862,10 @@ Partial Public Class Lotofacil
         Add("posiçao", Sub(W) ScriveMatrice(W, Posizione.Length, Function(k) Posizione(k).Posizione),
                        Sub(R, V) LeggeMatrice(R, Posizione.Length, Sub(k, a) Posizione(k).Posizione = a))
         Add("RegraPosições", Sub(W) ScriveMatrice(W, 1, Function(k) RegraPosizione.Quantita),
-                             Sub(R, V) LeggeMatrice(R, 1, Sub(k, a) RegraPosizione.Quantita = a))
+                             Sub(R, V)
+                                 LeggeMatrice(R, 1, Sub(k, a) RegraPosizione.Quantita = a)
+                                 ControllaRegraPosizioni() : AssegnaLabelRegraPosizioni()
+                             End Sub)
         Add("Repetições L/C", Sub(W)
                                   W.WriteLine(RepeticoesLC.SorteioDeReferencia)
                                   ScriveMatrice(W, 2, Function(k) If(k = 0, RepeticoesLC.RepeticoesL.Repeticoes, RepeticoesLC.RepeticoesC.Repeticoes))

@@ -81,6 +81,11 @@ Public Class ExcecoesEGruposTests
         Assert.Equal("1,2", F.LabelRegra.Text)
         Assert.True(F.Gerar())
         Assert.Equal(716, ModuleGlobale.ListaColonne.Count)
+        ' A saved fechamento brings its exceptions back in force.
+        Dim Flt As String = IO.Path.GetTempFileName()
+        Assert.True(F.SalvaFechamento(Flt) And F.ApriFechamento(Flt))
+        Assert.True(F.Gerar())
+        Assert.Equal(716, ModuleGlobale.ListaColonne.Count)
 
         ' Limpar takes the exceptions away with the positions, so a bet no longer misses.
         M_PosicoesSorteios.Sub_LinkLabelLimparPosizione_LinkClicked()

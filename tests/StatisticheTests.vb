@@ -11,12 +11,12 @@ Public Class StatisticheTests
         Return S
     End Function
 
-    ''' <summary>Draw k (0-based) holds the 15 numbers from k + 1 going round 1-25.</summary>
+    ''' <summary>Draw k (0-based) holds the 15 numbers from k + 1 going round 1-25, in order as a real draw.</summary>
     Private Shared Function Giro(ByVal Quanti As Integer) As TipoSorteios()
         Dim L As New List(Of TipoSorteios)
         For K As Integer = 0 To Quanti - 1
             Dim Kk As Integer = K
-            L.Add(Sorteio(K + 1, Enumerable.Range(0, 15).Select(Function(j) ((Kk + j) Mod 25) + 1).ToArray))
+            L.Add(Sorteio(K + 1, Enumerable.Range(0, 15).Select(Function(j) ((Kk + j) Mod 25) + 1).OrderBy(Function(x) x).ToArray))
         Next
         Return L.ToArray
     End Function
