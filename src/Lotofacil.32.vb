@@ -702,18 +702,24 @@ Partial Public Class Lotofacil
 
     Private Sub MenuP_Arquivo_Importar_Txt_Click(sender As Object, e As EventArgs) Handles MenuP_Arquivo_Importar_Txt.Click
         If Not ChiedeSeSalvareSistemaModificato() Then Exit Sub
+        Dim NomeFile As String = ScegliFileTxt()
+        If NomeFile = "" Then Exit Sub
+        Dim N As Integer = ImportaFileTxt(NomeFile)
+        If N = 0 Then
+            MsgBox("Nenhuma aposta válida (15 a 20 dezenas de 01 a 25 por linha) foi encontrada no arquivo.", MsgBoxStyle.Exclamation)
+        Else
+            MsgBox(N & " apostas importadas. Clique em Gerar para processá-las com os filtros.", MsgBoxStyle.Information)
+        End If
+    End Sub
+
+    ''' <summary>A txt/csv file chosen from the folder of the txt files; "" when none is chosen.</summary>
+    Public Function ScegliFileTxt() As String
         Using D As New OpenFileDialog
             D.Filter = "Texto (*.txt;*.csv)|*.txt;*.csv|Todos (*.*)|*.*"
             D.InitialDirectory = PercorsoCartellaTxt
-            If D.ShowDialog() <> DialogResult.OK Then Exit Sub
-            Dim N As Integer = ImportaFileTxt(D.FileName)
-            If N = 0 Then
-                MsgBox("Nenhuma aposta válida (15 a 20 dezenas de 01 a 25 por linha) foi encontrada no arquivo.", MsgBoxStyle.Exclamation)
-            Else
-                MsgBox(N & " apostas importadas. Clique em Gerar para processá-las com os filtros.", MsgBoxStyle.Information)
-            End If
+            Return If(D.ShowDialog() = DialogResult.OK, D.FileName, "")
         End Using
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Reads a bet list, one bet per line, its numbers (01..25) split by tab , ; space - or any

@@ -819,22 +819,14 @@ Partial Public Class Lotofacil
 
     ''' <summary>Soltaza: the draws of a txt/csv file, for the statistics of the option "Da File txt/csv".</summary>
     Private Sub ButtonPathFileSoltaza_Click(sender As Object, e As EventArgs) Handles ButtonPathFileSoltaza.Click
-        Using D As New OpenFileDialog
-            D.Filter = "Texto (*.txt;*.csv)|*.txt;*.csv|Todos (*.*)|*.*"
-            D.InitialDirectory = PercorsoCartellaTxt
-            If D.ShowDialog() <> DialogResult.OK Then Exit Sub
-            If ImportaFileSoltaza(D.FileName) = 0 Then MsgBox("Nenhum sorteio válido (15 dezenas de 01 a 25 por linha) foi encontrado no arquivo.", MsgBoxStyle.Exclamation)
-        End Using
+        Dim NomeFile As String = ScegliFileTxt()
+        If NomeFile <> "" AndAlso ImportaFileSoltaza(NomeFile) = 0 Then MsgBox("Nenhum sorteio válido (15 dezenas de 01 a 25 por linha) foi encontrado no arquivo.", MsgBoxStyle.Exclamation)
     End Sub
 
     ''' <summary>Soltaza: a txt/csv file of bets, one a line, that Gerar leaves out while its check box is ticked.</summary>
     Private Sub ButtonExcluirDaFileSoltaza_Click(sender As Object, e As EventArgs) Handles ButtonExcluirDaFileSoltaza.Click
-        Using D As New OpenFileDialog
-            D.Filter = "Texto (*.txt;*.csv)|*.txt;*.csv|Todos (*.*)|*.*"
-            D.InitialDirectory = PercorsoCartellaTxt
-            If D.ShowDialog() <> DialogResult.OK Then Exit Sub
-            If ImportaExcluirSoltaza(D.FileName) = 0 Then MsgBox("Nenhuma aposta foi encontrada no arquivo.", MsgBoxStyle.Exclamation)
-        End Using
+        Dim NomeFile As String = ScegliFileTxt()
+        If NomeFile <> "" AndAlso ImportaExcluirSoltaza(NomeFile) = 0 Then MsgBox("Nenhuma aposta foi encontrada no arquivo.", MsgBoxStyle.Exclamation)
     End Sub
 
     ''' <summary>"Da File txt/csv" or "Da Sorteios Caixa" (the same panel, so this fires on either choice).</summary>

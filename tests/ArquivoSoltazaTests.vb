@@ -65,10 +65,7 @@ Public Class ArquivoSoltazaTests
     <Fact>
     Public Sub GerarDeixaForaAsApostasDoArquivo()
         Dim F = Forma()
-        F.ImpostaTuttiNumeri(False)
-        For n = 1 To 16
-            F.L_Click(F.PanelDezenas.Controls("LabelDez" & n), EventArgs.Empty)
-        Next
+        Escolhe(F, Enumerable.Range(1, 16))
         F.ImpostaDezJogo(15)
         File.WriteAllLines(Arquivo, {"01 02 03 04 05 06 07 08 09 10 11 12 13 14 15",
             "16;15;14;13;12;11;10;09;08;07;06;05;04;03;02", "01,03,04,05,06,07,08,09,10,11,12,13,14,15,16"})

@@ -32,13 +32,6 @@ Public Class ArranqueTests
         Return F
     End Function
 
-    Private Shared Sub Escolhe(F As Lotofacil, Numeri As IEnumerable(Of Integer))
-        F.ImpostaTuttiNumeri(False)
-        For Each n In Numeri
-            F.L_Click(F.PanelDezenas.Controls("LabelDez" & n), EventArgs.Empty)
-        Next
-    End Sub
-
     Private Shared Sub ImpostaSorteios(ParamArray Col()() As Integer)
         ModuleGlobale.Sorteios = Col.Select(Function(c, i) Sorteio(i + 1, c)).ToArray()
         ModuleGlobale.EstatisticaJalraniaAttiva = False

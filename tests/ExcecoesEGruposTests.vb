@@ -19,10 +19,7 @@ Public Class ExcecoesEGruposTests
         If Not F.Visible Then F.Show()
         Application.DoEvents()
         F.NovoFechamentoLF()
-        F.ImpostaTuttiNumeri(False)
-        For Each n In Escolhidas
-            F.L_Click(F.PanelDezenas.Controls("LabelDez" & n), EventArgs.Empty)
-        Next
+        Escolhe(F, Escolhidas)
         F.ImpostaDezJogo(15)
         Return F
     End Function

@@ -21,6 +21,14 @@ Friend Module DadosDeTeste
         End Get
     End Property
 
+    ''' <summary>Locks every number, then clicks the given ones on the main form's grid.</summary>
+    Friend Sub Escolhe(F As Lotofacil, Numeri As IEnumerable(Of Integer))
+        F.ImpostaTuttiNumeri(False)
+        For Each n In Numeri
+            F.L_Click(F.PanelDezenas.Controls("LabelDez" & n), EventArgs.Empty)
+        Next
+    End Sub
+
     ''' <summary>
     ''' The main form of this thread. As in the program, it is made with no draws in memory: made
     ''' while draws are loaded, its designer's RbAntPost event would count a panel not yet drawn.

@@ -19,14 +19,6 @@ Public Class MainFormTests
         Return F
     End Function
 
-    ''' <summary>Locks every number, then clicks the given ones on the grid.</summary>
-    Private Shared Sub Escolhe(F As Lotofacil, Numeri As IEnumerable(Of Integer))
-        F.ImpostaTuttiNumeri(False)
-        For Each n In Numeri
-            F.L_Click(F.PanelDezenas.Controls("LabelDez" & n), EventArgs.Empty)
-        Next
-    End Sub
-
     ''' <summary>Pares filter: only bets with these counts of even numbers, clicked on its labels.</summary>
     Private Shared Sub FiltroPares(F As Lotofacil, ParamArray Conte() As Integer)
         For Each k In Conte

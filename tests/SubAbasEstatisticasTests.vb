@@ -24,10 +24,7 @@ Public Class SubAbasEstatisticasTests
     ''' Tem accepts.
     ''' </summary>
     Private Sub GeraEConfere(Tem As Func(Of Byte(), Boolean))
-        F.ImpostaTuttiNumeri(False)
-        For n = 1 To 18
-            F.L_Click(F.PanelDezenas.Controls("LabelDez" & n), EventArgs.Empty)
-        Next
+        Escolhe(F, Enumerable.Range(1, 18))
         F.ImpostaDezJogo(15)
         Assert.True(F.Gerar())
         Dim Esperadas As New List(Of String)
