@@ -553,7 +553,7 @@ Partial Public Class ImprimirVolantes
                 FimIntervalo = 0
             End Try
             ListaColonneIntervalo.Clear()
-            If FimIntervalo >= InicioIntervalo Then
+            If InicioIntervalo > 0 AndAlso FimIntervalo >= InicioIntervalo Then
                 For I As Integer = InicioIntervalo - 1 To FimIntervalo - 1
                     ListaColonneIntervalo.Add(ListaColonne(I))
                 Next

@@ -461,6 +461,7 @@ Partial Public Class Lotofacil
 
         If System.IO.File.Exists(PercorsoFileProgramma & "\basedadoscsn.csn") And Not IsNothing(Sorteios) Then
 
+            AssegnaIdSorteiosCsn()
             Dim Titolo As String = "Número do Grupo/Id CSN," & vbCrLf & "dos ultimos " & UltimosConc & " concursos." & vbCrLf & vbCrLf
 
             Dim StringaRitorno As String = ""

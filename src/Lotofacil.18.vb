@@ -272,6 +272,24 @@ Partial Public Class Lotofacil
     End Function
 
     ''' <summary>
+    ''' Gives each draw its CSN index (its 1-based line in basedadoscsn.csn, as ElaboraCsn finds for
+    ''' a bet) in one pass over the list. A draw not in the list keeps 0.
+    ''' </summary>
+    Public Sub AssegnaIdSorteiosCsn()
+        If ListaCsn.Count = 0 AndAlso CaricaListaCsn() = False Then Exit Sub
+        Dim Indici As New Dictionary(Of String, Integer)
+        For Each S As TipoSorteios In Sorteios
+            Indici(TrasformaColonnaDaByteAStringCsn(S.Colonna)) = 0
+        Next
+        For K As Integer = 0 To ListaCsn.Count - 1
+            If Indici.ContainsKey(ListaCsn(K)) Then Indici(ListaCsn(K)) = K + 1
+        Next
+        For K As Integer = 0 To Sorteios.Length - 1
+            Sorteios(K).Id = Indici(TrasformaColonnaDaByteAStringCsn(Sorteios(K).Colonna))
+        Next
+    End Sub
+
+    ''' <summary>
     ''' The flag is reset before scanning, so clearing every box turns the free filter off. One slot
     ''' with both bounds numeric is enough to turn it on.
     ''' </summary>

@@ -95,19 +95,17 @@ Module M_LinhasColunas
     ''' </summary>
     Public Function ElaboraLinhasColunas(ByVal Col() As Byte) As [Boolean]
         Dim ElaboraSistema As Boolean = True
-        If Lotofacil.CbSoltaza.Checked = False Then
-            If LinhasColunas.Attivo = True Then
-                Dim Q() As Byte = CalcolaLinhasColunas(Col)
-                For L As Byte = 0 To LinhasColunas.Linhas.Length - 1
-                    Dim Selezionate As Boolean = False
-                    For C As Byte = 0 To LinhasColunas.Linhas(L).Colunas.Length - 1
-                        If LinhasColunas.Linhas(L).Colunas(C) > 0 Then Selezionate = True : Exit For
-                    Next
-                    If Selezionate AndAlso LinhasColunas.Linhas(L).Colunas(Q(L)) = 0 Then
-                        ElaboraSistema = False : Exit For
-                    End If
+        If LinhasColunas.Attivo = True Then
+            Dim Q() As Byte = CalcolaLinhasColunas(Col)
+            For L As Byte = 0 To LinhasColunas.Linhas.Length - 1
+                Dim Selezionate As Boolean = False
+                For C As Byte = 0 To LinhasColunas.Linhas(L).Colunas.Length - 1
+                    If LinhasColunas.Linhas(L).Colunas(C) > 0 Then Selezionate = True : Exit For
                 Next
-            End If
+                If Selezionate AndAlso LinhasColunas.Linhas(L).Colunas(Q(L)) = 0 Then
+                    ElaboraSistema = False : Exit For
+                End If
+            Next
         End If
         Return ElaboraSistema
     End Function

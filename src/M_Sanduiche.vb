@@ -99,7 +99,6 @@ Module M_Sanduiche
     ''' True keeps the game: for each active count the game's value must be selected.
     ''' </summary>
     Public Function ElaboraSanduiche(ByVal Col() As Byte) As Boolean
-        If Lotofacil.CbSoltaza.Checked Then Return True
         If Sanduiche_1.Ativa AndAlso Sanduiche_1.Filtro01(CalcolaSanduiche(Col, 1)) = 0 Then Return False
         If Sanduiche_2.Ativa AndAlso Sanduiche_2.Filtro01(CalcolaSanduiche(Col, 2)) = 0 Then Return False
         If Sanduiche_3.Ativa AndAlso Sanduiche_3.Filtro01(CalcolaSanduiche(Col, 3)) = 0 Then Return False

@@ -82,17 +82,15 @@ Friend NotInheritable Class MisuraDezenasLC
     ''' </summary>
     Friend Function Elabora(ByRef Dez As TipoDezenasXLC, Col() As Byte) As Boolean
         Dim ElaboraSistema As Boolean = True
-        If Lotofacil.CbSoltaza.Checked = False Then
-            If Dez.Ativo = True Then
-                Dim Q() As Byte = Calcola(Col)
-                For G As Byte = 0 To Dez.Grupos.Length - 1
-                    If Dez.Grupos(G).Ativo Then
-                        If Dez.Grupos(G).Quantidade(Q(G)) = 0 Then
-                            ElaboraSistema = False : Exit For
-                        End If
+        If Dez.Ativo = True Then
+            Dim Q() As Byte = Calcola(Col)
+            For G As Byte = 0 To Dez.Grupos.Length - 1
+                If Dez.Grupos(G).Ativo Then
+                    If Dez.Grupos(G).Quantidade(Q(G)) = 0 Then
+                        ElaboraSistema = False : Exit For
                     End If
-                Next
-            End If
+                End If
+            Next
         End If
         Return ElaboraSistema
     End Function

@@ -164,17 +164,15 @@ Friend NotInheritable Class MisuraPulosLC
     ''' </summary>
     Friend Function Elabora(ByRef Pul As TipoPulos_LCIE, Col() As Byte) As Boolean
         Dim ElaboraSistema As Boolean = True
-        If Lotofacil.CbSoltaza.Checked = False Then
-            If Pul.Ativo = True Then
-                Dim Q() As Byte = Quantita(Col)
-                For P As Byte = 0 To Pul.Grupos.Length - 1
-                    If Pul.Grupos(P).Ativo Then
-                        If Pul.Grupos(P).QuantidadeDeGrupos(Q(P)) = 0 Then
-                            ElaboraSistema = False : Exit For
-                        End If
+        If Pul.Ativo = True Then
+            Dim Q() As Byte = Quantita(Col)
+            For P As Byte = 0 To Pul.Grupos.Length - 1
+                If Pul.Grupos(P).Ativo Then
+                    If Pul.Grupos(P).QuantidadeDeGrupos(Q(P)) = 0 Then
+                        ElaboraSistema = False : Exit For
                     End If
-                Next
-            End If
+                End If
+            Next
         End If
         Return ElaboraSistema
     End Function
@@ -184,12 +182,10 @@ Friend NotInheritable Class MisuraPulosLC
     ''' </summary>
     Friend Function ElaboraTotais(ByRef Pul As TipoPulos_LCIE, Col() As Byte) As Boolean
         Dim ElaboraSistema As Boolean = True
-        If Lotofacil.CbSoltaza.Checked = False Then
-            If Pul.Totais.Ativo = True Then
-                Dim Tot As Byte = Totale(Col)
-                If Tot > Pul.Totais.Totais.Length - 1 OrElse Pul.Totais.Totais(Tot) = 0 Then
-                    ElaboraSistema = False
-                End If
+        If Pul.Totais.Ativo = True Then
+            Dim Tot As Byte = Totale(Col)
+            If Tot > Pul.Totais.Totais.Length - 1 OrElse Pul.Totais.Totais(Tot) = 0 Then
+                ElaboraSistema = False
             End If
         End If
         Return ElaboraSistema

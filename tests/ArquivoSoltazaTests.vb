@@ -77,4 +77,29 @@ Public Class ArquivoSoltazaTests
         Assert.Equal(DeAte(3, 15), Fora.OrderBy(Function(d) d).ToArray())
     End Sub
 
+    ''' <summary>Issue 22: with "Filtragem AND" ticked, Sanduíche drops the same bets as unticked.</summary>
+    <Fact>
+    Public Sub FiltragemAndAplicaOSanduiche()
+        Dim F = Forma()
+        Dim VecchiPari As TipoPari = PariLF
+        Try
+            Escolhe(F, Enumerable.Range(1, 18))
+            F.ImpostaDezJogo(15)
+            ReDim PariLF.Pari(15) : PariLF.Pari(7) = 1 : PariLF.Pari(8) = 1 : PariLF.Attivo = True
+            M_Sanduiche.ControllaSanduiche_1() : Sanduiche_1.Filtro01(1) = 1 : M_Sanduiche.ControllaSanduiche_1()
+            Dim Apostas = Function(Soltaza As Boolean) As Integer
+                              F.CbSoltaza.Checked = Soltaza
+                              Assert.True(F.Gerar())
+                              Return ListaColonne.Count
+                          End Function
+            ' Of the 648 bets with 7 or 8 even numbers, 30 have Sanduíche 1 = 1.
+            Assert.Equal(30, Apostas(False))
+            Assert.Equal(30, Apostas(True))
+        Finally
+            F.CbSoltaza.Checked = False
+            PariLF = VecchiPari
+            Sanduiche_1.Filtro01 = Nothing : M_Sanduiche.ControllaSanduiche_1()
+        End Try
+    End Sub
+
 End Class

@@ -81,6 +81,32 @@ Public Class ArranqueTests
         End Try
     End Sub
 
+    ' 2b: each draw takes its CSN index from the list, and Atualizar estatística counts them.
+    <Fact>
+    Public Sub EstatisticaCsnContaOsSorteiosPeloIndiceDaLista()
+        Dim F = Forma()
+        Dim Cartella As String = Path.Combine(Path.GetTempPath(), "TelriLixCsn_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Cartella)
+        Dim P As String = ModuleGlobale.PercorsoFileProgramma
+        ModuleGlobale.PercorsoFileProgramma = Cartella
+        Try
+            File.WriteAllLines(Path.Combine(Cartella, "basedadoscsn.csn"), {"ABCDEFGHIJKLMNO", "ABCDEFGHIJKLMNP", "ABCDEFGHIJKLMNQ"})
+            ImpostaSorteios(Unisci(DeAte(1, 14), {17}), DeAte(1, 15), Unisci(DeAte(1, 14), {16}))
+            F.AsegnaNudCsn()
+            F.TextBoxCsnG1Inf.Text = "2" : F.TextBoxCsnG1Sup.Text = "3"
+            F.AssegnaValoriCSN()
+            Assert.Equal({3, 1, 2}, ModuleGlobale.Sorteios.Select(Function(s) s.Id))
+            Assert.Equal("2", F.LabelCsnEst1.Text)
+            Assert.Equal("3", F.PanelCsnBasso.Controls("Lcsn0").Text)
+            Assert.Contains("   3 -    1 /       2", F.PanelCsnBasso.Controls("FrecciaCSN").AccessibleDescription)
+        Finally
+            F.TextBoxCsnG1Inf.Text = "" : F.TextBoxCsnG1Sup.Text = ""
+            F.ListaCsn.Clear()
+            ModuleGlobale.PercorsoFileProgramma = P
+            Directory.Delete(Cartella, True)
+        End Try
+    End Sub
+
     ' 3: Fechamento() (the Log window, the error report) lists the whole fechamento after Novo.
     <Fact>
     Public Sub FechamentoDepoisDeNovoListaAsApostas()

@@ -283,6 +283,31 @@ Public Class ImpressaoTests
         Assert.Equal(9, C.GetPreviewPageInfo().Length)
     End Sub
 
+    ''' <summary>Issue 22: Intervalo keeps bets 3 to 6; a word as the first bet clears it, and all are printed.</summary>
+    <Fact>
+    Public Sub Volantes_IntervaloComUmaPalavraImprimeTodasAsApostas()
+        ModuleGlobale.TipoSistema = "esempio"
+        ModuleGlobale.ListaColonne = Apostas(25)
+        Dim F As ImprimirVolantes = ApriVolantes3A()
+        Dim Pagine = Function(Inicio As String, Fim As String) As Integer
+                         Using Tm As New Timer With {.Interval = 100}
+                             AddHandler Tm.Tick, Sub()
+                                                     For Each I In Application.OpenForms.OfType(Of ImprimirVolantes_Intervalo)().ToList()
+                                                         I.TextBoxInicio.Text = Inicio : I.TextBoxFim.Text = Fim : I.ButtonOk.PerformClick()
+                                                     Next
+                                                 End Sub
+                             Tm.Start()
+                             F.MenuP_Intervalo.PerformClick()
+                         End Using
+                         Dim C As New PreviewPrintController
+                         F.PrintDocumentSistema.PrintController = C
+                         F.PrintDocumentSistema.Print()
+                         Return C.GetPreviewPageInfo().Length
+                     End Function
+        Assert.Equal(2, Pagine("3", "6"))
+        Assert.Equal(9, Pagine("abc", "6"))
+    End Sub
+
 #End Region
 
     ''' <summary>
