@@ -56,7 +56,8 @@ Public Class ArranqueTests
         End Try
     End Sub
 
-    ' 2: a CSN range typed in a box switches the filter on, and Gerar keeps the bets in it.
+    ' 2: a CSN range typed in a box switches the filter on, and Gerar keeps the bets in it; each draw
+    ' takes its index from the list, and Atualizar estatística counts the draws by it.
     <Fact>
     Public Sub CsnDigitadoFiltraOGerar()
         Dim F = Forma()
@@ -65,35 +66,15 @@ Public Class ArranqueTests
         Dim P As String = ModuleGlobale.PercorsoFileProgramma
         ModuleGlobale.PercorsoFileProgramma = Cartella
         Try
-            ' The first two lines of basedadoscsn.csn: CSN 1 is 01-15, CSN 2 is 01-14 16.
-            File.WriteAllLines(Path.Combine(Cartella, "basedadoscsn.csn"), {"ABCDEFGHIJKLMNO", "ABCDEFGHIJKLMNP"})
+            ' The first three lines of basedadoscsn.csn: CSN 1 is 01-15, CSN 2 is 01-14 16, CSN 3 is 01-14 17.
+            File.WriteAllLines(Path.Combine(Cartella, "basedadoscsn.csn"), {"ABCDEFGHIJKLMNO", "ABCDEFGHIJKLMNP", "ABCDEFGHIJKLMNQ"})
             Assert.NotNull(F.PanelCsnBasso.Controls("Lcsn34"))
-            F.TextBoxCsnG1Inf.Text = "2" : F.TextBoxCsnG1Sup.Text = "2"
+            F.TextBoxCsnG1Inf.Text = "2" : F.TextBoxCsnG1Sup.Text = "3"
             Escolhe(F, DeAte(1, 16))
             Assert.True(F.Gerar())
             Assert.Equal({Aposta(Unisci(DeAte(1, 14), {16}))}, ModuleGlobale.ListaColonne.Select(Function(c) c.Colonna).ToArray())
-        Finally
-            F.TextBoxCsnG1Inf.Text = "" : F.TextBoxCsnG1Sup.Text = ""
-            F.ListaCsn.Clear()
-            ModuleGlobale.PercorsoFileProgramma = P
-            Directory.Delete(Cartella, True)
-            F.NovoFechamentoLF()
-        End Try
-    End Sub
-
-    ' 2b: each draw takes its CSN index from the list, and Atualizar estatística counts them.
-    <Fact>
-    Public Sub EstatisticaCsnContaOsSorteiosPeloIndiceDaLista()
-        Dim F = Forma()
-        Dim Cartella As String = Path.Combine(Path.GetTempPath(), "TelriLixCsn_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Cartella)
-        Dim P As String = ModuleGlobale.PercorsoFileProgramma
-        ModuleGlobale.PercorsoFileProgramma = Cartella
-        Try
-            File.WriteAllLines(Path.Combine(Cartella, "basedadoscsn.csn"), {"ABCDEFGHIJKLMNO", "ABCDEFGHIJKLMNP", "ABCDEFGHIJKLMNQ"})
             ImpostaSorteios(Unisci(DeAte(1, 14), {17}), DeAte(1, 15), Unisci(DeAte(1, 14), {16}))
             F.AsegnaNudCsn()
-            F.TextBoxCsnG1Inf.Text = "2" : F.TextBoxCsnG1Sup.Text = "3"
             F.AssegnaValoriCSN()
             Assert.Equal({3, 1, 2}, ModuleGlobale.Sorteios.Select(Function(s) s.Id))
             Assert.Equal("2", F.LabelCsnEst1.Text)
@@ -104,6 +85,7 @@ Public Class ArranqueTests
             F.ListaCsn.Clear()
             ModuleGlobale.PercorsoFileProgramma = P
             Directory.Delete(Cartella, True)
+            F.NovoFechamentoLF()
         End Try
     End Sub
 
