@@ -1,7 +1,7 @@
 Public Class About
 
     Private Sub About_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Dispose()
+        AddHandler FormClosed, Sub() Dispose()
 
     End Sub
 
