@@ -40,6 +40,7 @@ Public Class ConjuntoEstatistica
             Dim NumeriCondizione As Byte
             Dim NumeroAppoggioInsiemi As ModuleGlobale.TipoExcecoes
             ListExcecoes.Clear()
+            MaxV = 0
             LimiteRegras.Quantita = 0 'domanda
             GruposAtivos = 0
             'Primo loop serve per determinare la lista delle quantita' delle regole non rispettate
