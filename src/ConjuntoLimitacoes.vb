@@ -71,6 +71,7 @@ Public Class ConjuntoLimitacoes
                 Barra.Value = LimitacoesCopia.Count - 4
             End If
             Barra.Enabled = True
+            Call AssegnaLimitacoesCopia()
         End If
     End Sub
     Public Sub AssegnaListaLimitacoesCopia()
@@ -222,7 +223,7 @@ Public Class ConjuntoLimitacoes
             AssegnaSorteios.ShowDialog()
         End If
         Dim Ig As Integer
-        Ig = Val(sender.AccessibleName)
+        Ig = Barra.Value + Val(sender.AccessibleName)
         ConjuntosLimitacoesQuant.ProNconj = NConj
         Dim ArCol As Byte() = TrasformaArCol(LimitacoesCopia(Ig).ArQuantCol)
         ' An empty column selection opens no dialog and changes nothing.
