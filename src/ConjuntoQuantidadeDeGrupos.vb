@@ -177,7 +177,7 @@ Public Class ConjuntoQuantidadeDeGrupos
                     Z = PanelDict.Controls.Item("L" & D.Key)
                     ' Everything outside min..Ind is cleared, so a shift-click replaces the
                     ' selection with one range.
-                    If C >= min And C <= Ind Then
+                    If C >= Math.Min(min, Ind) And C <= Math.Max(min, Ind) Then
                         Z.BackColor = Color.Tomato
                         ArQuantidades(C) = 1
                     Else
@@ -429,5 +429,8 @@ NonTrovati:
         End With
 
         F.ShowDialog()
+        Dim Fnt As Drawing.Font = LabCC.Font
+        F.Dispose()
+        Fnt.Dispose()
     End Sub
 End Class
