@@ -4,6 +4,7 @@ Public Class ExemploDezenasXColunas
     Dim StringFormat As New StringFormat
     Private Sub ExemploDezenasXColunas_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
+        Penna.Dispose()
         Me.Dispose()
 
 
@@ -34,7 +35,7 @@ Public Class ExemploDezenasXColunas
     End Sub
 
     Private Sub NUD_Click(sender As Object, e As EventArgs) Handles NUD.Click
-        ' The grid is repainted here and on hover, not in ValueChanged.
+        ' The grid is repainted here, in ValueChanged and on hover.
         PbDezenas.Refresh()
 
     End Sub
@@ -43,6 +44,7 @@ Public Class ExemploDezenasXColunas
     Private Sub NUD_ValueChanged(sender As Object, e As EventArgs) Handles NUD.ValueChanged
 
         Call AssegnaValoriDezenasXColunas()
+        PbDezenas.Refresh()
 
     End Sub
 
@@ -79,7 +81,9 @@ Public Class ExemploDezenasXColunas
                     e.Graphics.FillRectangle(Brushes.SkyBlue, RettLabel)
                 End If
                 e.Graphics.DrawRectangle(Pens.Black, RettLabel)
-                e.Graphics.DrawString(j, New Font("arial", 10), Brushes.Black, RettLabel, Me.StringFormat)
+                Using FontNumero As New Font("arial", 10)
+                    e.Graphics.DrawString(j, FontNumero, Brushes.Black, RettLabel, Me.StringFormat)
+                End Using
                 H = H + (AltezzaQuadratino + SpazioH)
             Next
             If Contatore = Qdezenas Then
