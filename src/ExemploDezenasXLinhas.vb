@@ -5,6 +5,7 @@ Public Class ExemploDezenasXLinhas
 
 #Region "FORM LOAD - CLOSING"
     Private Sub ExemploDezenasXLinhas_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Penna.Dispose()
         Me.Dispose()
     End Sub
 
@@ -32,12 +33,13 @@ Public Class ExemploDezenasXLinhas
         NUD.Value = Sorteios.Length
     End Sub
     Private Sub NUD_Click(sender As Object, e As EventArgs) Handles NUD.Click
-        ' A value change does not repaint the grid, so this repaint makes it follow the chosen
-        ' draw.
+        ' This repaint makes the grid follow the chosen draw, as the value change handler also
+        ' does.
         PbDezenas.Refresh()
     End Sub
     Private Sub NUD_ValueChanged(sender As Object, e As EventArgs) Handles NUD.ValueChanged
         AssegnaValoriDezenasXLinhas()
+        PbDezenas.Refresh()
     End Sub
     ''' <summary>
     ''' 99 is a no-outline value, since a grid row holds at most 5 drawn numbers.
@@ -72,7 +74,9 @@ Public Class ExemploDezenasXLinhas
                     e.Graphics.FillRectangle(Brushes.SkyBlue, R)
                 End If
                 e.Graphics.DrawRectangle(Pens.Black, R)
-                e.Graphics.DrawString(k, New Drawing.Font("arial", 10, FontStyle.Regular), Brushes.Black, R, StringFormat)
+                Using Fnt As New Drawing.Font("arial", 10, FontStyle.Regular)
+                    e.Graphics.DrawString(k, Fnt, Brushes.Black, R, StringFormat)
+                End Using
                 X += W + Ds
 
             Next
