@@ -99,6 +99,7 @@ Public Class ExemploDistancia
         End If
 
         ' Boxes advance 30px (25 wide plus 5 spacing) from x=5, in a band below the gap markers.
+        Dim FontPiccola As New Font("arial", 8, FontStyle.Regular)
         For nPuls As Byte = 1 To 25
             Dim Rett As Rectangle = New Rectangle(DistX, D, NumStartW, NumStartH)
             DistX += NumStartW + NumDistW
@@ -108,8 +109,12 @@ Public Class ExemploDistancia
                 e.Graphics.FillRectangle(BrushSfondoNormale, Rett)
             End If
             e.Graphics.DrawRectangle(System.Drawing.Pens.Black, Rett)
-            e.Graphics.DrawString(nPuls, New Font("arial", 8, FontStyle.Regular), System.Drawing.Brushes.Black, Rett, StringFormatPiccola)
+            e.Graphics.DrawString(nPuls, FontPiccola, System.Drawing.Brushes.Black, Rett, StringFormatPiccola)
         Next
+        FontPiccola.Dispose()
+        PenConStandard.Dispose()
+        PenConMassimo.Dispose()
+        StringFormatPiccola.Dispose()
     End Sub
     ''' <summary>
     ''' Rows are gap sizes and columns are group counts. The names LMax{row} and LgPulo{row}_{col}
