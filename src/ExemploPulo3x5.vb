@@ -224,6 +224,9 @@ Public Class ExemploPulo3x5
         qs = 0
         ' qs counts drawn numbers in ascending order, so the figure under a square is its rank
         ' among the drawn numbers.
+        Dim FontNumero As New Font("arial", 8.0F, FontStyle.Regular)
+        Dim PennaSottile As New System.Drawing.Pen(Color.Black, 1)
+        Dim PennaSpessa As New System.Drawing.Pen(Color.Black, 3)
         For qr As Byte = 1 To 25
             Rett = New Rectangle(Difx, X, ll, cc)
 
@@ -231,31 +234,37 @@ Public Class ExemploPulo3x5
                 qs = qs + 1
                 e.Graphics.FillRectangle(Brush1, Rett)
                 Dim RettNumero As Rectangle = New Rectangle(Difx, X + cc, ll, cc)
-                e.Graphics.DrawString(Format(qs, ""), New Font("arial", 8.0F, FontStyle.Regular), Brushes.Black, RettNumero, FormatoStringa)
+                e.Graphics.DrawString(Format(qs, ""), FontNumero, Brushes.Black, RettNumero, FormatoStringa)
             Else
                 e.Graphics.FillRectangle(BrushSfondo, Rett)
             End If
             If VediGruppo = -1 Then
-                e.Graphics.DrawRectangle(New System.Drawing.Pen(Color.Black, 1), Rett)
+                e.Graphics.DrawRectangle(PennaSottile, Rett)
             Else
                 If VediGruppo = 99 Then
-                    e.Graphics.DrawRectangle(New System.Drawing.Pen(Color.Black, 1), Rett)
+                    e.Graphics.DrawRectangle(PennaSottile, Rett)
                 Else
 
                     ' The hovered group's squares get a 3-pixel border. Group 99 and no group keep
                     ' the 1-pixel border.
                     If Array.IndexOf(TipoAr(VediGruppo).Numeri, qr) <> -1 Then
-                        e.Graphics.DrawRectangle(New System.Drawing.Pen(Color.Black, 3), Rett)
+                        e.Graphics.DrawRectangle(PennaSpessa, Rett)
                     Else
-                        e.Graphics.DrawRectangle(New System.Drawing.Pen(Color.Black, 1), Rett)
+                        e.Graphics.DrawRectangle(PennaSottile, Rett)
                     End If
                 End If
             End If
 
             Difx = Difx + ll + spl
             ' Rett was built before Difx moved on, so the number is still drawn in its own square.
-            e.Graphics.DrawString(qr, New Font("arial", 8.0F, FontStyle.Regular), Brushes.Black, Rett, FormatoStringa)
+            e.Graphics.DrawString(qr, FontNumero, Brushes.Black, Rett, FormatoStringa)
         Next
+        FontNumero.Dispose()
+        PennaSottile.Dispose()
+        PennaSpessa.Dispose()
+        RettaR.Dispose()
+        Retta.Dispose()
+        FormatoStringa.Dispose()
     End Sub
     Sub DisegnaPulo3x5Totais()
         Dim ll, cc, spl, spc As Integer
