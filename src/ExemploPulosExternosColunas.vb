@@ -12,6 +12,7 @@ Public Class ExemploPulosExternosColunas
 
 
     Private Sub ExemploPulosExternosColunas_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Penna.Dispose()
         Dispose()
     End Sub
 
@@ -45,6 +46,7 @@ Public Class ExemploPulosExternosColunas
     Private Sub NUD_ValueChanged(sender As Object, e As EventArgs) Handles NUD.ValueChanged
         AssegnaValoriPulosExternos()
         AssegnaValoriPulosExternosTotais()
+        PbDezenas.Refresh()
     End Sub
 
     ''' <summary>
@@ -75,7 +77,9 @@ Public Class ExemploPulosExternosColunas
                 End If
                 p = p + 1
                 e.Graphics.DrawRectangle(Pens.Black, rect)
-                e.Graphics.DrawString(G, New Font("arial", 10, FontStyle.Regular), Brushes.Black, rect, StringFormat)
+                Using FonteNumero As New Font("arial", 10, FontStyle.Regular)
+                    e.Graphics.DrawString(G, FonteNumero, Brushes.Black, rect, StringFormat)
+                End Using
                 y = y + H + SpazioVerticale
             Next
             ' A cell stays 1 in Spazi unless it is an empty cell at the top or bottom end of the
