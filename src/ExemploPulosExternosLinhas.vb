@@ -11,6 +11,7 @@ Public Class ExemploPulosExternosLinhas
     Dim QpulosTotais As Byte = 99
 
     Private Sub ExemploPulosExternosLinhas_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Me.Penna.Dispose()
         MyBase.Dispose()
     End Sub
 
@@ -43,6 +44,7 @@ Public Class ExemploPulosExternosLinhas
     Private Sub NUD_ValueChanged(sender As System.Object, e As System.EventArgs) Handles NUD.ValueChanged
         Call Me.AssegnaValoriPulosExternos()
         Call Me.AssegnaValoriPulosExternosTotais()
+        Me.PbDezenas.Refresh()
     End Sub
 
     Private Sub PbDezenas_Paint(sender As Object, e As PaintEventArgs) Handles PbDezenas.Paint
@@ -70,7 +72,9 @@ Public Class ExemploPulosExternosLinhas
                 End If
                 c += 1
                 e.Graphics.DrawRectangle(Pens.Black, rect)
-                e.Graphics.DrawString(nrCasella, New Font("arial", 10, FontStyle.Regular), Brushes.Black, rect, Me.StringFormat)
+                Using fonte As New Font("arial", 10, FontStyle.Regular)
+                    e.Graphics.DrawString(nrCasella, fonte, Brushes.Black, rect, Me.StringFormat)
+                End Using
                 asc += width + waled
             Next
 
