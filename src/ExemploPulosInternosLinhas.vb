@@ -13,6 +13,7 @@ Public Class ExemploPulosInternosLinhas
     Private QpulosTotais As Byte = 99
 
     Private Sub ExemploPulosInternosLinhas_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Penna.Dispose()
         Dispose()
     End Sub
 
@@ -51,6 +52,7 @@ Public Class ExemploPulosInternosLinhas
     Private Sub NUD_ValueChanged(sender As Object, e As EventArgs) Handles NUD.ValueChanged
         Call AssegnaValoriPulosInternosLinhas()
         Call AssegnaValoriPulosInternosLinhasTotais()
+        PbDezenas.Refresh()
     End Sub
 
     ''' <summary>
@@ -96,7 +98,9 @@ Public Class ExemploPulosInternosLinhas
                 Isave = Isave + 1
 
                 e.Graphics.DrawRectangle(Pens.Black, Q)
-                e.Graphics.DrawString(Colonna, New Font("arial", 10, FontStyle.Regular), Brushes.Black, Q, StringFormat)
+                Using Carattere As New Font("arial", 10, FontStyle.Regular)
+                    e.Graphics.DrawString(Colonna, Carattere, Brushes.Black, Q, StringFormat)
+                End Using
 
                 X = X + (W + B)
 
