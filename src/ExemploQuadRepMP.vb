@@ -534,9 +534,13 @@ Public Class ExemploQuadRepMP
 
         formato.Alignment = StringAlignment.Center
 
-        e.Graphics.FillPath(BrushColoreFondo, RoundedRectPath(1, 1, WWidth, WHeigth, curv, curv))
+        Using gp As System.Drawing.Drawing2D.GraphicsPath = RoundedRectPath(1, 1, WWidth, WHeigth, curv, curv)
 
-        e.Graphics.DrawPath(Cer, RoundedRectPath(1, 1, WWidth, WHeigth, curv, curv))
+            e.Graphics.FillPath(BrushColoreFondo, gp)
+
+            e.Graphics.DrawPath(Cer, gp)
+
+        End Using
 
 
         For H As Byte = 1 To 25
@@ -558,7 +562,9 @@ Public Class ExemploQuadRepMP
 
             e.Graphics.DrawRectangle(Cer, R)
 
-            e.Graphics.DrawString(Format(H, "0#"), New Font("arial", 8.25 * fw), Cer.Brush, R, formato)
+            Using f As New Font("arial", 8.25 * fw), b As Brush = Cer.Brush
+                e.Graphics.DrawString(Format(H, "0#"), f, b, R, formato)
+            End Using
 
             If H = QuadNum Then
 
@@ -597,9 +603,17 @@ Public Class ExemploQuadRepMP
 
             popsYRect = popsYRect - Y / 2
 
-            e.Graphics.DrawRectangle(New Pen(Color.Blue, 2), popsXRect, popsYRect, W, H)
+            Using bp As New Pen(Color.Blue, 2)
+                e.Graphics.DrawRectangle(bp, popsXRect, popsYRect, W, H)
+            End Using
 
         End If
+
+        BrushColoreFondo.Dispose()
+
+        Cer.Dispose()
+
+        formato.Dispose()
 
     End Sub
 
@@ -643,9 +657,13 @@ Public Class ExemploQuadRepMP
 
         formato.Alignment = StringAlignment.Center
 
-        e.Graphics.FillPath(BrushColoreFondo, RoundedRectPath(1, 1, WWidth, WHeigth, curv, curv))
+        Using gp As System.Drawing.Drawing2D.GraphicsPath = RoundedRectPath(1, 1, WWidth, WHeigth, curv, curv)
 
-        e.Graphics.DrawPath(Cer, RoundedRectPath(1, 1, WWidth, WHeigth, curv, curv))
+            e.Graphics.FillPath(BrushColoreFondo, gp)
+
+            e.Graphics.DrawPath(Cer, gp)
+
+        End Using
 
 
         For H As Byte = 1 To 25
@@ -667,7 +685,9 @@ Public Class ExemploQuadRepMP
 
             e.Graphics.DrawRectangle(Cer, R)
 
-            e.Graphics.DrawString(Format(H, "0#"), New Font("arial", 8.25 * fw), Cer.Brush, R, formato)
+            Using f As New Font("arial", 8.25 * fw), b As Brush = Cer.Brush
+                e.Graphics.DrawString(Format(H, "0#"), f, b, R, formato)
+            End Using
 
             If H = QuadNum Then
 
@@ -701,9 +721,17 @@ Public Class ExemploQuadRepMP
 
             popsYRect = popsYRect - Y / 2
 
-            e.Graphics.DrawRectangle(New Pen(Color.Blue, 2), popsXRect, popsYRect, W, H)
+            Using bp As New Pen(Color.Blue, 2)
+                e.Graphics.DrawRectangle(bp, popsXRect, popsYRect, W, H)
+            End Using
 
         End If
+
+        BrushColoreFondo.Dispose()
+
+        Cer.Dispose()
+
+        formato.Dispose()
 
 
     End Sub
