@@ -39,6 +39,8 @@ Public Class ExemploRep1
         Dim brushP As Brush = Brushes.DeepSkyBlue
         Dim brushA As Brush = Brushes.Azure
         Dim sf As New StringFormat
+        Dim f9 As New Font("arial", 9, FontStyle.Regular)
+        Dim f8 As New Font("arial", 8, FontStyle.Regular)
         sf.LineAlignment = StringAlignment.Center
         sf.Alignment = StringAlignment.Center
         ' indice sorteio
@@ -48,8 +50,8 @@ Public Class ExemploRep1
         Dim m As Byte = 0
 
         ' scrive etichette
-        e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(i2).Numero), New Font("arial", 9, FontStyle.Regular), Brushes.Black, y3, t1y + 5)
-        e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(i2 - 1).Numero), New Font("arial", 9, FontStyle.Regular), Brushes.Black, y3, t2y2 + 5)
+        e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(i2).Numero), f9, Brushes.Black, y3, t1y + 5)
+        e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(i2 - 1).Numero), f9, Brushes.Black, y3, t2y2 + 5)
         ' calcola colonne tabelle estrazioni
         For k As Byte = 0 To Sorteios(i2).Colonna.Length - 1
             Dim rect1 As New Rectangle(l1x, t1y, dw, dh)
@@ -62,7 +64,7 @@ Public Class ExemploRep1
                 ' Cell above the top row in the same column, showing the running count 1, 2, … at
                 ' each match.
                 Dim rect3 As New Rectangle(l1x, y2, dw, t2h)
-                e.Graphics.DrawString(Format(m), New Font("arial", 9, FontStyle.Regular), Brushes.Black, rect3, sf)
+                e.Graphics.DrawString(Format(m), f9, Brushes.Black, rect3, sf)
                 e.Graphics.FillRectangle(brushP, rect1)
                 e.Graphics.FillRectangle(brushP, rect2)
 
@@ -73,9 +75,9 @@ Public Class ExemploRep1
             End If
             ' scrive valore sorteio
             e.Graphics.DrawRectangle(Pens.Black, rect1)
-            e.Graphics.DrawString(Format(Sorteios(i2).Colonna(k)), New Font("arial", 8, FontStyle.Regular), Brushes.Black, rect1, sf)
+            e.Graphics.DrawString(Format(Sorteios(i2).Colonna(k)), f8, Brushes.Black, rect1, sf)
             e.Graphics.DrawRectangle(Pens.Black, rect2)
-            e.Graphics.DrawString(Format(Sorteios(i2 - 1).Colonna(k)), New Font("arial", 8, FontStyle.Regular), Brushes.Black, rect2, sf)
+            e.Graphics.DrawString(Format(Sorteios(i2 - 1).Colonna(k)), f8, Brushes.Black, rect2, sf)
             ' Next column is 30 px right (25 cell + 5 gap), starting at 120 (10 + 100 + 10).
             l1x += dw + ftw
         Next
@@ -90,6 +92,9 @@ Public Class ExemploRep1
         LabelMsg1.Text &= "combinações do jogo são comparadas com o sorteio " & idx2 & "."
 
         LabelMsg2.Text = "Entre os sorteios " & idx2 & " e " & idx2 - 1 & " tem " & m & " dezenas repetidas."
+        f9.Dispose()
+        f8.Dispose()
+        sf.Dispose()
     End Sub
 
     ' close
