@@ -55,18 +55,24 @@ Public Class ExemploRep2
         Dim numsrt As Integer = CInt(NUDsorteios.Value - 1)
         ' Two earlier draws are needed (index numsrt - 2). For the first two positions nothing is
         ' painted, and the labels keep their previous text.
-        If numsrt < 2 Then Return
+        If numsrt < 2 Then
+            colorepen.Dispose()
+            centrostringa.Dispose()
+            Return
+        End If
+        Dim carattere9 As New Font("arial", 9, FontStyle.Regular)
+        Dim carattere8 As New Font("arial", 8, FontStyle.Regular)
         Dim nrep As Byte = 0
         'Testo dei numeri dei sorteio
-        e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(numsrt).Numero, ""), New Font("arial", 9, FontStyle.Regular), Brushes.Black, xSorteio, ySorteioCorr + 5)
+        e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(numsrt).Numero, ""), carattere9, Brushes.Black, xSorteio, ySorteioCorr + 5)
         ' The previous draw is only compared when the box is checked, so otherwise its caption is
         ' drawn in grey.
         If CbRepMesmaPsoma.Checked = True Then
-            e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(numsrt - 1).Numero, ""), New Font("arial", 9, FontStyle.Regular), Brushes.Black, xSorteio, ySorteioPrec + 5)
+            e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(numsrt - 1).Numero, ""), carattere9, Brushes.Black, xSorteio, ySorteioPrec + 5)
         Else
-            e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(numsrt - 1).Numero, ""), New Font("arial", 9, FontStyle.Regular), sfondoDiversoG, xSorteio, ySorteioPrec + 5)
+            e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(numsrt - 1).Numero, ""), carattere9, sfondoDiversoG, xSorteio, ySorteioPrec + 5)
         End If
-        e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(numsrt - 2).Numero, ""), New Font("arial", 9, FontStyle.Regular), Brushes.Black, xSorteio, ySorteioN + 5)
+        e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(numsrt - 2).Numero, ""), carattere9, Brushes.Black, xSorteio, ySorteioN + 5)
         'Testo delle colonne;
         For cc = 0 To Sorteios(numsrt).Colonna.Length - 1
 
@@ -84,7 +90,7 @@ Public Class ExemploRep2
                     ' total and the rightmost number equals nrep.
                     Dim rettangoloNrep As New Rectangle(x, barraSY, h, wSort)
                     'numero delle rep
-                    e.Graphics.DrawString(Format(nrep, ""), New Font("arial", 9, FontStyle.Regular), Brushes.Black, rettangoloNrep, centrostringa)
+                    e.Graphics.DrawString(Format(nrep, ""), carattere9, Brushes.Black, rettangoloNrep, centrostringa)
                     'Retangoli degli stessi numeri nelle estrazioni
                     e.Graphics.FillRectangle(sfondoSorteio, rettangoloS)
                     ' Each earlier row is highlighted only where it matches the chosen draw.
@@ -105,11 +111,11 @@ Public Class ExemploRep2
                 End If
                 'Testo delle colonne e rettangoli nei bordi di tutte le tipologie
                 e.Graphics.DrawRectangle(Pens.Black, rettangoloS)
-                e.Graphics.DrawString(Format(Sorteios(numsrt).Colonna(cc), ""), New Font("arial", 8, FontStyle.Regular), Brushes.Black, rettangoloS, centrostringa)
+                e.Graphics.DrawString(Format(Sorteios(numsrt).Colonna(cc), ""), carattere8, Brushes.Black, rettangoloS, centrostringa)
                 e.Graphics.DrawRectangle(Pens.Black, rettangoloCorr)
-                e.Graphics.DrawString(Format(Sorteios(numsrt - 1).Colonna(cc), ""), New Font("arial", 8, FontStyle.Regular), Brushes.Black, rettangoloCorr, centrostringa)
+                e.Graphics.DrawString(Format(Sorteios(numsrt - 1).Colonna(cc), ""), carattere8, Brushes.Black, rettangoloCorr, centrostringa)
                 e.Graphics.DrawRectangle(Pens.Black, rettangoloN)
-                e.Graphics.DrawString(Format(Sorteios(numsrt - 2).Colonna(cc), ""), New Font("arial", 8, FontStyle.Regular), Brushes.Black, rettangoloN, centrostringa)
+                e.Graphics.DrawString(Format(Sorteios(numsrt - 2).Colonna(cc), ""), carattere8, Brushes.Black, rettangoloN, centrostringa)
 
             Else 'Modalità cambiata
                 'Controllo se c'è un sorteio uguale in la colonna
@@ -117,7 +123,7 @@ Public Class ExemploRep2
                     nrep = nrep + 1
                     Dim rettangoloNrep As New Rectangle(x, barraSY, h, wSort)
                     'numero delle rep
-                    e.Graphics.DrawString(Format(nrep, ""), New Font("arial", 9, FontStyle.Regular), Brushes.Black, rettangoloNrep, centrostringa)
+                    e.Graphics.DrawString(Format(nrep, ""), carattere9, Brushes.Black, rettangoloNrep, centrostringa)
                     'Retangoli degli stessi numeri nelle estrazioni
                     e.Graphics.FillRectangle(sfondoSorteio, rettangoloS)
                     ' The middle row is left neutral here because the previous draw takes no part
@@ -131,15 +137,19 @@ Public Class ExemploRep2
                 End If
                 'Testo delle colonne e rettangoli nei bordi di tutte le tipologie
                 e.Graphics.DrawRectangle(Pens.Black, rettangoloS)
-                e.Graphics.DrawString(Format(Sorteios(numsrt).Colonna(cc), ""), New Font("arial", 8, FontStyle.Regular), Brushes.Black, rettangoloS, centrostringa)
+                e.Graphics.DrawString(Format(Sorteios(numsrt).Colonna(cc), ""), carattere8, Brushes.Black, rettangoloS, centrostringa)
                 e.Graphics.DrawRectangle(colorepen, rettangoloCorr)
-                e.Graphics.DrawString(Format(Sorteios(numsrt - 1).Colonna(cc), ""), New Font("arial", 8, FontStyle.Regular), sfondoDiversoG, rettangoloCorr, centrostringa)
+                e.Graphics.DrawString(Format(Sorteios(numsrt - 1).Colonna(cc), ""), carattere8, sfondoDiversoG, rettangoloCorr, centrostringa)
                 e.Graphics.DrawRectangle(Pens.Black, rettangoloN)
-                e.Graphics.DrawString(Format(Sorteios(numsrt - 2).Colonna(cc), ""), New Font("arial", 8, FontStyle.Regular), Brushes.Black, rettangoloN, centrostringa)
+                e.Graphics.DrawString(Format(Sorteios(numsrt - 2).Colonna(cc), ""), carattere8, Brushes.Black, rettangoloN, centrostringa)
             End If
             'variabile che cambia in X
             x = x + (h + spaziatura)
         Next
+        carattere9.Dispose()
+        carattere8.Dispose()
+        colorepen.Dispose()
+        centrostringa.Dispose()
         ' The texts use the position in the list, while the picture captions show each draw's
         ' Numero.
         Dim numeroSorteio As Integer = CInt(NUDsorteios.Value)
