@@ -57,16 +57,17 @@ Public Class ExemploRepeticoes2G
         Dim str As New StringFormat
         str.LineAlignment = StringAlignment.Center
         str.Alignment = StringAlignment.Center
+        Using fonte9 As New Font("arial", 9, FontStyle.Regular), fonte8 As New Font("arial", 8, FontStyle.Regular)
 
         ' The spinner value n is 1-based, so the later draw is Sorteios(n - 1) and the earlier one
         ' Sorteios(n - 2). With n = 2 that is indices 1 and 0. Minimum 2 keeps the earlier index
         ' from going below zero.
         Dim indiceSorteio As Integer = NUDsorteios.Value - 1
 
-        e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(indiceSorteio - 1).Numero, ""), New Font("arial", 9, FontStyle.Regular),
+        e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(indiceSorteio - 1).Numero, ""), fonte9,
                         Brushes.Black, startY_nero, startY_int_nero + 5)
 
-        e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(indiceSorteio).Numero, ""), New Font("arial", 9, FontStyle.Regular),
+        e.Graphics.DrawString("Sorteio Nº " & Format(Sorteios(indiceSorteio).Numero, ""), fonte9,
                         Brushes.Black, startY_nero, startY_int_col + 5)
 
         Dim myRectNero As Rectangle
@@ -125,18 +126,18 @@ Public Class ExemploRepeticoes2G
 
             'scrive sopra i numeri
             Dim myRectNumSop As New Rectangle(startY_colore + distanzaX, startY_Lab, altezzaRet, altezzaRetTesto)
-            e.Graphics.DrawString("" & Format(i2 + 1, ""), New Font("arial", 9, FontStyle.Regular),
+            e.Graphics.DrawString("" & Format(i2 + 1, ""), fonte9,
             Brushes.Black, myRectNumSop, str)
 
             myRectNero = New Rectangle(startY_colore + distanzaX, startY_int_nero_Orig, altezzaRet, altezzaRetInt)
             myRectCol = New Rectangle(startY_colore, startY_int_col_orig, altezzaRet, altezzaRetInt)
 
             e.Graphics.DrawRectangle(Pens.Black, myRectNero)
-            e.Graphics.DrawString("" & Format(Sorteios(indiceSorteio - 1).Colonna(i2), ""), New Font("arial", 8, FontStyle.Regular),
+            e.Graphics.DrawString("" & Format(Sorteios(indiceSorteio - 1).Colonna(i2), ""), fonte8,
             Brushes.Black, myRectNero, str)
 
             e.Graphics.DrawRectangle(Pens.Black, myRectCol)
-            e.Graphics.DrawString("" & Format(Sorteios(indiceSorteio).Colonna(i2), ""), New Font("arial", 8, FontStyle.Regular),
+            e.Graphics.DrawString("" & Format(Sorteios(indiceSorteio).Colonna(i2), ""), fonte8,
             Brushes.Black, myRectCol, str)
 
             startY_colore += (altezzaRet + distanzaY)
@@ -152,6 +153,7 @@ Public Class ExemploRepeticoes2G
             "O filtro compara as combinações que estão sendo geradas com o último sorteio (ou o sorteio de referência). No exemplo as combinações do jogo seriam comparadas com o sorteio " & mySorteio & "."
         LabelMsg2.Text = "Entre as dezenas de 1 a 8 do sorteios " & mySorteio - 1 & " e o sorteio " & mySorteio & " tem " & contBordoNero & " dezenas repetidas." & vbCrLf &
         "Entre as dezenas de 9 a 15 do sorteios " & mySorteio - 1 & " e o sorteio " & mySorteio & " tem " & contBordoCol & " dezenas repetidas."
+        End Using
 
     End Sub
 
