@@ -149,7 +149,7 @@ Public Class ExemploRepeticoesSomaDiff
         If L.Text = "" Then
             Return ""
         End If
-        Return "   Entre os sorteios Nº" & NUDsorteios.Value - 1 & " e Nº" & NUDsorteios.Value - 2 & " a soma das subtrações foi " & x
+        Return "   Entre os sorteios Nº" & NUDsorteios.Value & " e Nº" & NUDsorteios.Value - 1 & " a soma das subtrações foi " & x
     End Function
     ''' <summary>
     ''' Draw number N is at index N - 1, so draw 5 is compared with draw 4 using Sorteios(4) and
