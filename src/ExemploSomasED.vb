@@ -206,8 +206,8 @@ Public Class ExemploSomasED
             Lsom2.Text = "______" & vbNewLine & Format(Somas1).PadLeft(2).PadRight(7) & Format(Somad1).PadLeft(2)
             Dim Lop As New Label
             Lop = PanelSomasED.Controls("Lop")
-            Diff = Somad - Somas
-            sp = Somad1 - Somas1
+            Diff = CInt(Somad) - CInt(Somas)
+            sp = CInt(Somad1) - CInt(Somas1)
             Lop.Text = Format(Somad).PadLeft(2) & " - " & Format(Somas).PadLeft(2) & " =       " & Format(Diff).PadLeft(2) & " + " & vbNewLine & vbNewLine
             Lop.Text &= Format(Somad1).PadLeft(2) & " - " & Format(Somas1).PadLeft(2) & " =       " & Format(sp).PadLeft(2) & " = " & vbNewLine & vbNewLine
             Lop.Text &= "                 ______" & vbNewLine
@@ -270,7 +270,7 @@ Public Class ExemploSomasED
         If L.Text = "" Then
             ToolTipText = ""
         Else
-            ToolTipText = "    A soma dos digitos do sorteio Nº" & NUDsorteios.Value - 1 & " foi " & x + SomasED.ElMin
+            ToolTipText = "    A soma dos digitos do sorteio Nº" & NUDsorteios.Value & " foi " & x + SomasED.ElMin
         End If
         Return ToolTipText
     End Function
