@@ -43,6 +43,7 @@ Public Class ExportaTxt
                 Catch ex As Exception
                     InviaEmailErrori(ex, "try=1", False)
                     MsgBox(ex.Message, vbCritical)
+                    Exit Sub
                 End Try
             Else
                 Exit Sub
