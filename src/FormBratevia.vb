@@ -178,6 +178,9 @@ Public Class FormBratevia
     ''' never touched.
     ''' </summary>
     Private Sub ButtonQuadrantesVioletas_Click(sender As Object, e As EventArgs) Handles ButtonQuadrantesVioletas.Click
+        If IsNothing(GruppoCondB) = True Then
+            Exit Sub
+        End If
 
         Dim Inizio As Integer
         Dim Fine As Integer
@@ -207,6 +210,9 @@ Public Class FormBratevia
     ''' Clears only the violet flags in the chosen groups and leaves the reds.
     ''' </summary>
     Private Sub ButtonLimparVioletas_Click(sender As Object, e As EventArgs) Handles ButtonLimparVioletas.Click
+        If IsNothing(GruppoCondB) = True Then
+            Exit Sub
+        End If
         Dim Inizio As Integer
         Dim Fine As Integer
         If RbTodos.Checked = True Then
@@ -278,6 +284,9 @@ Public Class FormBratevia
     ''' Marks every number that is not violet as red, keeping the violets.
     ''' </summary>
     Private Sub ButtonQuadrantesVermelhas_Click(sender As Object, e As EventArgs) Handles ButtonQuadrantesVermelhas.Click
+        If IsNothing(GruppoCondB) = True Then
+            Exit Sub
+        End If
         Dim Inizio As Integer
         Dim Fine As Integer
         If RbTodos.Checked = True Then
@@ -305,6 +314,9 @@ Public Class FormBratevia
     ''' Clears only the red flags in the chosen groups.
     ''' </summary>
     Private Sub ButtonLimparVermelhas_Click(sender As Object, e As EventArgs) Handles ButtonLimparVermelhas.Click
+        If IsNothing(GruppoCondB) = True Then
+            Exit Sub
+        End If
         Dim Inizio As Integer
         Dim Fine As Integer
         If RbTodos.Checked = True Then
