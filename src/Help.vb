@@ -58,7 +58,7 @@ Public Class Help
 
         ' If the form would run past the bottom, it goes 17 pixels above the point instead of 17
         ' below.
-        If AsseY + Me.Height > DimSchermoY Then
+        If AsseY + 17 + Me.Height > DimSchermoY Then
             YTestoHelp = AsseY - Me.Height - 17
         Else
             YTestoHelp = AsseY + 17
