@@ -110,6 +110,7 @@ Partial Public Class ImprimirPapelA4
         '************************************************************************************************
         NumeroPaginaCom = 1
         NumeroPagina3A = 1
+        NumeroPaginaInd = 1
         '************************************************************************************************
         'ho messo questo ripristino perchè se dopo aver stampato
         'qualcuno cancella i giochi sopra che è Combinato e premesse il bottone 
@@ -566,7 +567,8 @@ Partial Public Class ImprimirPapelA4
 
         ' The width of the "n -" label is measured with the same font, so the numbers start just
         ' after it.
-        Dim S As SizeF = e.Graphics.MeasureString(Ncol & " -", New Font("Arial", TestoCom, FontStyle.Regular, UnitaMisuraTestoCom(e)))
+        Using FontTesto As New Font("Arial", TestoCom, FontStyle.Regular, UnitaMisuraTestoCom(e))
+        Dim S As SizeF = e.Graphics.MeasureString(Ncol & " -", FontTesto)
 
         Dim X As Single
         Dim Y As Single
@@ -575,20 +577,21 @@ Partial Public Class ImprimirPapelA4
         ' Y is used here as a horizontal offset from the reference column, and X is the label
         ' width.
         Y = ColunaRifSxCom + 5
-        e.Graphics.DrawString(Ncol & " -", New Font("Arial", TestoCom, FontStyle.Regular, UnitaMisuraTestoCom(e)), Brushes.Black, Y + PosX, Aposta1Com + PosY)
+        e.Graphics.DrawString(Ncol & " -", FontTesto, Brushes.Black, Y + PosX, Aposta1Com + PosY)
         ' The first ten numbers go on one line and the rest on a second line SecondaRigaCom lower.
-        e.Graphics.DrawString(AssegnaAposta1_10(Col(0).Col), New Font("Arial", TestoCom, FontStyle.Regular, UnitaMisuraTestoCom(e)), Brushes.Black, Y + X + PosX, Aposta1Com + PosY)
-        e.Graphics.DrawString(AssegnaAposta11_(Col(0).Col), New Font("Arial", TestoCom, FontStyle.Regular, UnitaMisuraTestoCom(e)), Brushes.Black, Y + X + PosX, _
+        e.Graphics.DrawString(AssegnaAposta1_10(Col(0).Col), FontTesto, Brushes.Black, Y + X + PosX, Aposta1Com + PosY)
+        e.Graphics.DrawString(AssegnaAposta11_(Col(0).Col), FontTesto, Brushes.Black, Y + X + PosX, _
                     Aposta1Com + SecondaRigaCom + PosY)
 
         ' The second bet is drawn only when a second column exists, for example on the last slip
         ' when the number of games is odd.
         If Not IsNothing(Col(1).Col) Then
-            e.Graphics.DrawString(Ncol + 1 & " -", New Font("Arial", TestoCom, FontStyle.Regular, UnitaMisuraTestoCom(e)), Brushes.Black, Y + PosX, Aposta2Com + PosY)
-            e.Graphics.DrawString(AssegnaAposta1_10(Col(1).Col), New Font("Arial", TestoCom, FontStyle.Regular, UnitaMisuraTestoCom(e)), Brushes.Black, Y + X + PosX, Aposta2Com + PosY)
-            e.Graphics.DrawString(AssegnaAposta11_(Col(1).Col), New Font("Arial", TestoCom, FontStyle.Regular, UnitaMisuraTestoCom(e)), Brushes.Black, Y + X + PosX, _
+            e.Graphics.DrawString(Ncol + 1 & " -", FontTesto, Brushes.Black, Y + PosX, Aposta2Com + PosY)
+            e.Graphics.DrawString(AssegnaAposta1_10(Col(1).Col), FontTesto, Brushes.Black, Y + X + PosX, Aposta2Com + PosY)
+            e.Graphics.DrawString(AssegnaAposta11_(Col(1).Col), FontTesto, Brushes.Black, Y + X + PosX, _
                         Aposta2Com + SecondaRigaCom + PosY)
         End If
+        End Using
 
     End Sub
 #End Region
