@@ -57,10 +57,12 @@ Partial Public Class ImprimirPapelA4
         e.Graphics.FillRectangle(Brushes.Black, PosX + ColunaRifSxCom, PosY + cotas2Com, MarcaRifHCom, marcaRifPHCom)
 
         ' Tracciato delle due linee laterali.
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.1F), PosX + ColunaRifSxCom, PosY + DistanzaDalBordoCom, PosX + ColunaRifSxCom, PosY + 1 + LunghezzaRigaInAltoCom)
-        ' The bottom guide is a short horizontal line as long as one mark, set DistanzaDalBordoCom
-        ' above the bottom of the slip.
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.1F), PosX + ColunaRifSxCom, PosY + VolanteHCom - DistanzaDalBordoCom, PosX + ColunaRifSxCom + MarcaRifHCom, PosY + VolanteHCom - DistanzaDalBordoCom)
+        Using pennaLinee As New Pen(Color.Black, 0.1F)
+            e.Graphics.DrawLine(pennaLinee, PosX + ColunaRifSxCom, PosY + DistanzaDalBordoCom, PosX + ColunaRifSxCom, PosY + 1 + LunghezzaRigaInAltoCom)
+            ' The bottom guide is a short horizontal line as long as one mark, set DistanzaDalBordoCom
+            ' above the bottom of the slip.
+            e.Graphics.DrawLine(pennaLinee, PosX + ColunaRifSxCom, PosY + VolanteHCom - DistanzaDalBordoCom, PosX + ColunaRifSxCom + MarcaRifHCom, PosY + VolanteHCom - DistanzaDalBordoCom)
+        End Using
 
     End Sub
     ''' <summary>
