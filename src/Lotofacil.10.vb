@@ -293,6 +293,8 @@ Partial Public Class Lotofacil
                             ' The tooltip is built after counting, so it quotes the final cell
                             ' value.
                             LQ.AccessibleDescription = ScriveToolTipTextConsecutivi2(LQ, i, J)
+                            RemoveHandler LQ.MouseEnter, AddressOf MouseSopraLabelConsecutivi2_MouseEnter
+                            RemoveHandler LQ.MouseLeave, AddressOf MouseEsceDaLabelConsecutivi2_MouseLeave
                             AddHandler LQ.MouseEnter, AddressOf MouseSopraLabelConsecutivi2_MouseEnter
                             AddHandler LQ.MouseLeave, AddressOf MouseEsceDaLabelConsecutivi2_MouseLeave
                         Next
@@ -427,6 +429,8 @@ Partial Public Class Lotofacil
                             Dim LQ As New Label
                             LQ = PanelConsecutivos2.Controls("LQ" & Format(i, "") & "_" & Format(J, ""))
                             LQ.AccessibleDescription = ScriveToolTipTextConsecutivi2(LQ, i, J)
+                            RemoveHandler LQ.MouseEnter, AddressOf MouseSopraLabelConsecutivi2_MouseEnter
+                            RemoveHandler LQ.MouseLeave, AddressOf MouseEsceDaLabelConsecutivi2_MouseLeave
                             AddHandler LQ.MouseEnter, AddressOf MouseSopraLabelConsecutivi2_MouseEnter
                             AddHandler LQ.MouseLeave, AddressOf MouseEsceDaLabelConsecutivi2_MouseLeave
                         Next
