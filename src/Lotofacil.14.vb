@@ -138,15 +138,15 @@ Partial Public Class Lotofacil
                     If AssegnaNumeroSorteioBenete(SorteiosJalrania(n).Numero) = True Then
 
                         RepetizioniDelSorteio = 0
-                        For Y As Byte = 0 To Sorteios(n).Colonna.Length - 1  'legge i numeri e cerca nelle colonne
-                            If Sorteios(n).Colonna(Y) = SorteiosJalrania(n - 1).Colonna(Y) Then
+                        For Y As Byte = 0 To SorteiosJalrania(n).Colonna.Length - 1  'legge i numeri e cerca nelle colonne
+                            If SorteiosJalrania(n).Colonna(Y) = SorteiosJalrania(n - 1).Colonna(Y) Then
                                 RepetizioniDelSorteio += 1
 
                             End If
                         Next
                         Contatore(RepetizioniDelSorteio) += 1 ' è il numero delle volte 
 
-                        If UltimosConc <= SorteiosJalrania.Length - n Then
+                        If SorteiosJalrania.Length - n <= UltimosConc Then
                             StringaGrigliaComposta &= Format(SorteiosJalrania(n).Numero, "").PadLeft(4, " ") & " -   " & Format(RepetizioniDelSorteio, "").PadLeft(2, " ") & "|" ' scrive gli elementi della griglia...
                         End If
 
@@ -179,6 +179,8 @@ Partial Public Class Lotofacil
                     lbIndice = PanelRepMesmaP1.Controls("LrepMP1" & Format(x, ""))
                     lbIndice.Text = Contatore(x)
                     lbIndice.AccessibleDescription = ScriveToolTipTextRepMesmaP1(x)
+                    RemoveHandler lbIndice.MouseEnter, AddressOf MouseSopraLabelRepMesmaP1_MouseEnter
+                    RemoveHandler lbIndice.MouseLeave, AddressOf MouseEsceDaLabelRepMesmaP1_MouseLeave
                     AddHandler lbIndice.MouseEnter, AddressOf MouseSopraLabelRepMesmaP1_MouseEnter
                     AddHandler lbIndice.MouseLeave, AddressOf MouseEsceDaLabelRepMesmaP1_MouseLeave
 
@@ -269,6 +271,8 @@ Partial Public Class Lotofacil
                     lbIndice = PanelRepMesmaP1.Controls("LrepMP1" & Format(x, ""))
                     lbIndice.Text = Contatore(x)
                     lbIndice.AccessibleDescription = ScriveToolTipTextRepMesmaP1(x)
+                    RemoveHandler lbIndice.MouseEnter, AddressOf MouseSopraLabelRepMesmaP1_MouseEnter
+                    RemoveHandler lbIndice.MouseLeave, AddressOf MouseEsceDaLabelRepMesmaP1_MouseLeave
                     AddHandler lbIndice.MouseEnter, AddressOf MouseSopraLabelRepMesmaP1_MouseEnter
                     AddHandler lbIndice.MouseLeave, AddressOf MouseEsceDaLabelRepMesmaP1_MouseLeave
 
