@@ -99,6 +99,8 @@ Partial Public Class Lotofacil
                     ' later shows.
                     LR5.Text = ArrayRepetic(Xi)
                     LR5.AccessibleDescription = ScriveToolTipTextRepMesmaP2(Xi)
+                    RemoveHandler LR5.MouseEnter, AddressOf MouseSopraLabelRepMesmaP2_MouseEnter
+                    RemoveHandler LR5.MouseLeave, AddressOf MouseEsceDaLabelRepMesmaP2_MouseLeave
                     AddHandler LR5.MouseEnter, AddressOf MouseSopraLabelRepMesmaP2_MouseEnter
                     AddHandler LR5.MouseLeave, AddressOf MouseEsceDaLabelRepMesmaP2_MouseLeave
                 Next
@@ -189,6 +191,8 @@ Partial Public Class Lotofacil
                     LR5 = PanelRepMesmaP2.Controls("LrepMP2" & Format(Xi, ""))
                     LR5.Text = ArrayRepetic(Xi)
                     LR5.AccessibleDescription = ScriveToolTipTextRepMesmaP2(Xi)
+                    RemoveHandler LR5.MouseEnter, AddressOf MouseSopraLabelRepMesmaP2_MouseEnter
+                    RemoveHandler LR5.MouseLeave, AddressOf MouseEsceDaLabelRepMesmaP2_MouseLeave
                     AddHandler LR5.MouseEnter, AddressOf MouseSopraLabelRepMesmaP2_MouseEnter
                     AddHandler LR5.MouseLeave, AddressOf MouseEsceDaLabelRepMesmaP2_MouseLeave
                 Next
