@@ -241,6 +241,8 @@ Partial Public Class Lotofacil
                     lab2 = PanelRepeticoesC.Controls("Lc" & i)
                     lab2.Text = RepeticoesC(i)
                     lab2.AccessibleDescription = ScriveToolTipTextRepeticoesLC(i, "c", RepeticoesC(i))
+                    RemoveHandler lab2.MouseEnter, AddressOf MouseSopraLabelRepeticoesC_MouseEnter
+                    RemoveHandler lab2.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesC_MouseLeave
                     AddHandler lab2.MouseEnter, AddressOf MouseSopraLabelRepeticoesC_MouseEnter
                     AddHandler lab2.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesC_MouseLeave
                 Next
@@ -250,6 +252,8 @@ Partial Public Class Lotofacil
                     lab3 = PanelRepeticoesL.Controls("Ll" & i)
                     lab3.Text = RepeticoesL(i)
                     lab3.AccessibleDescription = ScriveToolTipTextRepeticoesLC(i, "l", RepeticoesL(i))
+                    RemoveHandler lab3.MouseEnter, AddressOf MouseSopraLabelRepeticoesL_MouseEnter
+                    RemoveHandler lab3.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesL_MouseLeave
                     AddHandler lab3.MouseEnter, AddressOf MouseSopraLabelRepeticoesL_MouseEnter
                     AddHandler lab3.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesL_MouseLeave
                 Next
@@ -407,6 +411,8 @@ Partial Public Class Lotofacil
                     ' Shows how many draws had i matching positions with their predecessor.
                     lab2.Text = RepeticoesC(i)
                     lab2.AccessibleDescription = ScriveToolTipTextRepeticoesLC(i, "c", RepeticoesC(i))
+                    RemoveHandler lab2.MouseEnter, AddressOf MouseSopraLabelRepeticoesC_MouseEnter
+                    RemoveHandler lab2.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesC_MouseLeave
                     AddHandler lab2.MouseEnter, AddressOf MouseSopraLabelRepeticoesC_MouseEnter
                     AddHandler lab2.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesC_MouseLeave
                 Next
@@ -416,6 +422,8 @@ Partial Public Class Lotofacil
                     lab3 = PanelRepeticoesL.Controls("Ll" & i)
                     lab3.Text = RepeticoesL(i)
                     lab3.AccessibleDescription = ScriveToolTipTextRepeticoesLC(i, "l", RepeticoesL(i))
+                    RemoveHandler lab3.MouseEnter, AddressOf MouseSopraLabelRepeticoesL_MouseEnter
+                    RemoveHandler lab3.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesL_MouseLeave
                     AddHandler lab3.MouseEnter, AddressOf MouseSopraLabelRepeticoesL_MouseEnter
                     AddHandler lab3.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesL_MouseLeave
                 Next
@@ -426,6 +434,7 @@ Partial Public Class Lotofacil
                 FormAguardar.Dispose()
             End If
         Catch ex As Exception
+            FormAguardar.Dispose()
             InviaEmailErrori(ex, "", False)
         End Try
     End Sub
