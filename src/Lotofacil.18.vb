@@ -511,6 +511,9 @@ Partial Public Class Lotofacil
     ''' position.
     ''' </summary>
     Public Sub DisegnaAlgarismosSX()
+        Do While PanelAlgarismosSx.Controls.Count > 0
+            PanelAlgarismosSx.Controls(0).Dispose()
+        Loop
         PanelAlgarismosSx.Controls.Clear()
         Try
             Dim W As Integer = 100
