@@ -13,6 +13,9 @@ Partial Public Class Lotofacil
     ''' </summary>
     Public Sub DisegnaAlgarismosDX()
         Try
+            For I As Integer = PanelAlgarismosDx.Controls.Count - 1 To 0 Step -1
+                PanelAlgarismosDx.Controls(I).Dispose()
+            Next
             PanelAlgarismosDx.Controls.Clear()
             Dim Lar As Integer = 40
             Dim Alt As Integer = 25
@@ -419,10 +422,10 @@ Partial Public Class Lotofacil
                         Dim Stringa As String = ""
                         For R As Byte = 0 To Algarismos.Algarismo(A).Matrice.Length - 1
                             If Algarismos.Algarismo(A).Matrice(R) = 1 Then
-                                Stringa = Stringa & Format(R, "")
-                                If R <> Algarismos.Algarismo(A).Matrice.Length - 1 Then
+                                If Stringa <> "" Then
                                     Stringa = Stringa & ", "
                                 End If
+                                Stringa = Stringa & Format(R, "")
                             End If
                         Next
                         ConcFiltrati = ConcFiltrati & "Algarismos: Algarismo (" & A & "): " &
