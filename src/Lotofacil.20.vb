@@ -509,6 +509,8 @@ Partial Public Class Lotofacil
                     lbl.Text = ArAlgSomas(i).Soma
                 End If
                 lbl.AccessibleDescription = ScriveToolTipTextAlgSomas(i)
+                RemoveHandler lbl.MouseEnter, AddressOf MouseSopraLabelAlgSomas_MouseEnter
+                RemoveHandler lbl.MouseLeave, AddressOf MouseEsceDaLabelAlgSomas_MouseLeave
                 AddHandler lbl.MouseEnter, AddressOf MouseSopraLabelAlgSomas_MouseEnter
                 AddHandler lbl.MouseLeave, AddressOf MouseEsceDaLabelAlgSomas_MouseLeave
             Next
