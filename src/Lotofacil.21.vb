@@ -85,6 +85,8 @@ Partial Public Class Lotofacil
                 ' The tooltip reads the count back from the label text, so it must be built after
                 ' the text is written just above.
                 Lb.AccessibleDescription = ScriveToolTipTextAlgSomas(j)
+                RemoveHandler Lb.MouseEnter, AddressOf MouseSopraLabelAlgSomas_MouseEnter
+                RemoveHandler Lb.MouseLeave, AddressOf MouseEsceDaLabelAlgSomas_MouseLeave
                 AddHandler Lb.MouseEnter, New EventHandler(AddressOf MouseSopraLabelAlgSomas_MouseEnter)
                 AddHandler Lb.MouseLeave, New EventHandler(AddressOf MouseEsceDaLabelAlgSomas_MouseLeave)
             Next
@@ -148,6 +150,8 @@ Partial Public Class Lotofacil
                     Lb.Text = ArAlgSomas(j).Soma
                 End If
                 Lb.AccessibleDescription = ScriveToolTipTextAlgSomas(j)
+                RemoveHandler Lb.MouseEnter, AddressOf MouseSopraLabelAlgSomas_MouseEnter
+                RemoveHandler Lb.MouseLeave, AddressOf MouseEsceDaLabelAlgSomas_MouseLeave
                 AddHandler Lb.MouseEnter, New EventHandler(AddressOf MouseSopraLabelAlgSomas_MouseEnter)
                 AddHandler Lb.MouseLeave, New EventHandler(AddressOf MouseEsceDaLabelAlgSomas_MouseLeave)
             Next
@@ -375,7 +379,7 @@ Partial Public Class Lotofacil
                 ' the recursive calls.
                 ArAlgSomas(j).Preso = True
                 If ArAlgSomas(j).Soma = ArAlgSomas(C).Soma Then
-                    If C >= CalcolaMinAlgSomme() - AlgSomas.GamaMax.Inicio And C <= CalcolaMaxAlgSomme() - AlgSomas.GamaMax.Inicio Then
+                    If j >= CalcolaMinAlgSomme() - AlgSomas.GamaMax.Inicio And j <= CalcolaMaxAlgSomme() - AlgSomas.GamaMax.Inicio Then
                         SelezionaUnaLabelAlgSomas(j)
                     End If
                     PrendeAlgSommaUguale(C)
