@@ -69,7 +69,7 @@ Partial Public Class Lotofacil
             Next
 
             Dim Pb As New PictureBox
-            Pb = PanelRepeticoes.Controls("FrecciaSomDig")
+            Pb = PanelSomaDigitos.Controls("FrecciaSomDig")
             Pb.AccessibleDescription = S1
             Pb.Visible = True
 
