@@ -285,9 +285,9 @@ Partial Public Class Lotofacil
                     ' gives 25 - 22 = 3.
                     MD = Math.Max(MD, 25 - D1)
                     Dim L As New Label
-                    ' This label index is one less than the longest run of missing numbers; a run
-                    ' of 4 goes to LMax3.
-                    L = PanelMaxDistancia.Controls("LMax" & Format(MD - 1))
+                    ' This label index is the longest run of missing numbers; a run of 4 goes to
+                    ' LMax4.
+                    L = PanelMaxDistancia.Controls("LMax" & Format(MD))
                     L.Text = M_Pares.AssegnaValoreLabel(L.Text)
                 Next
                 For J As Byte = 0 To MaxDistanza.MaxD.Length - 1
