@@ -421,6 +421,8 @@ Partial Public Class Lotofacil
                 Label = PanelPuloPosTotais.Controls("LPuloPosT" & Format(N, ""))
                 Label.Text = VetQuantita(N)
                 Label.AccessibleDescription = ScriveToolTipTextPuloPosTotais(N)
+                RemoveHandler Label.MouseEnter, AddressOf MouseSopraLabelPuloPosTotais_MouseEnter
+                RemoveHandler Label.MouseLeave, AddressOf MouseEsceDaLabelPuloPosTotais_MouseLeave
                 AddHandler Label.MouseEnter, AddressOf MouseSopraLabelPuloPosTotais_MouseEnter
                 AddHandler Label.MouseLeave, AddressOf MouseEsceDaLabelPuloPosTotais_MouseLeave
             Next
@@ -487,6 +489,8 @@ Partial Public Class Lotofacil
                 ' ScriveToolTipTextPuloPosTotais reads the count back from this label.
                 Label.Text = VetQuantita(N)
                 Label.AccessibleDescription = ScriveToolTipTextPuloPosTotais(N)
+                RemoveHandler Label.MouseEnter, AddressOf MouseSopraLabelPuloPosTotais_MouseEnter
+                RemoveHandler Label.MouseLeave, AddressOf MouseEsceDaLabelPuloPosTotais_MouseLeave
                 AddHandler Label.MouseEnter, AddressOf MouseSopraLabelPuloPosTotais_MouseEnter
                 AddHandler Label.MouseLeave, AddressOf MouseEsceDaLabelPuloPosTotais_MouseLeave
             Next
