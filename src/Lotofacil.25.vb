@@ -77,7 +77,7 @@ Partial Public Class Lotofacil
             Next
             Dim PbFrecciaQuad As New PictureBox
             PbFrecciaQuad = PanelQuadrantesFiltro.Controls("FrecciaQuad")
-            PbFrecciaQuad.AccessibleDescription = "Quantidade de quadrantes"
+            PbFrecciaQuad.AccessibleDescription = Filtro
             PbFrecciaQuad.Visible = True
             Dim LblQuad As New Label
             ' After the loop, TotaleQuadrantiDelConcorso holds the count for the last draw that
@@ -92,6 +92,8 @@ Partial Public Class Lotofacil
                     La = PanelQuadrantesFiltro.Controls("Lquad" & Format(k, ""))
                     La.Text = TotQuadrantiUguali(k)
                     La.AccessibleDescription = ScriveToolTipTextQuadrantes(k)
+                    RemoveHandler La.MouseEnter, AddressOf MouseSopraLabelQuadrantess_MouseEnter
+                    RemoveHandler La.MouseLeave, AddressOf MouseEsceDaLabelQuadrantes_MouseLeave
                     AddHandler La.MouseEnter, AddressOf MouseSopraLabelQuadrantess_MouseEnter
                     AddHandler La.MouseLeave, AddressOf MouseEsceDaLabelQuadrantes_MouseLeave
                 Next
@@ -150,7 +152,7 @@ Partial Public Class Lotofacil
             End Try
             Try
                 For i2 As Integer = 0 To SorteiosJalrania.Length - 1
-                    If AssegnaNumeroSorteioBenete(Sorteios(i2).Numero) Then
+                    If AssegnaNumeroSorteioBenete(SorteiosJalrania(i2).Numero) Then
                         TotaleQuadrantiDelConcorso = 0
                         For k As Byte = 0 To Quadrantes.Numeros.Count - 1
                             Totale4 = 0
@@ -195,6 +197,8 @@ Partial Public Class Lotofacil
                     La = PanelQuadrantesFiltro.Controls("Lquad" & Format(k, ""))
                     La.Text = TotQuadrantiUguali(k)
                     La.AccessibleDescription = ScriveToolTipTextQuadrantes(k)
+                    RemoveHandler La.MouseEnter, AddressOf MouseSopraLabelQuadrantess_MouseEnter
+                    RemoveHandler La.MouseLeave, AddressOf MouseEsceDaLabelQuadrantes_MouseLeave
                     AddHandler La.MouseEnter, AddressOf MouseSopraLabelQuadrantess_MouseEnter
                     AddHandler La.MouseLeave, AddressOf MouseEsceDaLabelQuadrantes_MouseLeave
                 Next
