@@ -209,8 +209,9 @@ Partial Public Class Lotofacil
                     ' because that function reads the label's text to build the description.
                     q1.Text = vet(I)
                     q1.AccessibleDescription = ScriveToolTipTextQuadrantesRep_QualquerP(I)
-                    ' Handlers are added on every call. Repeats only set the same description text
-                    ' again.
+                    ' Handlers from an earlier call are removed first, so each label keeps one pair.
+                    RemoveHandler q1.MouseEnter, AddressOf MouseSopraLabelQuadrantesRep_QualquerP_MouseEnter
+                    RemoveHandler q1.MouseLeave, AddressOf MouseEsceDaLabelQuadrantesRep_QualquerP_MouseLeave
                     AddHandler q1.MouseEnter, AddressOf MouseSopraLabelQuadrantesRep_QualquerP_MouseEnter
                     AddHandler q1.MouseLeave, AddressOf MouseEsceDaLabelQuadrantesRep_QualquerP_MouseLeave
                 Next
@@ -321,6 +322,8 @@ Partial Public Class Lotofacil
                     q1 = PanelQuadrantesFiltro_Repeticoes_QualquerP.Controls("LquadRepQP" & Format(I, ""))
                     q1.Text = vet(I)
                     q1.AccessibleDescription = ScriveToolTipTextQuadrantesRep_QualquerP(I)
+                    RemoveHandler q1.MouseEnter, AddressOf MouseSopraLabelQuadrantesRep_QualquerP_MouseEnter
+                    RemoveHandler q1.MouseLeave, AddressOf MouseEsceDaLabelQuadrantesRep_QualquerP_MouseLeave
                     AddHandler q1.MouseEnter, AddressOf MouseSopraLabelQuadrantesRep_QualquerP_MouseEnter
                     AddHandler q1.MouseLeave, AddressOf MouseEsceDaLabelQuadrantesRep_QualquerP_MouseLeave
                 Next
