@@ -78,6 +78,8 @@ Partial Public Class Lotofacil
 
                 ' ScriveToolTipTextDuplas reads LB.Text, so the text must be set before this call.
                 LB.AccessibleDescription = ScriveToolTipTextDuplas(T)
+                RemoveHandler LB.MouseEnter, AddressOf MouseSopraLabelDuplas_MouseEnter
+                RemoveHandler LB.MouseLeave, AddressOf MouseEsceDaLabelDuplas_MouseLeave
                 AddHandler LB.MouseEnter, AddressOf MouseSopraLabelDuplas_MouseEnter
                 AddHandler LB.MouseLeave, AddressOf MouseEsceDaLabelDuplas_MouseLeave
             Next
@@ -178,6 +180,8 @@ Partial Public Class Lotofacil
                 End If
 
                 LB.AccessibleDescription = ScriveToolTipTextDuplas(T)
+                RemoveHandler LB.MouseEnter, AddressOf MouseSopraLabelDuplas_MouseEnter
+                RemoveHandler LB.MouseLeave, AddressOf MouseEsceDaLabelDuplas_MouseLeave
                 AddHandler LB.MouseEnter, AddressOf MouseSopraLabelDuplas_MouseEnter
                 AddHandler LB.MouseLeave, AddressOf MouseEsceDaLabelDuplas_MouseLeave
             Next
@@ -498,6 +502,8 @@ Partial Public Class Lotofacil
                 ' Unlike the duplas version, every count is shown here with no blanking above 14.
                 LB.Text = TotSequenze(T)
                 LB.AccessibleDescription = ScriveToolTipTextSeq(T)
+                RemoveHandler LB.MouseEnter, AddressOf MouseSopraLabelSeq_MouseEnter
+                RemoveHandler LB.MouseLeave, AddressOf MouseEsceDaLabelSeq_MouseLeave
                 AddHandler LB.MouseEnter, AddressOf MouseSopraLabelSeq_MouseEnter
                 AddHandler LB.MouseLeave, AddressOf MouseEsceDaLabelSeq_MouseLeave
             Next
