@@ -85,6 +85,8 @@ Partial Public Class Lotofacil
                 ' ScriveToolTipTextSeq reads the label's Text, so this must follow the line above
                 ' that fills it.
                 Lseq.AccessibleDescription = ScriveToolTipTextSeq(Nc)
+                RemoveHandler Lseq.MouseEnter, AddressOf MouseSopraLabelSeq_MouseEnter
+                RemoveHandler Lseq.MouseLeave, AddressOf MouseEsceDaLabelSeq_MouseLeave
                 AddHandler Lseq.MouseEnter, AddressOf MouseSopraLabelSeq_MouseEnter
                 AddHandler Lseq.MouseLeave, AddressOf MouseEsceDaLabelSeq_MouseLeave
             Next
@@ -524,9 +526,13 @@ Partial Public Class Lotofacil
                 llabMin.AccessibleDescription = ScriveToolTipTextPont(Mm)
                 LlabMax.AccessibleDescription = ScriveToolTipTextPont(Mm)
 
+                RemoveHandler llabMin.MouseEnter, AddressOf MouseSopraLabelPontMin_MouseEnter
+                RemoveHandler llabMin.MouseLeave, AddressOf MouseEsceDaLabelPontMin_MouseLeave
                 AddHandler llabMin.MouseEnter, AddressOf MouseSopraLabelPontMin_MouseEnter
                 AddHandler llabMin.MouseLeave, AddressOf MouseEsceDaLabelPontMin_MouseLeave
 
+                RemoveHandler LlabMax.MouseEnter, AddressOf MouseSopraLabelPontMax_MouseEnter
+                RemoveHandler LlabMax.MouseLeave, AddressOf MouseEsceDaLabelPontMax_MouseLeave
                 AddHandler LlabMax.MouseEnter, AddressOf MouseSopraLabelPontMax_MouseEnter
                 AddHandler LlabMax.MouseLeave, AddressOf MouseEsceDaLabelPontMax_MouseLeave
 
