@@ -140,6 +140,10 @@ Partial Public Class Lotofacil
                 ' are written above.
                 L1.AccessibleDescription = ScriveToolTipTextPont(I)
                 L2.AccessibleDescription = ScriveToolTipTextPont(I)
+                RemoveHandler L1.MouseEnter, AddressOf MouseSopraLabelPontMin_MouseEnter
+                RemoveHandler L1.MouseLeave, AddressOf MouseEsceDaLabelPontMin_MouseLeave
+                RemoveHandler L2.MouseEnter, AddressOf MouseSopraLabelPontMax_MouseEnter
+                RemoveHandler L2.MouseLeave, AddressOf MouseEsceDaLabelPontMax_MouseLeave
                 AddHandler L1.MouseEnter, AddressOf MouseSopraLabelPontMin_MouseEnter
                 AddHandler L1.MouseLeave, AddressOf MouseEsceDaLabelPontMin_MouseLeave
                 AddHandler L2.MouseEnter, AddressOf MouseSopraLabelPontMax_MouseEnter
@@ -255,6 +259,8 @@ Partial Public Class Lotofacil
     Sub AssegnaNudPontuacao()
         ' Both ends must be above zero to restore a saved range.
         If Not IsNothing(Sorteios) And Pontuacao.ConcursoInicio > 0 And Pontuacao.ConcursoFim > 0 Then
+            Dim Inicio As Decimal = Pontuacao.ConcursoInicio
+            Dim Fim As Decimal = Pontuacao.ConcursoFim
             NudPontInicio.Minimum = 1
             NudPontInicio.Maximum = Sorteios.Length
             NudPontFim.Minimum = 1
@@ -264,8 +270,8 @@ Partial Public Class Lotofacil
             ' outside Minimum..Maximum. A saved start or end above Sorteios.Length still throws
             ' here. Setting Value also raises ValueChanged, which writes the same number back to
             ' Pontuacao.
-            NudPontInicio.Value = Pontuacao.ConcursoInicio
-            NudPontFim.Value = Pontuacao.ConcursoFim
+            NudPontInicio.Value = Inicio
+            NudPontFim.Value = Fim
         ElseIf Not IsNothing(Sorteios) And Pontuacao.ConcursoInicio = 0 And Pontuacao.ConcursoFim = 0 Then
             NudPontInicio.Minimum = 1
             NudPontInicio.Maximum = Sorteios.Length
