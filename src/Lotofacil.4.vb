@@ -175,9 +175,7 @@ Partial Public Class Lotofacil
             LabelReduzindo.Text = "Reduzindo números.."
             LabelReduzindo.Refresh()
             CombinazioniElaborateLF = 0
-            ' Shows Count − 1, to match the progress bar's maximum rather than the number of
-            ' items.
-            LabelTotali.Text = ListaColRid.Count - 1
+            LabelTotali.Text = ListaColRid.Count
             LabelTotali.Refresh()
             'Atualiza a informação no labelelaborate
             LabelElaborate.Text = CombinazioniElaborateLF
@@ -241,14 +239,15 @@ Partial Public Class Lotofacil
 
     Public Function VerificaElaborazioneTerminata() As Boolean
         Try
-            Dim LReader As New StreamReader(TextBoxCaricaPercorsoReduzidos.Text)
             Dim ElaboraTerminated As Boolean
+            Using LReader As New StreamReader(TextBoxCaricaPercorsoReduzidos.Text)
 
             ' The first line is converted to Boolean. Text that cannot be converted throws, and
             ' the Catch then rejects the file.
             ElaboraTerminated = LReader.ReadLine
             LReader.Close()
             LReader.Dispose()
+            End Using
             'Verifica se a elaboraçao que gerou o arquivo reduzido foi terminada
             If Not ElaboraTerminated Then
                 ' The question is asked only when the path text has changed since the last answer.
@@ -357,7 +356,7 @@ Partial Public Class Lotofacil
                     Return False
                 End If
             End If
-            Dim LReader As New StreamReader(TextBoxCaricaPercorsoReduzidos.Text)
+            Using LReader As New StreamReader(TextBoxCaricaPercorsoReduzidos.Text)
             Dim Dummy As Boolean
             Dim Padrao As String
             Dim DummyN1 As Byte
@@ -393,6 +392,7 @@ Partial Public Class Lotofacil
             LReader.Close()
             LReader.Dispose()
             Return True
+            End Using
         Catch ex As Exception
             InviaEmailErrori(ex, "NomeFileReduzido=" & TextBoxCaricaPercorsoReduzidos.Text, False)
             MsgBox("Mensagem de erro!" & vbCr & vbCr & ex.Message, MsgBoxStyle.Critical)
@@ -438,7 +438,7 @@ Partial Public Class Lotofacil
             ' The system is marked as changed before reading starts, even if the run is stopped
             ' partway through.
             SistemaModificatoLF = True
-            Dim LReader As New StreamReader(TextBoxCaricaPercorsoReduzidos.Text)
+            Using LReader As New StreamReader(TextBoxCaricaPercorsoReduzidos.Text)
             Dim Dummy As Boolean
             Dim DummyN1 As Byte
             Dim LinhaColPassou As String
@@ -479,7 +479,7 @@ Partial Public Class Lotofacil
                 If Pos Mod 100 = 0 Then
                     Application.DoEvents()
                     If Termina Then
-                        If MsgBox("Elaboração interrompida pelo usuário..", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical) = MsgBoxResult.Ok Then Exit Sub
+                        If MsgBox("Elaboração interrompida pelo usuário..", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical) = MsgBoxResult.Ok Then LReader.Close() : Exit Sub
                         Termina = False
                     End If
                 End If
@@ -508,6 +508,7 @@ Partial Public Class Lotofacil
                 End If
             End While
             LReader.Close() : LReader.Dispose()
+            End Using
         Catch ex As Exception
             Dim Err As String = ""
             Err &= "NomeFileReduzido=" & TextBoxCaricaPercorsoReduzidos.Text
