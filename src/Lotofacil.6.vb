@@ -194,7 +194,7 @@ Partial Public Class Lotofacil
                     LabelReduzindo.Text = "Reduzindo números.."
                     LabelReduzindo.Refresh()
                     CombinazioniElaborateLF = 0
-                    LabelTotali.Text = ListaColRid.Count - 1
+                    LabelTotali.Text = ListaColRid.Count
                     LabelTotali.Refresh()
                     LabelElaborate.Text = CombinazioniElaborateLF
                     LabelElaborate.Refresh()
