@@ -29,6 +29,9 @@ Partial Public Class Lotofacil
 
         ' The old groups are removed first. Otherwise a redraw would add a second "boxB0" and
         ' "boxB1", and the lookup by name would find the old one.
+        For i As Integer = PanelCondizionamentoB.Controls.Count - 1 To 0 Step -1
+            PanelCondizionamentoB.Controls(i).Dispose()
+        Next
         PanelCondizionamentoB.Controls.Clear()
 
         Dim GroupCondWidth As Integer = (PanelCondizionamentoB.Width - 15)
@@ -120,7 +123,7 @@ Partial Public Class Lotofacil
                 DelOrdCond.Cursor = Cursors.Hand
                 AddHandler DelOrdCond.Click, AddressOf DeleteBoxB_Click
                 DelOrdCond.Name = "Del" & Format(comb, "")
-                DelOrdCond.Location = New Point((CondGroup.Width - 80) * FW, DelLeft * FH)
+                DelOrdCond.Location = New Point((GroupCondWidth - 80) * FW, DelLeft * FH)
                 DelOrdCond.AccessibleName = comb
                 DelOrdCond.AutoSize = True
 
