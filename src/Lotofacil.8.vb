@@ -661,6 +661,11 @@ Partial Public Class Lotofacil
 
         EliminarGrupos.NomeFiltro = "Combinadas"
 
+        If IsNothing(GruppoCondB) Then
+            MsgBox("Não existem grupos!", MsgBoxStyle.Exclamation)
+            Return
+        End If
+
         EliminarGrupos.MaxNud = GruppoCondB.Length
 
         If EliminarGrupos.ShowDialog = Windows.Forms.DialogResult.OK Then
