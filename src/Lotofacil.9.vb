@@ -162,7 +162,7 @@ Partial Public Class Lotofacil
                 Noran.Cursor = Cursors.Hand
                 AddHandler Noran.Click, AddressOf DeleteBoxAf_Click
                 Noran.Name = "DelAf" & Format(i, "")
-                Noran.Location = New Point((GrBoxGr.Width - 80) * FW, LeftDelBox * FH)
+                Noran.Location = New Point(GrBoxGr.Width - 80 * FW, LeftDelBox * FH)
                 Noran.AccessibleName = i
                 Noran.AutoSize = True
                 er = i & ".5"
