@@ -785,7 +785,8 @@ Module M_AsteriscoTabControls
 
         Dim FiltroEstRep2G_1_8 = Repeticoes2G.Grupo1_8.Ativo
         Dim FiltroEstRep2G_9_15 = Repeticoes2G.Grupo9_15.Ativo
-        Dim FiltroEstRep2G = FiltroEstRep2G_1_8 Or
+        Dim FiltroEstRep2G = M_AtivaFiltroRep2G Or
+                             FiltroEstRep2G_1_8 Or
                              FiltroEstRep2G_9_15
 
 
@@ -940,7 +941,8 @@ Module M_AsteriscoTabControls
         Dim FiltroEst_Grupos10 = Lotofacil.CbAtivarFiltroEstGrupos10.Checked
 
         Dim FiltroEst_Duques = M_Duques.Duques.Ativo Or
-                                Lotofacil.CbAtivarFiltroEstDuques.Checked
+                                Lotofacil.CbAtivarFiltroEstDuques.Checked Or
+                                Lotofacil.CbAtivarFiltroEstDuquesGeral.Checked
 
         Dim FiltroEst_DuquesTotali = M_Duques.DuquesTotais.Ativo
 
