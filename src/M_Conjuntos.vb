@@ -287,7 +287,7 @@ Module M_Conjuntos
                             For S2 As Byte = 0 To Conjuntos.Conjuntos(S).Grupos(S1).NumeriCond.Length - 1
                                 If Conjuntos.Conjuntos(S).Grupos(S1).NumeriCond(S2) > 0 Then
                                     Dim S3 As Byte = S2 + 1
-                                    If Array.IndexOf(Sorteios(I).Colonna, S3) <> -1 Then
+                                    If Array.IndexOf(SorteiosL(I).Colonna, S3) <> -1 Then
                                         SorRichiesti = SorRichiesti + 1
                                     End If
                                 End If
@@ -545,7 +545,7 @@ Module M_Conjuntos
                             For S2 As Byte = 0 To Conjuntos.Conjuntos(S).Grupos(S1).NumeriCond.Length - 1
                                 If Conjuntos.Conjuntos(S).Grupos(S1).NumeriCond(S2) > 0 Then
                                     Dim S3 As Byte = S2 + 1
-                                    If Array.IndexOf(Sorteios(I).Colonna, S3) <> -1 Then
+                                    If Array.IndexOf(SorteiosL(I).Colonna, S3) <> -1 Then
                                         SorRichiesti = SorRichiesti + 1
                                     End If
                                 End If
