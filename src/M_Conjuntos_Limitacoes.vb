@@ -139,7 +139,7 @@ ProsCa:     Next
     ''' Empties every conjunto's limit list even when the file has no such section. Files with
     ''' VerFile below 72 stop there.
     ''' </summary>
-    Public Sub CaricaLimitacoes(SR As StreamReader, VerFile As Byte, SS1 As String)
+    Public Sub CaricaLimitacoes(SR As StreamReader, VerFile As Byte, ByRef SS1 As String)
         If Not Conjuntos.Conjuntos Is Nothing Then
             For K1 As Integer = 0 To Conjuntos.Conjuntos.Length - 1
                 Conjuntos.Conjuntos(K1).Limitacoes.ListaLimitacoes = New List(Of TipoConjuntoLimitacoes)
