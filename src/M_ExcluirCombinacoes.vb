@@ -48,6 +48,8 @@ Module M_ExcluirCombinacoes
                         End If
                     Next
 
+                    If Combinacao Is Nothing Then Continue For
+
                     Dim newComb As TipoListaExcluirLista
                     newComb.Sorteio = ExcluirCombinacoes.DGVexcluir.Rows(x).Cells("Id").Value
                     newComb.Colonna = String.Join("-", Combinacao)
