@@ -285,9 +285,9 @@ Module M_GruposPorPosicao
                 ' handlers reverse this mapping as G = ElFiltroGruposPares - slot.
                 For Cgr As Integer = ElFiltroGruposPares To ElFiltroGruposPares - 1 Step -1
                     ' With a single group ElFiltroGruposPares is 0, so the second pass reaches
-                    ' -1. Exit Sub leaves the method here, and the M_ControllaGruposPorPosicao
-                    ' call after the Try block is not reached on that path.
-                    If Cgr = -1 Then Exit Sub
+                    ' -1. Exit For leaves the loop here, and the M_ControllaGruposPorPosicao
+                    ' call after the Try block still runs on that path.
+                    If Cgr = -1 Then Exit For
                     Dim GruppiPP As New GroupBox
                     GruppiPP = CType(Lotofacil.PanelGruposPares.Controls("GBGruposPares" & gb), GroupBox)
                     GruppiPP.Text = GruposPPosicao.Grupos(Cgr).Titolo
@@ -609,9 +609,10 @@ Module M_GruposPorPosicao
                 End If
 
                 ' A group counts as active only with at least one position and at least one
-                ' filter. ElaboraGruposPorPosicao and VerificaFiltriGruposPosicao test the
-                ' per-filter flags, not Grupos(G).Ativo, so a filter on a group with no
-                ' positions is still evaluated, with every count at zero.
+                ' filter. ElaboraGruposPorPosicao skips groups that are not active, while
+                ' VerificaFiltriGruposPosicao tests the per-filter flags, not Grupos(G).Ativo,
+                ' so there a filter on a group with no positions is still evaluated, with
+                ' every count at zero.
                 If PosizioniSelecionate And (GruposPPosicao.Grupos(G).FiltroDezenas.Ativo Or GruposPPosicao.Grupos(G).FiltroPares.Ativo Or
                     GruposPPosicao.Grupos(G).FiltroNovefora.Ativo Or
                     GruposPPosicao.Grupos(G).FiltroRepeticoesQP.Ativo Or
@@ -654,6 +655,7 @@ Module M_GruposPorPosicao
         'Gruppo per posizione	
         If GruposPPosicao.Ativo Then
             For G As Integer = 0 To GruposPPosicao.Grupos.Length - 1
+                If Not GruposPPosicao.Grupos(G).Ativo Then Continue For
                 If GruposPPosicao.Grupos(G).FiltroDezenas.Ativo Then
                     Dim DezeneSelez As New List(Of Byte)
                     'Controllo FiltroDezenas	
@@ -770,10 +772,12 @@ Module M_GruposPorPosicao
                     For CF As Byte = 0 To Col.Length - 1
                         If GruposPPosicao.Grupos(G).Posicoes(CF) = 1 Then SommaCaloclate += Col(CF)
                     Next
-                    ' TrovaSomma returns 0 when the sum is not listed, so an unlisted sum is
-                    ' judged by the flag of FiltroSomas(0). AtivarSomas is only true when
-                    ' FiltroSomas exists, so there is always an array to index.
-                    If GruposPPosicao.Grupos(G).FiltroSomas(TrovaSomma(SommaCaloclate, G)).UnoOuZero = 0 Then
+                    ' TrovaSomma returns 0 when the sum is not listed, so the entry found is
+                    ' also compared with the sum and an unlisted sum fails. AtivarSomas is only
+                    ' true when FiltroSomas exists, so there is always an array to index.
+                    Dim IndSomma As Integer = TrovaSomma(SommaCaloclate, G)
+                    If GruposPPosicao.Grupos(G).FiltroSomas(IndSomma).ValoreSomma <> SommaCaloclate Or
+                        GruposPPosicao.Grupos(G).FiltroSomas(IndSomma).UnoOuZero = 0 Then
                         PassoGruppi = False
                         Exit For
                     End If
@@ -818,6 +822,7 @@ Module M_GruposPorPosicao
                 If Sorteios(CInt(Lotofacil.NUDsorteioDeReferenciaPosicaoRep.Value - 1)).Numero = ConcN Then ca &= "Grupos por posição - Repetições - O sorteio que está sendo verificado é igual ao sorteio de referência." & vbCrLf
             End If
             For G As Integer = 0 To GruposPPosicao.Grupos.Length - 1
+                If Not GruposPPosicao.Grupos(G).Ativo Then Continue For
                 If GruposPPosicao.Grupos(G).FiltroDezenas.Ativo Then
                     Dim DezeneSel As New List(Of Byte)
                     'Controllo FiltroDezenas	
@@ -927,7 +932,9 @@ Module M_GruposPorPosicao
                     For CF As Byte = 0 To ColSorteio.Length - 1
                         If GruposPPosicao.Grupos(G).Posicoes(CF) = 1 Then SommaPos += ColSorteio(CF)
                     Next
-                    If GruposPPosicao.Grupos(G).FiltroSomas(TrovaSomma(SommaPos, G)).UnoOuZero = 0 Then _
+                    Dim IndSomma As Integer = TrovaSomma(SommaPos, G)
+                    If GruposPPosicao.Grupos(G).FiltroSomas(IndSomma).ValoreSomma <> SommaPos Or
+                        GruposPPosicao.Grupos(G).FiltroSomas(IndSomma).UnoOuZero = 0 Then _
                         ca &= "Grupos por posição - Somas - " & GruposPPosicao.Grupos(G).Titolo & ": Selecionados " &
                             VerificaFiltri.QuantidadeFiltroSomasGruposPares(G) & " - No sorteio saiu " & SommaPos & vbCrLf
 
