@@ -153,8 +153,10 @@ Module M_Interrupcoes
                     Dim Lin As New Label
                     Lin = Lotofacil.PanelInterrupcoes.Controls("Intp" & Format(N, ""))
                     Lin.AccessibleDescription = ScriveToolTipTextInterrupcoes(N)
-                    AddHandler Lin.MouseEnter, AddressOf MouseSopraLabelInterrupcoes_MouseEnter
-                    AddHandler Lin.MouseLeave, AddressOf MouseEsceDaLabelInterrupcoes_MouseLeave
+                    If Not Interrupcoes.EstatisticaBaixada Then
+                        AddHandler Lin.MouseEnter, AddressOf MouseSopraLabelInterrupcoes_MouseEnter
+                        AddHandler Lin.MouseLeave, AddressOf MouseEsceDaLabelInterrupcoes_MouseLeave
+                    End If
                 Next
                 Interrupcoes.EstatisticaBaixada = True
             End If     'If Not IsNothing(Sorteios) 
