@@ -483,6 +483,7 @@ Module M_Naipes
                 End If
             Next
         Catch ex As Exception
+            InviaEmailErrori(ex, "", False)
         End Try
     End Sub
 
