@@ -124,11 +124,11 @@ Module M_NoveFora
             If x1 Mod 10 = 0 Then BoxFiltroEstatisticas.Barra.Value = W
             W += 1
             Rem crea nove fora 1
-            Novefora1 = CalcolaNovefora(1, 5, Sorteios(x1).Colonna)
+            Novefora1 = CalcolaNovefora(1, 5, NovoS(x1).Colonna)
             Rem crea nove fora 2
-            Novefora2 = CalcolaNovefora(6, 10, Sorteios(x1).Colonna)
+            Novefora2 = CalcolaNovefora(6, 10, NovoS(x1).Colonna)
             Rem crea nove fora 3
-            Novefora3 = CalcolaNovefora(11, 15, Sorteios(x1).Colonna)
+            Novefora3 = CalcolaNovefora(11, 15, NovoS(x1).Colonna)
             Rem crea stringa controllo con i tre nove fora
             NF = Novefora1 & "-" & Novefora2 & "-" & Novefora3
             BoxFiltroEstatisticas.VerificaFiltroEstGeral(NF, NovoS(x1).Numero)
@@ -274,7 +274,7 @@ Module M_NoveFora
                     TempN.Selecionado = Val(Str4(1))
                     TempN.StringaEst = Str3(1)
                     TempN.ListaSorteios = New List(Of Integer)
-                    Dim Str5() = Str3(2).Split("|")
+                    Dim Str5() = Str3(2).Split(New Char() {"|"c}, StringSplitOptions.RemoveEmptyEntries)
                     For x3 As Integer = 0 To Str5.Length - 1
                         TempN.ListaSorteios.Add(Val(Str5(x3)))
                     Next
@@ -322,7 +322,7 @@ Module M_NoveFora
                     If FiltroEstNovefora.ListaFiltro(x).Selecionado = 0 Then ' 0 non selezionata / non uscita / 1 selezionato
                         ' Element 0 is the newest draw when the list was built by
                         ' CreaFiltroEstNovefora.
-                        Dim Sorteio As String = Format(FiltroEstNovefora.ListaFiltro(x).ListaSorteios(0), "")
+                        Dim Sorteio As String = If(FiltroEstNovefora.ListaFiltro(x).ListaSorteios.Count > 0, Format(FiltroEstNovefora.ListaFiltro(x).ListaSorteios(0), ""), "")
                         Str = "Filtro Estatísticas Nove fora: Combinação " & NF & ", saiu no sorteio " & Sorteio & " - Combinação não selecionada." & vbNewLine
                     End If
                 End If
@@ -565,6 +565,8 @@ Module M_NoveFora
                 LabelX.Text = NovFora(x)
             End If
             LabelX.AccessibleDescription = M_NoveFora.ScriveToolTipTextNovesFora(x)
+            RemoveHandler LabelX.MouseEnter, AddressOf M_NoveFora.MouseSopraLabelNovesFora_MouseEnter
+            RemoveHandler LabelX.MouseLeave, AddressOf M_NoveFora.MouseEsceDaLabelNovesFora_MouseLeave
             AddHandler LabelX.MouseEnter, AddressOf M_NoveFora.MouseSopraLabelNovesFora_MouseEnter
             AddHandler LabelX.MouseLeave, AddressOf M_NoveFora.MouseEsceDaLabelNovesFora_MouseLeave
         Next
@@ -637,6 +639,8 @@ Module M_NoveFora
             ' The label text is set before this call because ScriveToolTipTextNovesFora reads the
             ' count back from it.
             LabelX.AccessibleDescription = M_NoveFora.ScriveToolTipTextNovesFora(x)
+            RemoveHandler LabelX.MouseEnter, AddressOf M_NoveFora.MouseSopraLabelNovesFora_MouseEnter
+            RemoveHandler LabelX.MouseLeave, AddressOf M_NoveFora.MouseEsceDaLabelNovesFora_MouseLeave
             AddHandler LabelX.MouseEnter, AddressOf M_NoveFora.MouseSopraLabelNovesFora_MouseEnter
             AddHandler LabelX.MouseLeave, AddressOf M_NoveFora.MouseEsceDaLabelNovesFora_MouseLeave
         Next
@@ -656,10 +660,10 @@ Module M_NoveFora
         Else
             NovS = Sorteios
         End If
-        For X1 As Integer = 0 To ModuleGlobale.Sorteios.Length - 1
+        For X1 As Integer = 0 To NovS.Length - 1
             Dim Som As Integer = 0
-            For x2 As Byte = 0 To ModuleGlobale.Sorteios(X1).Colonna.Length - 1
-                Som += ModuleGlobale.Sorteios(X1).Colonna(x2)
+            For x2 As Byte = 0 To NovS(X1).Colonna.Length - 1
+                Som += NovS(X1).Colonna(x2)
             Next
             Dim StringaSomma As String = Format(Som, "")
             NumeroMag = 0
@@ -669,7 +673,7 @@ Module M_NoveFora
             If NumeroMag >= 9 Then
                 NumeroMag = Leva9(NumeroMag)
             End If
-            StringaPicture &= Format(ModuleGlobale.Sorteios(X1).Numero, "") & "*" & NumeroMag & "|"
+            StringaPicture &= Format(NovS(X1).Numero, "") & "*" & NumeroMag & "|"
         Next
         Return Str & "@" & StringaPicture
     End Function
@@ -777,10 +781,10 @@ Module M_NoveFora
                 Dim Selezionati As String = ""
                 For x As Byte = 0 To NovesFora.NovesF.Length - 1
                     If NovesFora.NovesF(x) = 1 Then
-                        Selezionati &= Format(x, "")
-                        If x <> NovesFora.NovesF.Length - 1 Then
+                        If Selezionati <> "" Then
                             Selezionati &= ", "
                         End If
+                        Selezionati &= Format(x, "")
                     End If
                 Next
                 Str &= "Noves fora: Selecionados " & Selezionati & " - No sorteio saiu " & NF1 & vbNewLine
