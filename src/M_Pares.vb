@@ -187,7 +187,7 @@ Module M_Pares
                     F.Selecionado = Val(Part(1))
                     F.StringaEst = Parti(1)
                     F.ListaSorteios = New List(Of Integer)
-                    Dim PArt2 = Parti(2).Split("|")
+                    Dim PArt2 = Parti(2).Split(New String() {"|"}, StringSplitOptions.RemoveEmptyEntries)
                     For j = 0 To PArt2.Length - 1
                         F.ListaSorteios.Add(Val(PArt2(j)))
                     Next
@@ -227,7 +227,7 @@ Module M_Pares
                     If FiltroEstPares.ListaFiltro(k).Selecionado = 0 Then
                         ' The message names the first draw in ListaSorteios, which is the highest
                         ' index in the range when the list was built.
-                        Dim V As String = Format(FiltroEstPares.ListaFiltro(k).ListaSorteios(0))
+                        Dim V As String = If(FiltroEstPares.ListaFiltro(k).ListaSorteios.Count > 0, Format(FiltroEstPares.ListaFiltro(k).ListaSorteios(0)), "")
                         Fil = "Filtro Estatísticas Pares: Combinação " & TopF & ", saiu no sorteio " & V & " - Combinação não selecionada." & vbCrLf
                     End If
                 End If
@@ -363,6 +363,8 @@ Module M_Pares
                     Dim La As New Label
                     La = Lotofacil.PanelPares.Controls("LPari" & Format(k))
                     La.AccessibleDescription = ScriveToolTipTextPari(k)
+                    RemoveHandler La.MouseEnter, AddressOf MouseSopraLabelPari_MouseEnter
+                    RemoveHandler La.MouseLeave, AddressOf MouseEsceDaLabelPari_MouseLeave
                     AddHandler La.MouseEnter, AddressOf MouseSopraLabelPari_MouseEnter
                     AddHandler La.MouseLeave, AddressOf MouseEsceDaLabelPari_MouseLeave
                 Next
@@ -426,6 +428,8 @@ Module M_Pares
                     Dim La As New Label
                     La = Lotofacil.PanelPares.Controls("LPari" & Format(k))
                     La.AccessibleDescription = ScriveToolTipTextPari(k)
+                    RemoveHandler La.MouseEnter, AddressOf MouseSopraLabelPari_MouseEnter
+                    RemoveHandler La.MouseLeave, AddressOf MouseEsceDaLabelPari_MouseLeave
                     AddHandler La.MouseEnter, AddressOf MouseSopraLabelPari_MouseEnter
                     AddHandler La.MouseLeave, AddressOf MouseEsceDaLabelPari_MouseLeave
                 Next
@@ -484,6 +488,8 @@ Module M_Pares
                     Dim La As New Label
                     La = Lotofacil.PanelPares.Controls("LPari" & Format(k))
                     La.AccessibleDescription = ScriveToolTipTextPari(k)
+                    RemoveHandler La.MouseEnter, AddressOf MouseSopraLabelPari_MouseEnter
+                    RemoveHandler La.MouseLeave, AddressOf MouseEsceDaLabelPari_MouseLeave
                     AddHandler La.MouseEnter, AddressOf MouseSopraLabelPari_MouseEnter
                     AddHandler La.MouseLeave, AddressOf MouseEsceDaLabelPari_MouseLeave
                 Next
