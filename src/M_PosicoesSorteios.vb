@@ -104,6 +104,12 @@ Module M_PosicoesSorteios
 
         Try
 
+            For I = Lotofacil.PanelPosizioniDX.Controls.Count - 1 To 0 Step -1
+                Dim Vecchio As Control = Lotofacil.PanelPosizioniDX.Controls(I)
+                Dim FontVecchio As Font = If(Vecchio.Name.StartsWith("LP"), Vecchio.Font, Nothing)
+                Vecchio.Dispose()
+                If FontVecchio IsNot Nothing Then FontVecchio.Dispose()
+            Next
             Lotofacil.PanelPosizioniDX.Controls.Clear()
             Lotofacil.PanelPosizioniDX.Height = 100
             Lotofacil.PanelPosizioniDX.AutoSize = True
@@ -128,6 +134,8 @@ Module M_PosicoesSorteios
             ' It stays hidden until a statistics routine fills its AccessibleDescription with the
             ' text of the recent draws.
             FrecciaPosiz.Visible = False
+            Dim FrecciaVecchia As Control = Lotofacil.PanelPosizioniGeral.Controls("FrecciaPosiz")
+            If FrecciaVecchia IsNot Nothing Then FrecciaVecchia.Dispose()
             Lotofacil.PanelPosizioniGeral.Controls.Add(FrecciaPosiz)
 
 
@@ -407,6 +415,8 @@ Module M_PosicoesSorteios
                     LP = Lotofacil.PanelPosizioniDX.Controls("LP" & Format(A, "0#") & "_" & Format(AA, "0#"))
                     LP.AccessibleDescription = ScriveToolTipTextPosizioni(A, AA, M_LinhasColunas.CambiaV(LP.Text))
 
+                    RemoveHandler LP.MouseEnter, AddressOf MouseSopraLabelPosizione_MouseEnter
+                    RemoveHandler LP.MouseLeave, AddressOf MouseEsceDaLabelPosizione_MouseLeave
                     AddHandler LP.MouseEnter, AddressOf MouseSopraLabelPosizione_MouseEnter
                     AddHandler LP.MouseLeave, AddressOf MouseEsceDaLabelPosizione_MouseLeave
 
@@ -440,6 +450,7 @@ Module M_PosicoesSorteios
                     Dim LP As New Label
                     LP = Lotofacil.PanelPosizioniDX.Controls("LP" & Format(I, "0#") & "_" & Format(J, "0#"))
                     LP.Text = ""
+                    LP.AccessibleDescription = ScriveToolTipTextPosizioni(I, J, 0)
                     LP.ForeColor = Color.Black
                     ContaSorteio(I).Posizione(J) = 0
                 Next
@@ -491,6 +502,8 @@ Module M_PosicoesSorteios
                         LP.Text = ContaSorteio(I).Posizione(J)
 
                         LP.AccessibleDescription = ScriveToolTipTextPosizioni(I, J, M_LinhasColunas.CambiaV(LP.Text))
+                        RemoveHandler LP.MouseEnter, AddressOf MouseSopraLabelPosizione_MouseEnter
+                        RemoveHandler LP.MouseLeave, AddressOf MouseEsceDaLabelPosizione_MouseLeave
                         AddHandler LP.MouseEnter, AddressOf MouseSopraLabelPosizione_MouseEnter
                         AddHandler LP.MouseLeave, AddressOf MouseEsceDaLabelPosizione_MouseLeave
                     End If
@@ -528,6 +541,7 @@ Module M_PosicoesSorteios
                     Dim LP As New Label
                     LP = Lotofacil.PanelPosizioniDX.Controls("LP" & Format(I, "0#") & "_" & Format(J, "0#"))
                     LP.Text = ""
+                    LP.AccessibleDescription = ScriveToolTipTextPosizioni(I, J, 0)
                     LP.ForeColor = Color.Black
                     ContaSorteio(I).Posizione(J) = 0
                 Next
@@ -583,14 +597,16 @@ Module M_PosicoesSorteios
 
             For I = 0 To ContaSorteio.Length - 1
                 For J = 0 To ContaSorteio(I).Posizione.Length - 1
-                    ' Cells with a zero count keep the empty text set above and get no new
-                    ' description.
+                    ' Cells with a zero count keep the empty text and the zero-count
+                    ' description set above.
                     If Not ContaSorteio(I).Posizione(J) = 0 Then
                         Dim LP As New Label
                         LP = Lotofacil.PanelPosizioniDX.Controls("LP" & Format(I, "0#") & "_" & Format(J, "0#"))
                         LP.Text = ContaSorteio(I).Posizione(J)
 
                         LP.AccessibleDescription = ScriveToolTipTextPosizioni(I, J, M_LinhasColunas.CambiaV(LP.Text))
+                        RemoveHandler LP.MouseEnter, AddressOf MouseSopraLabelPosizione_MouseEnter
+                        RemoveHandler LP.MouseLeave, AddressOf MouseEsceDaLabelPosizione_MouseLeave
                         AddHandler LP.MouseEnter, AddressOf MouseSopraLabelPosizione_MouseEnter
                         AddHandler LP.MouseLeave, AddressOf MouseEsceDaLabelPosizione_MouseLeave
                     End If
@@ -637,6 +653,8 @@ Module M_PosicoesSorteios
                     LP = Lotofacil.PanelPosizioniDX.Controls("LP" & Format(A, "0#") & "_" & Format(AA, "0#"))
                     LP.AccessibleDescription = ScriveToolTipTextPosizioni(A, AA, M_LinhasColunas.CambiaV(LP.Text))
 
+                    RemoveHandler LP.MouseEnter, AddressOf MouseSopraLabelPosizione_MouseEnter
+                    RemoveHandler LP.MouseLeave, AddressOf MouseEsceDaLabelPosizione_MouseLeave
                     AddHandler LP.MouseEnter, AddressOf MouseSopraLabelPosizione_MouseEnter
                     AddHandler LP.MouseLeave, AddressOf MouseEsceDaLabelPosizione_MouseLeave
 
