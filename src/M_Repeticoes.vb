@@ -226,7 +226,7 @@ Module M_Repeticoes
                     LFTipo.Selecionado = Val(TStr2(1))
                     LFTipo.StringaEst = TStr(1)
                     LFTipo.ListaSorteios = New List(Of Integer)
-                    Dim TstrApp As String() = TStr(2).Split(CType("|", Char))
+                    Dim TstrApp As String() = TStr(2).Split(New Char() {CType("|", Char)}, StringSplitOptions.RemoveEmptyEntries)
                     For Ls = 0 To TstrApp.Length - 1
                         LFTipo.ListaSorteios.Add(Val(TstrApp(Ls)))
                     Next
@@ -270,7 +270,7 @@ Module M_Repeticoes
                         If FiltroEstRepeticoes.ListaFiltro(J).Selecionado = 0 Then
                             ' ListaSorteios was filled newest first, so index 0 is the most recent
                             ' draw that showed this pattern.
-                            Dim ErasedApp As String = Format(FiltroEstRepeticoes.ListaFiltro(J).ListaSorteios(0))
+                            Dim ErasedApp As String = If(FiltroEstRepeticoes.ListaFiltro(J).ListaSorteios.Count > 0, Format(FiltroEstRepeticoes.ListaFiltro(J).ListaSorteios(0)), "")
                             StringaApp = "Filtro Estatísticas Repetições: Combinação " & StringaApp2 & ", saiu no sorteio " & ErasedApp & " - Combinação não selecionada." & vbCrLf
                         End If
                     End If
@@ -480,6 +480,8 @@ Module M_Repeticoes
                 Lb1 = Lotofacil.PanelRepeticoes.Controls.Item("Lrepet" & Format(i + 5))
                 Lb1.Text = ContSorF(i)
                 Lb1.AccessibleDescription = ScriveToolTipTextRepeticoes(CByte(i))
+                RemoveHandler Lb1.MouseEnter, AddressOf MouseSopraLabelRepeticoes_MouseEnter
+                RemoveHandler Lb1.MouseLeave, AddressOf MouseEsceDaLabelRepeticoes_MouseLeave
                 AddHandler Lb1.MouseEnter, AddressOf MouseSopraLabelRepeticoes_MouseEnter
                 AddHandler Lb1.MouseLeave, AddressOf MouseEsceDaLabelRepeticoes_MouseLeave
             Next
@@ -587,6 +589,8 @@ Module M_Repeticoes
                 ' function reads the count back from this label.
                 Lb1.Text = ContSorF(i)
                 Lb1.AccessibleDescription = ScriveToolTipTextRepeticoes(CByte(i))
+                RemoveHandler Lb1.MouseEnter, AddressOf MouseSopraLabelRepeticoes_MouseEnter
+                RemoveHandler Lb1.MouseLeave, AddressOf MouseEsceDaLabelRepeticoes_MouseLeave
                 AddHandler Lb1.MouseEnter, AddressOf MouseSopraLabelRepeticoes_MouseEnter
                 AddHandler Lb1.MouseLeave, AddressOf MouseEsceDaLabelRepeticoes_MouseLeave
             Next
@@ -683,7 +687,7 @@ Module M_Repeticoes
         Else
             NVolta = "concursos"
         End If
-        If x = 1 Then
+        If x + 5 = 1 Then
             NNumero = " número"
             NRepet = " repetido"
         Else
