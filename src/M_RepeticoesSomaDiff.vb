@@ -154,6 +154,8 @@ Module M_RepeticoesSomaDiff
                     ' This must come after Text is set, because ScriveToolTipTextRepeticoesSD
                     ' reads the count back from the label text.
                     NewLab.AccessibleDescription = ScriveToolTipTextRepeticoesSD(N)
+                    RemoveHandler NewLab.MouseEnter, AddressOf MouseSopraLabelRepeticoesSD_MouseEnter
+                    RemoveHandler NewLab.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesSD_MouseLeave
                     AddHandler NewLab.MouseEnter, AddressOf MouseSopraLabelRepeticoesSD_MouseEnter
                     AddHandler NewLab.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesSD_MouseLeave
                 Next
@@ -205,7 +207,7 @@ Module M_RepeticoesSomaDiff
             ' Sorteio 0 means no reference draw was chosen, so it defaults to the latest draw
             ' number.
             If RepeticoesSomaDiff.Sorteio = 0 Then
-                Lotofacil.NUDsorteioDeReferencia.Value = Sorteios(Sorteios.Length - 1).Numero
+                Lotofacil.NUDsorteioDeReferenciaSomaDiff.Value = Sorteios(Sorteios.Length - 1).Numero
                 RepeticoesSomaDiff.Sorteio = Sorteios(Sorteios.Length - 1).Numero
                 Lotofacil.NUDsorteioDeReferenciaSomaDiff.Value = RepeticoesSomaDiff.Sorteio
             Else
