@@ -479,7 +479,7 @@ Module M_Repeticoes_Grupos_B
                     For x As Byte = 0 To Rip.G1.Length - 1
                         If Array.IndexOf(SorteiosJalrania(b + 1).Colonna, Rip.G1(x)) <> -1 Then QDezRip += 1
                     Next
-                    If b = Sorteios.Length - 2 Then
+                    If b = SorteiosJalrania.Length - 2 Then
                         IndexDezRip0 = QDezRip
                     End If
 
@@ -492,7 +492,7 @@ Module M_Repeticoes_Grupos_B
                     For x As Byte = 0 To Rip.G2.Length - 1
                         If Array.IndexOf(SorteiosJalrania(b + 1).Colonna, Rip.G2(x)) <> -1 Then QDezRip += 1
                     Next
-                    If b = Sorteios.Length - 2 Then
+                    If b = SorteiosJalrania.Length - 2 Then
                         IndexDezRip1 = QDezRip
                     End If
 
@@ -505,7 +505,7 @@ Module M_Repeticoes_Grupos_B
                     For x As Byte = 0 To Rip.G3.Length - 1
                         If Array.IndexOf(SorteiosJalrania(b + 1).Colonna, Rip.G3(x)) <> -1 Then QDezRip += 1
                     Next
-                    If b = Sorteios.Length - 2 Then
+                    If b = SorteiosJalrania.Length - 2 Then
                         IndexDezRip2 = QDezRip
                     End If
 
@@ -519,7 +519,7 @@ Module M_Repeticoes_Grupos_B
                     For x As Byte = 0 To NonRip.G1.Length - 1
                         If Array.IndexOf(SorteiosJalrania(b + 1).Colonna, NonRip.G1(x)) <> -1 Then QDezRip += 1
                     Next
-                    If b = Sorteios.Length - 2 Then
+                    If b = SorteiosJalrania.Length - 2 Then
                         IndexDezNonRip0 = QDezRip
                     End If
 
@@ -532,7 +532,7 @@ Module M_Repeticoes_Grupos_B
                     For x As Byte = 0 To NonRip.G2.Length - 1
                         If Array.IndexOf(SorteiosJalrania(b + 1).Colonna, NonRip.G2(x)) <> -1 Then QDezRip += 1
                     Next
-                    If b = Sorteios.Length - 2 Then
+                    If b = SorteiosJalrania.Length - 2 Then
                         IndexDezNonRip1 = QDezRip
                     End If
 
@@ -567,6 +567,8 @@ Module M_Repeticoes_Grupos_B
                         Dim LabGruppoRip As New Label
                         LabGruppoRip = CType(Lotofacil.PanelRepeticoesGruposB.Controls("LRGR2" & Format(a, "") & Format(y, "")), Label)
                         LabGruppoRip.AccessibleDescription = ScriveToolTipTextRepeticoesGB(a, y, CambiaV(LabGruppoRip.Text))
+                        RemoveHandler LabGruppoRip.MouseEnter, AddressOf MouseSopraLabelRepeticoesGB_MouseEnter
+                        RemoveHandler LabGruppoRip.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesGB_MouseLeave
                         AddHandler LabGruppoRip.MouseEnter, AddressOf MouseSopraLabelRepeticoesGB_MouseEnter
                         AddHandler LabGruppoRip.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesGB_MouseLeave
                     Next
@@ -577,6 +579,8 @@ Module M_Repeticoes_Grupos_B
                         Dim LabGruppoNonRip As New Label
                         LabGruppoNonRip = CType(Lotofacil.PanelRepeticoesGruposB.Controls("LRGnR2" & Format(a, "") & Format(y, "")), Label)
                         LabGruppoNonRip.AccessibleDescription = ScriveToolTipTextRepeticoesNonGB(a, y, CambiaV(LabGruppoNonRip.Text))
+                        RemoveHandler LabGruppoNonRip.MouseEnter, AddressOf MouseSopraLabelRepeticoesGB_MouseEnter
+                        RemoveHandler LabGruppoNonRip.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesGB_MouseLeave
                         AddHandler LabGruppoNonRip.MouseEnter, AddressOf MouseSopraLabelRepeticoesGB_MouseEnter
                         AddHandler LabGruppoNonRip.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesGB_MouseLeave
                     Next
@@ -765,6 +769,8 @@ Module M_Repeticoes_Grupos_B
                         Dim LabGruppoRip As New Label
                         LabGruppoRip = CType(Lotofacil.PanelRepeticoesGruposB.Controls("LRGR2" & Format(a, "") & Format(y, "")), Label)
                         LabGruppoRip.AccessibleDescription = ScriveToolTipTextRepeticoesGB(a, y, CambiaV(LabGruppoRip.Text))
+                        RemoveHandler LabGruppoRip.MouseEnter, AddressOf MouseSopraLabelRepeticoesGB_MouseEnter
+                        RemoveHandler LabGruppoRip.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesGB_MouseLeave
                         AddHandler LabGruppoRip.MouseEnter, AddressOf MouseSopraLabelRepeticoesGB_MouseEnter
                         AddHandler LabGruppoRip.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesGB_MouseLeave
                     Next
@@ -775,6 +781,8 @@ Module M_Repeticoes_Grupos_B
                         Dim LabGruppoNonRip As New Label
                         LabGruppoNonRip = CType(Lotofacil.PanelRepeticoesGruposB.Controls("LRGnR2" & Format(a, "") & Format(y, "")), Label)
                         LabGruppoNonRip.AccessibleDescription = ScriveToolTipTextRepeticoesNonGB(a, y, CambiaV(LabGruppoNonRip.Text))
+                        RemoveHandler LabGruppoNonRip.MouseEnter, AddressOf MouseSopraLabelRepeticoesGB_MouseEnter
+                        RemoveHandler LabGruppoNonRip.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesGB_MouseLeave
                         AddHandler LabGruppoNonRip.MouseEnter, AddressOf MouseSopraLabelRepeticoesGB_MouseEnter
                         AddHandler LabGruppoNonRip.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesGB_MouseLeave
                     Next
@@ -976,7 +984,7 @@ Module M_Repeticoes_Grupos_B
     ''' before each step so the caller can tell which read failed. The header line is only added to
     ''' SS1.
     ''' </summary>
-    Public Sub CaricaRepeticoesGruposB(SR As IO.StreamReader, VerFile As Integer, SS1 As String, ByRef Er As String)
+    Public Sub CaricaRepeticoesGruposB(SR As IO.StreamReader, VerFile As Integer, ByRef SS1 As String, ByRef Er As String)
 
         If VerFile >= 12 Then
 
@@ -1507,30 +1515,30 @@ Module M_Repeticoes_Grupos_B
 
             StrCreaFiltro = ""
 
-            Dim Rip As Lotofacil.TipoRepeticoesG = RitornaColGB(Sorteios(w).Colonna)
+            Dim Rip As Lotofacil.TipoRepeticoesG = RitornaColGB(TipoSorteioDef(w).Colonna)
 
             Dim CtGrupo1 As Byte = 0
             For x As Byte = 0 To Rip.G1.Length - 1
-                If Array.IndexOf(Sorteios(w + 1).Colonna, Rip.G1(x)) <> -1 Then CtGrupo1 += 1
+                If Array.IndexOf(TipoSorteioDef(w + 1).Colonna, Rip.G1(x)) <> -1 Then CtGrupo1 += 1
             Next
             Dim CtGrupo2 As Byte = 0
             For x As Byte = 0 To Rip.G2.Length - 1
-                If Array.IndexOf(Sorteios(w + 1).Colonna, Rip.G2(x)) <> -1 Then CtGrupo2 += 1
+                If Array.IndexOf(TipoSorteioDef(w + 1).Colonna, Rip.G2(x)) <> -1 Then CtGrupo2 += 1
             Next
 
             Dim CtGrupo3 As Byte = 0
             For x As Byte = 0 To Rip.G3.Length - 1
-                If Array.IndexOf(Sorteios(w + 1).Colonna, Rip.G3(x)) <> -1 Then CtGrupo3 += 1
+                If Array.IndexOf(TipoSorteioDef(w + 1).Colonna, Rip.G3(x)) <> -1 Then CtGrupo3 += 1
             Next
 
-            Dim NonRip As Lotofacil.TipoNonRepetidosG = M_Repeticoes_Grupos_A.RitornaColNonGA(Sorteios(w).Colonna)
+            Dim NonRip As Lotofacil.TipoNonRepetidosG = M_Repeticoes_Grupos_A.RitornaColNonGA(TipoSorteioDef(w).Colonna)
             Dim CtGrupoNonRip1 As Byte = 0
             For x As Byte = 0 To NonRip.G1.Length - 1
-                If Array.IndexOf(Sorteios(w + 1).Colonna, NonRip.G1(x)) <> -1 Then CtGrupoNonRip1 += 1
+                If Array.IndexOf(TipoSorteioDef(w + 1).Colonna, NonRip.G1(x)) <> -1 Then CtGrupoNonRip1 += 1
             Next
             Dim CtGrupoNonRip2 As Byte = 0
             For x As Byte = 0 To NonRip.G2.Length - 1
-                If Array.IndexOf(Sorteios(w + 1).Colonna, NonRip.G2(x)) <> -1 Then CtGrupoNonRip2 += 1
+                If Array.IndexOf(TipoSorteioDef(w + 1).Colonna, NonRip.G2(x)) <> -1 Then CtGrupoNonRip2 += 1
             Next
 
             ' The key has the form "g1-g2-g3-n1-n2". The five groups share out 1 to 25 between
