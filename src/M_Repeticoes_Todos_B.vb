@@ -193,6 +193,8 @@ Module M_Repeticoes_Todos_B
                     Label1.Text = Format(Percent, "#0.00") + "%"
 
                     Label1.AccessibleDescription = ScriveToolTipTextRepeticoesTodosB(X)
+                    RemoveHandler Label1.MouseEnter, AddressOf MouseSopraLabelRepeticoesTodosB_MouseEnter
+                    RemoveHandler Label1.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesTodosB_MouseLeave
                     AddHandler Label1.MouseEnter, AddressOf MouseSopraLabelRepeticoesTodosB_MouseEnter
                     AddHandler Label1.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesTodosB_MouseLeave
                 Next
@@ -292,6 +294,8 @@ Module M_Repeticoes_Todos_B
                     ' The description embeds the label text, so it must be built after the text is
                     ' set on the line above.
                     Label1.AccessibleDescription = ScriveToolTipTextRepeticoesTodosB(X)
+                    RemoveHandler Label1.MouseEnter, AddressOf MouseSopraLabelRepeticoesTodosB_MouseEnter
+                    RemoveHandler Label1.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesTodosB_MouseLeave
                     AddHandler Label1.MouseEnter, AddressOf MouseSopraLabelRepeticoesTodosB_MouseEnter
                     AddHandler Label1.MouseLeave, AddressOf MouseEsceDaLabelRepeticoesTodosB_MouseLeave
                 Next
@@ -333,7 +337,7 @@ Module M_Repeticoes_Todos_B
 
         Dim Text1 As String
         Dim Text2 As String
-        If x = 1 Then
+        If x + 5 = 1 Then
             Text1 = " número"
             Text2 = " repetido"
         Else
@@ -529,6 +533,7 @@ Module M_Repeticoes_Todos_B
                 End If
             Next
             ' CalcolaRepeticoes receives the distinct counts in ascending order.
+            If IsNothing(Cola) Then Return Testo
             Array.Sort(Cola)
             '  Cola richiama la function per controllaare le repetiçioni dentro al sorteio 
             'la function CalcolaRepeticoes restituisce un valore se i numeri sono compresi nello sorteio altrimenti un "" ogni sorteio viene ricontrolato e ogni numero che fa la "" viene tolto
