@@ -330,6 +330,8 @@ Module M_SomaOpostos
                     ' follow the counting loop.
                     L.AccessibleDescription = ScriveToolTipTextOpostos(Y, R, L.Text)
 
+                    RemoveHandler L.MouseEnter, AddressOf MouseSopraLabelOpostos_MouseEnter
+                    RemoveHandler L.MouseLeave, AddressOf MouseEsceDaLabelOpostos_MouseLeave
                     AddHandler L.MouseEnter, AddressOf MouseSopraLabelOpostos_MouseEnter
                     AddHandler L.MouseLeave, AddressOf MouseEsceDaLabelOpostos_MouseLeave
 
@@ -402,6 +404,8 @@ Module M_SomaOpostos
                     L = Lotofacil.PanelOpostos.Controls("LoP" & Y & R)
                     L.AccessibleDescription = ScriveToolTipTextOpostos(Y, R, L.Text)
 
+                    RemoveHandler L.MouseEnter, AddressOf MouseSopraLabelOpostos_MouseEnter
+                    RemoveHandler L.MouseLeave, AddressOf MouseEsceDaLabelOpostos_MouseLeave
                     AddHandler L.MouseEnter, AddressOf MouseSopraLabelOpostos_MouseEnter
                     AddHandler L.MouseLeave, AddressOf MouseEsceDaLabelOpostos_MouseLeave
 
