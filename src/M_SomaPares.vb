@@ -242,6 +242,8 @@ Module M_SomaPares
                     ' The tooltip reads the count back from the label text, so it must come after
                     ' the text is set above.
                     Lbl.AccessibleDescription = ScriveToolTipTextSomaPares(I)
+                    RemoveHandler Lbl.MouseEnter, AddressOf MouseSopraLabelSomaPares_MouseEnter
+                    RemoveHandler Lbl.MouseLeave, AddressOf MouseEsceDaLabelSomaPares_MouseLeave
                     AddHandler Lbl.MouseEnter, AddressOf MouseSopraLabelSomaPares_MouseEnter
                     AddHandler Lbl.MouseLeave, AddressOf MouseEsceDaLabelSomaPares_MouseLeave
                 End If
@@ -304,6 +306,8 @@ Module M_SomaPares
                         Lbl.Text = ArSomaPares(I).Soma
                     End If
                     Lbl.AccessibleDescription = ScriveToolTipTextSomaPares(I)
+                    RemoveHandler Lbl.MouseEnter, AddressOf MouseSopraLabelSomaPares_MouseEnter
+                    RemoveHandler Lbl.MouseLeave, AddressOf MouseEsceDaLabelSomaPares_MouseLeave
                     AddHandler Lbl.MouseEnter, AddressOf MouseSopraLabelSomaPares_MouseEnter
                     AddHandler Lbl.MouseLeave, AddressOf MouseEsceDaLabelSomaPares_MouseLeave
                 End If
