@@ -119,6 +119,7 @@ Module M_TabControls
             Lotofacil.AssegnaValoriRepMesmaP2()
 
         ElseIf TabC.SelectedTab.Name = "TabPageRepeticoesNew" And Lotofacil.TabControlRepeticoes.SelectedTab.Name = "TPR_Todos" And Repeticoes.EstatisticaBaixadaAB = False Then
+            AsegnaNudRepeticoesTodosA()
             AssegnaValoriRepeticoesTodosA()
             AsegnaNudRepeticoesTodosB()
             AssegnaValoriRepeticoesTodosB()
