@@ -302,6 +302,8 @@ Module M_limitador
                     L.Text = Limitador.ArLimitador(C).Estatistica
                 End If
                 L.AccessibleDescription = ScriveToolTipTextLimitador(C)
+                RemoveHandler L.MouseEnter, AddressOf MouseSopraLabelLimitador_MouseEnter
+                RemoveHandler L.MouseLeave, AddressOf MouseEsceDaLabelLimitador_MouseLeave
                 AddHandler L.MouseEnter, AddressOf MouseSopraLabelLimitador_MouseEnter
                 AddHandler L.MouseLeave, AddressOf MouseEsceDaLabelLimitador_MouseLeave
             Next
@@ -318,6 +320,7 @@ Module M_limitador
                 LB = Lotofacil.PanelLimitador.Controls("Lim" & C)
                 LB.Text = ""
                 LB.ForeColor = Color.Black
+                Limitador.ArLimitador(C).Estatistica = 0
             Next
 
             Dim TT = "Somas dos filtros selecionados dos ultimos " & Lotofacil.UltimosConc & " concursos." & vbCrLf & vbCrLf
@@ -387,6 +390,7 @@ Module M_limitador
                     For C As Byte = 0 To SorteiosJalrania(SorN).Colonna.Length - 2
                         If SorteiosJalrania(SorN).Colonna(C) + 1 = SorteiosJalrania(SorN).Colonna(C + 1) Then Dup += 1
                     Next
+                    SommaP += Dup
                 End If
 
                 If Lotofacil.CbLimitadorSequencias.Checked = True Then
@@ -405,6 +409,7 @@ Module M_limitador
                     If SS > 0 Then
                         Sequ += 1
                     End If
+                    SommaP += Sequ
                 End If
 
                 Dim Z As String = Format(NP, "").PadLeft(2, " ") &
@@ -444,6 +449,8 @@ Module M_limitador
                     L.Text = Limitador.ArLimitador(C).Estatistica
                 End If
                 L.AccessibleDescription = ScriveToolTipTextLimitador(C)
+                RemoveHandler L.MouseEnter, AddressOf MouseSopraLabelLimitador_MouseEnter
+                RemoveHandler L.MouseLeave, AddressOf MouseEsceDaLabelLimitador_MouseLeave
                 AddHandler L.MouseEnter, AddressOf MouseSopraLabelLimitador_MouseEnter
                 AddHandler L.MouseLeave, AddressOf MouseEsceDaLabelLimitador_MouseLeave
             Next
