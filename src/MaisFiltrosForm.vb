@@ -310,7 +310,8 @@ Public Class MaisFiltrosForm
         L.Text = sender.AccessibleDescription
         L.Location = New Point(0, 0)
         L.AutoSize = True
-        L.Font = New Font("Courier New", 8.25 * FW)
+        Dim F As New Font("Courier New", 8.25 * FW)
+        L.Font = F
         Dim frm As New Form
         frm.Size = New Size(10, 10)
         frm.AutoSize = True
@@ -319,6 +320,8 @@ Public Class MaisFiltrosForm
         frm.WindowState = FormWindowState.Normal
         frm.StartPosition = FormStartPosition.CenterScreen
         frm.ShowDialog()
+        frm.Dispose()
+        F.Dispose()
     End Sub
 
     ''' <summary>
@@ -739,7 +742,7 @@ Public Class MaisFiltrosForm
         End If
 
         Dim ST4, ST5 As String
-        If 15 - x = 1 Then ST4 = " número" : ST5 = " ímpar" Else ST4 = " números" : ST5 = " ímpares"
+        If Dezenas.Length - x = 1 Then ST4 = " número" : ST5 = " não repetido" Else ST4 = " números" : ST5 = " não repetidos"
         Return "   Em " & Q & " " & ST1 & " teve " & x & ST2 & ST3 & " e " & Dezenas.Length - x & ST4 & ST5
 
     End Function
