@@ -374,6 +374,7 @@ Partial Module ModuleGlobale
             For k As Byte = 0 To RepeticoesSomaDiff.Repet.Length - 1
                 Stringa1 = Stringa1 & Format(RepeticoesSomaDiff.Repet(k))
             Next
+            FO = FO & ChrBR(Stringa1)
 
             FO = FO & ChrBR("RepMesmaP")
 
