@@ -39,7 +39,7 @@ Partial Module ModuleGlobale
                 Next
             End If
             If LCase(My.Computer.Name) = "dev-pc1" Or LCase(My.Computer.Name) = "dev-pc2" Or UserName = "user1" Then
-                Errori.Erro = er.Message & vbCrLf & Corpo
+                Errori.Erro = If(IsNothing(er), "", er.Message) & vbCrLf & Corpo
                 ' If the Errori form already exists, only its text is updated and no second dialog
                 ' opens.
                 If Not Errori.Created Then
@@ -55,7 +55,7 @@ Partial Module ModuleGlobale
                 Dim AR As Byte() = PrendeFileByte(Path)
                 ' The timeout is in milliseconds, so each call waits up to 20 seconds.
                 WebService.Timeout = 20000
-                WebService.EmailErroreComFechamentoNew(er.Message, Corpo, AR, nome, "lotofacil")
+                WebService.EmailErroreComFechamentoNew(If(IsNothing(er), "", er.Message), Corpo, AR, nome, "lotofacil")
             End If
         Catch ex As Exception
             If LCase(My.Computer.Name) = "dev-pc1" Or LCase(My.Computer.Name) = "dev-pc2" Or UserName = "user1" Then
