@@ -173,7 +173,8 @@ Public Class RegraPulo
         LblPosNum.Location = New Point(0, 0)
         LblPosNum.AutoSize = True
         ' A fixed-width font keeps the left-padded draw numbers aligned in columns.
-        LblPosNum.Font = New Font("Courier New", 8.25 * ModuleGlobale.FW)
+        Dim Carattere As New Font("Courier New", 8.25 * ModuleGlobale.FW)
+        LblPosNum.Font = Carattere
 
 
         Dim Finestra As New Form()
@@ -184,6 +185,8 @@ Public Class RegraPulo
         Finestra.WindowState = FormWindowState.Normal
         Finestra.StartPosition = FormStartPosition.CenterScreen
         Finestra.ShowDialog()
+        Finestra.Dispose()
+        Carattere.Dispose()
     End Sub
 
     Public Sub DisegnaQuantidade()
