@@ -9,6 +9,7 @@ Public Class ExemploPulosInternosColunas
     Dim QpulosTotais As Byte = 99 'Quando mouse esce da pulosTotali
 
     Private Sub ExemploPulosInternosColunas_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Penna.Dispose()
         Dispose()
     End Sub
     Private Sub ExemploPulosInternosColunas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -31,12 +32,13 @@ Public Class ExemploPulosInternosColunas
         NUD.Value = Sorteios.Length
     End Sub
     Private Sub NUD_Click(sender As Object, e As EventArgs) Handles NUD.Click
-        ' ValueChanged only refills the two panels, so the number grid is repainted here.
+        ' ValueChanged refills the two panels and repaints the number grid, which is repainted here too.
         PbDezenas.Refresh()
     End Sub
     Private Sub NUD_ValueChanged(sender As Object, e As EventArgs) Handles NUD.ValueChanged
         AssegnaValoriPulosInternosColunas()
         AssegnaValoriPulosInternosColunasTotais()
+        PbDezenas.Refresh()
     End Sub
     Private Sub PbDezenas_Paint(sender As Object, e As PaintEventArgs) Handles PbDezenas.Paint
         Dim X As Integer = 5
@@ -66,7 +68,9 @@ Public Class ExemploPulosInternosColunas
                 End If
                 C += 1
                 e.Graphics.DrawRectangle(Pens.Black, RC)
-                e.Graphics.DrawString(NCorrispondente, New Font("arial", 10, FontStyle.Regular), Brushes.Black, RC, StringFormat)
+                Using Fnt As New Font("arial", 10, FontStyle.Regular)
+                    e.Graphics.DrawString(NCorrispondente, Fnt, Brushes.Black, RC, StringFormat)
+                End Using
                 'Prossimo rettangolo sotto
                 Y = Y + AH + V1
             Next
