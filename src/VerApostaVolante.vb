@@ -79,8 +79,12 @@ Public Class VerApostaVolante
         stringFormat.LineAlignment = StringAlignment.Center
         stringFormat.Alignment = StringAlignment.Center
 
-        e.Graphics.FillPath(SBck, RoundedRectPath(1, 1, ImgW, ImgH, MW, MH))
-        e.Graphics.DrawPath(RectFormat, RoundedRectPath(1, 1, ImgW, ImgH, MW, MH))
+        Using CardPath As Drawing2D.GraphicsPath = RoundedRectPath(1, 1, ImgW, ImgH, MW, MH)
+            e.Graphics.FillPath(SBck, CardPath)
+            e.Graphics.DrawPath(RectFormat, CardPath)
+        End Using
+
+        Dim NumFont As New Font("arial", CSng(8.25 * FW))
 
         For n As Byte = 1 To 25
             Dim Rect As New Rectangle(Q1X, Q1Y, QuadW1, QuadH1)
@@ -92,7 +96,7 @@ Public Class VerApostaVolante
             End If
             e.Graphics.DrawRectangle(RectFormat, Rect)
 
-            e.Graphics.DrawString(Format(n, "0#"), New Font("arial", CSng(8.25 * FW)), RectFormat.Brush, Rect, stringFormat)
+            e.Graphics.DrawString(Format(n, "0#"), NumFont, Brushes.Red, Rect, stringFormat)
 
             If n = QuadNum Then SE = Q1X : SX = Q1Y
             Q1X = Q1X + CInt(QuadW1 + Q1MargX)
@@ -111,8 +115,15 @@ Public Class VerApostaVolante
             QuadX = QuadW1 * 2 + Q1MargX * 2
             QuadY = QuadH1 * 2 + Q1MargY + Q1MargX
             SE = SE - Q1MargX / 2 : SX = SX - Q1MargX / 2
-            e.Graphics.DrawRectangle(New Pen(Color.Blue, 2), SE, SX, QuadX, QuadY)
+            Using QuadPen As New Pen(Color.Blue, 2)
+                e.Graphics.DrawRectangle(QuadPen, SE, SX, QuadX, QuadY)
+            End Using
         End If
+
+        NumFont.Dispose()
+        stringFormat.Dispose()
+        RectFormat.Dispose()
+        SBck.Dispose()
     End Sub
 
     Function RoundedRectPath(ByVal posX As Integer, ByVal posY As Integer, ByVal totalW As Integer, ByVal totalH As Integer, ByVal arcW As Integer, ByVal arcH As Integer) As Drawing2D.GraphicsPath
