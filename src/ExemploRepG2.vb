@@ -75,6 +75,8 @@ Public Class ExemploRepG2
             "suas dezenas saíram no sorteio " & Sorteios(i2).Numero & ", em qualquer posição (de 0 a 5). " &
             "O filtro compara as combinações geradas com os grupos do sorteio de referência."
         LabelMsg2.Text = "Repetições: " & Ris(0) & ", " & Ris(1) & ", " & Ris(2) & "   -   não sorteadas que saíram: " & Ris(3) & ", " & Ris(4)
+        F.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Sub ButtonFechar_Click(sender As Object, e As EventArgs) Handles ButtonFechar.Click

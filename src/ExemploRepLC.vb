@@ -82,6 +82,8 @@ Public Class ExemploRepLC
             G.DrawRectangle(Pens.Black, rc)
             G.DrawString(SC(c), F, Brushes.Black, rc, sf)
         Next
+        F.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Sub ButtonFechar_Click(sender As Object, e As EventArgs) Handles ButtonFechar.Click

@@ -959,8 +959,7 @@ Partial Public Class Lotofacil
             Col = Sorteios(CInt(NudConcursoQuadrantes_Q.Value) - 1).Colonna
         End If
         Dim Cella = Function(n As Integer) New Rectangle(GapX + ((n - 1) Mod 5) * (CellW + GapX), Top + ((n - 1) \ 5) * (CellH + GapY), CellW, CellH)
-        Dim Bordo As New Pen(Color.Red, 0.1)
-        Using Fondo As New SolidBrush(Color.FromArgb(255, 255, 128)), Fonte As New Font("arial", 8.25 * FW), Formato As New StringFormat
+        Using Fondo As New SolidBrush(Color.FromArgb(255, 255, 128)), Fonte As New Font("arial", 8.25 * FW), Formato As New StringFormat, Bordo As New Pen(Color.Red, 0.1)
             Formato.Alignment = StringAlignment.Center
             Formato.LineAlignment = StringAlignment.Center
             e.Graphics.FillRectangle(Fondo, 1, 1, CellW * 5 + GapX * 6, CellH * 5 + GapY * 4 + Top + GapY)
@@ -981,7 +980,9 @@ Partial Public Class Lotofacil
                 Area = Rectangle.Union(Area, Cella(n))
             Next
             Area.Inflate(2, 2)
-            e.Graphics.DrawRectangle(New Pen(Color.Blue, 2), Area)
+            Using Blu As New Pen(Color.Blue, 2)
+                e.Graphics.DrawRectangle(Blu, Area)
+            End Using
         Next
     End Sub
 #End Region
