@@ -488,6 +488,7 @@ Partial Public Class ImprimirPapelA4
         If CbImprimirNomeJogoCom.Checked Then
             e.Graphics.DrawString(NomeSistemaLF & "", F, Brushes.Black, PosX + ColunaRifSxCom + MK(5), PosY + LinhaNomeJogoCom)
         End If
+        F.Dispose()
     End Sub
 
     ''' <summary>
@@ -628,6 +629,7 @@ Partial Public Class ImprimirPapelA4
                 e.Graphics.DrawString(AssegnaAposta11_(Apostas(A)), F, Brushes.Black, X + S.Width, YAp + M.SecondaRiga)
             End If
         Next
+        F.Dispose()
     End Sub
 
     ''' <summary>

@@ -260,7 +260,9 @@ Partial Public Class ImprimirVolantes
             Testo &= Format(NumVolante, "000")
         End If
         If Testo <> "" Then
-            e.Graphics.DrawString(Testo, New Font("Arial", 8, FontStyle.Regular), Brushes.Black, M.primaRiga.Value, M.nomeJogo.Value)
+            Using F As New Font("Arial", 8, FontStyle.Regular)
+                e.Graphics.DrawString(Testo, F, Brushes.Black, M.primaRiga.Value, M.nomeJogo.Value)
+            End Using
         End If
     End Sub
 
