@@ -2078,6 +2078,7 @@ Partial Public Class Lotofacil
         Finestra.StartPosition = FormStartPosition.CenterScreen
         Finestra.ShowDialog()
         Finestra.Dispose()
+        LblPosNum.Font.Dispose()
     End Sub
 
     ''' <summary>
