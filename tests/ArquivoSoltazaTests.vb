@@ -62,6 +62,17 @@ Public Class ArquivoSoltazaTests
         Assert.Equal({"1", "1", "0"}, Pares(F))
     End Sub
 
+    ''' <summary>The Distância tab counts a bet of the file in the row of its widest gap, as it does a draw.</summary>
+    <Fact>
+    Public Sub DistanciaDoArquivoNaLinhaDoMaiorPulo()
+        Dim F = Forma()
+        ' 12 to 17 leaves out 13, 14, 15 and 16: the widest gap is 4.
+        File.WriteAllLines(Arquivo, {"01 02 03 04 05 06 07 08 09 10 11 12 17 20 25"})
+        Assert.Equal(1, F.ImportaFileSoltaza(Arquivo))
+        F.RbEstSoltazaDaFile.Checked = True
+        Assert.Equal("1", F.PanelMaxDistancia.Controls("LMax4").Text)
+    End Sub
+
     <Fact>
     Public Sub GerarDeixaForaAsApostasDoArquivo()
         Dim F = Forma()

@@ -194,4 +194,27 @@ Public Class FiltrosTests
         Assert.True(L.ElaboraQuadrantes(Da(2, 16)))
     End Sub
 
+    ''' <summary>
+    ''' With the alternate draws on, the Repetições Grupos B statistics count the groups of those
+    ''' draws, not of the real ones.
+    ''' </summary>
+    <Fact>
+    Public Sub FiltroEstRepeticoesGruposBContaOsSorteiosAlternativos()
+        Dim VecchiJ = ModuleGlobale.SorteiosJalrania
+        Try
+            Form()
+            ImpostaSorteios(Da(1, 15), Da(1, 15))
+            ModuleGlobale.SorteiosJalrania = {Sorteio(1, DeAte(1, 15)), Sorteio(2, DeAte(11, 25))}
+            ModuleGlobale.EstatisticaJalraniaAttiva = True
+            ModuleGlobale.ListaFiltrosEstGeral = ModuleGlobale.NuovoFiltroEstGeral()
+            TelriLix.My.MyProject.Forms.BoxFiltroEstatisticas.Barra.Maximum = 10
+            M_Repeticoes_Grupos_B.CreaFiltroEstRepeticoesGruposB(0, 1)
+            ' Draw 1 groups 1-5, 6-10, 11-15 and the missing 16-20, 21-25; draw 2 is 11..25.
+            Assert.Equal({"0-0-5-5-5"}, ModuleGlobale.ListaFiltrosEstGeral.ListaFiltro.Select(Function(r) r.StringaEst).ToArray)
+        Finally
+            ModuleGlobale.EstatisticaJalraniaAttiva = False
+            ModuleGlobale.SorteiosJalrania = VecchiJ
+        End Try
+    End Sub
+
 End Class

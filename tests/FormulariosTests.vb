@@ -325,4 +325,82 @@ Public Class FormulariosTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' ConjuntoLimitacoes with six limits: the first slot shows the first limit as the window
+    ''' opens, and scrolled by two its quantity box opens the third limit.
+    ''' </summary>
+    <Fact>
+    Public Sub ConjuntoLimitacoesMostraEAbreOLimiteDoSlot()
+        Sorteios = {Sorteio(1, DeAte(1, 15))}
+        Dim C As TipoConjuntosArConjuntos
+        ReDim C.Grupos(0)
+        ReDim C.Grupos(0).NumeriCond(24) : ReDim C.Grupos(0).QuantitaCond(15)
+        C.Limitacoes.ListaLimitacoes = New List(Of TipoConjuntoLimitacoes)
+        For K As Integer = 0 To 5
+            Dim L As TipoConjuntoLimitacoes
+            ReDim L.ArQuantCol(15) : L.ArQuantCol(K) = 1
+            L.StringQuantQuant = CStr(K)
+            L.ListLimitacoesQuantidade = New List(Of Integer)
+            C.Limitacoes.ListaLimitacoes.Add(L)
+        Next
+        Conjuntos.Conjuntos = {C}
+        Dim Colunas As String = ""
+        Dim Azione As New Timer With {.Interval = 200}
+        AddHandler Azione.Tick, Sub()
+                                    Azione.Stop()
+                                    Dim Q As ConjuntosLimitacoesQuant = TelriLix.My.MyProject.Forms.ConjuntosLimitacoesQuant
+                                    Colunas = Q.LabelColunas.Text
+                                    Q.ButtonCancelar.PerformClick()
+                                End Sub
+        Try
+            Using F As New ConjuntoLimitacoes
+                F.NConjunto = 0
+                F.Show()
+                Assert.Equal("0", F.PanelLimitacoes.Controls("Group0").Controls("TbQuan0").Text)
+                F.Barra.Value = 2
+                Using G As Timer = Guardia(20)
+                    Azione.Start()
+                    F.TbQuan_Click(F.PanelLimitacoes.Controls("Group0").Controls("TbQuan0"), EventArgs.Empty)
+                End Using
+            End Using
+            Assert.Equal("Dezenas sorteadas nos grupos: 2", Colunas)
+        Finally
+            Azione.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FormBratevia left open after "Novo" (no Combinadas groups): filling violets does nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub BrateviaSemGruposNaoCompletaVioletas()
+        Dim Vecchi() As TipoGruppoCondB = GruppoCondB
+        GruppoCondB = Nothing
+        Try
+            Using F As New FormBratevia
+                F.Show()
+                F.RbTodos.Checked = True
+                F.ButtonQuadrantesVioletas.PerformClick()
+                Assert.Null(GruppoCondB)
+            End Using
+        Finally
+            GruppoCondB = Vecchi
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' ExemploSomasED: a half whose units digits add up to less than its tens digits (10 to 13 and
+    ''' 20 to 22: 9 - 10 = -1) still gives the draw's score, 36 - 1 = 35, and names the draw chosen.
+    ''' </summary>
+    <Fact>
+    Public Sub ExemploSomasEDMarcaASomaComUmaMetadeNegativa()
+        AvviaLF()
+        Sorteios = {Sorteio(1, DeAte(1, 15)), Sorteio(2, Unisci(DeAte(1, 8), DeAte(10, 13), DeAte(20, 22)))}
+        Using G As Timer = Guardia(5), F As New ExemploSomasED
+            F.Show()
+            Dim Cella As Label = CType(F.PanelFiltro.Controls("LsomasED" & (35 - SomasED.ElMin)), Label)
+            Assert.Equal("X", Cella.Text)
+            Assert.Equal("    A soma dos digitos do sorteio Nº2 foi 35", Cella.AccessibleDescription)
+        End Using
+    End Sub
 End Class

@@ -214,6 +214,26 @@ Public Class GlobaisTests
     End Sub
 
     ''' <summary>
+    ''' A saved Pontuação range comes back as saved, also while the spinners still hold the 0 of
+    ''' the state with no draws.
+    ''' </summary>
+    <Fact>
+    Public Sub PontuacaoRestauraOIntervaloSalvo()
+        Dim Vecchia As TipoPontuacao = Pontuacao
+        Try
+            Sorteios = Nothing
+            LF.AssegnaNudPontuacao()
+            Sorteios = {Sorteio(1, DeAte(1, 15)), Sorteio(2, DeAte(2, 16)), Sorteio(3, DeAte(3, 17))}
+            Pontuacao.ConcursoInicio = 2 : Pontuacao.ConcursoFim = 3
+            LF.AssegnaNudPontuacao()
+            Assert.Equal({2D, 3D}, {LF.NudPontInicio.Value, LF.NudPontFim.Value})
+            Assert.Equal({2, 3}, {Pontuacao.ConcursoInicio, Pontuacao.ConcursoFim})
+        Finally
+            Pontuacao = Vecchia
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A statistics filter read back from the saved file stays on when its draw range lies within
     ''' the loaded draws, and is reset when it reaches past them (ControlarFiltroEst).
     ''' </summary>
@@ -247,6 +267,57 @@ Public Class GlobaisTests
                 Assert.False(LF.CbAtivarFiltroEstPares.Checked)
             End If
         Next
+    End Sub
+
+    ''' <summary>
+    ''' A Pares statistics filter saved with a pattern that no draw had (its draw list empty, as
+    ''' CreaFiltroEstPares leaves most patterns) reads back whole and stays on.
+    ''' </summary>
+    <Fact>
+    Public Sub FiltroEstParesComPadraoSemSorteiosVoltaDoArquivo()
+        Sorteios = {Sorteio(1, DeAte(1, 15)), Sorteio(2, DeAte(2, 16)), Sorteio(3, DeAte(3, 17))}
+        M_Pares.FiltroEstPares = NuovoFiltroEstGeral()
+        M_Pares.FiltroEstPares.Ativa = True
+        M_Pares.FiltroEstPares.SorteioInicio = 1
+        M_Pares.FiltroEstPares.SorteioFim = 3
+        M_Pares.FiltroEstPares.ListaFiltro.Add(New TipoFiltroEstatisticas With {
+            .StringaEst = "0-0-0-1-1", .Quantidade = 0, .Selecionado = 0, .ListaSorteios = New List(Of Integer)})
+        Dim Testo As String
+        Using MS As New MemoryStream
+            Using SW As New StreamWriter(MS, System.Text.Encoding.UTF8, 1024, True)
+                M_Pares.SalvaFiltroEstPares(SW)
+            End Using
+            Testo = System.Text.Encoding.UTF8.GetString(MS.ToArray())
+        End Using
+        M_Pares.FiltroEstPares = NuovoFiltroEstGeral()
+        Dim SS1 As String = ""
+        Using SR As New StreamReader(New MemoryStream(System.Text.Encoding.UTF8.GetBytes(Testo)))
+            M_Pares.CaricaFiltroEstPares(SR, 74, SS1)
+        End Using
+        Assert.True(M_Pares.FiltroEstPares.Ativa)
+        Assert.Empty(M_Pares.FiltroEstPares.ListaFiltro.Single().ListaSorteios)
+    End Sub
+
+    ''' <summary>
+    ''' Checking a draw whose Nove fora key is unselected and never came out in the range (an
+    ''' empty draw list) reports the key instead of failing.
+    ''' </summary>
+    <Fact>
+    Public Sub VerificaNoveForaComChaveQueNuncaSaiu()
+        Dim Vecchio As TipoFiltroEstGeral = M_NoveFora.FiltroEstNovefora
+        Try
+            Dim Col = Aposta(DeAte(1, 15))
+            Dim Chiave = M_NoveFora.CalcolaNovefora(1, 5, Col) & "-" & M_NoveFora.CalcolaNovefora(6, 10, Col) & "-" & M_NoveFora.CalcolaNovefora(11, 15, Col)
+            M_NoveFora.FiltroEstNovefora = NuovoFiltroEstGeral()
+            M_NoveFora.FiltroEstNovefora.Ativa = True
+            M_NoveFora.FiltroEstNovefora.SorteioInicio = 1
+            M_NoveFora.FiltroEstNovefora.SorteioFim = 1
+            M_NoveFora.FiltroEstNovefora.ListaFiltro.Add(New TipoFiltroEstatisticas With {
+                .StringaEst = Chiave, .Quantidade = 0, .Selecionado = 0, .ListaSorteios = New List(Of Integer)})
+            Assert.Contains("Combinação " & Chiave & ",", M_NoveFora.VerificaFiltriFiltroEstNovefora(2, Col))
+        Finally
+            M_NoveFora.FiltroEstNovefora = Vecchio
+        End Try
     End Sub
 
     ''' <summary>

@@ -227,4 +227,31 @@ Public Class MainFormTests
         End SyncLock
     End Sub
 
+    ''' <summary>
+    ''' Filter first, then reduce: the total shows every filtered bet that awaits reduction.
+    ''' </summary>
+    <Fact>
+    Public Sub FiltraDepoisReduzMostraTodasAsApostasFiltradas()
+        SyncLock Bloqueio
+            Dim F = Forma()
+            ' 1-18 holds 9 even and 9 odd numbers: bets of 16 with 8 even leave out one of each
+            ' (9 x 9); bets of 17 with 8 even leave out one even number (9).
+            For Each Caso In {Tuple.Create(CByte(16), "81"), Tuple.Create(CByte(17), "9")}
+                F.NovoFechamentoLF()
+                Escolhe(F, Enumerable.Range(1, 18))
+                F.ImpostaDezJogo(Caso.Item1)
+                FiltroPares(F, 8)
+                F.ImpostaLivelloRiduzione(14)
+                F.RbPrimaFiltraDopoRiduce.Checked = True
+                Try
+                    Assert.True(F.Gerar())
+                    Assert.Equal(Caso.Item2, F.LabelTotali.Text)
+                Finally
+                    F.RadioButtonRidInsieme.Checked = True
+                    F.NovoFechamentoLF()
+                End Try
+            Next
+        End SyncLock
+    End Sub
+
 End Class
