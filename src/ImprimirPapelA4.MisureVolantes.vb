@@ -65,7 +65,7 @@ Partial Public Class ImprimirPapelA4
     Private SecondaRiga3A As Single
 #End Region
 
-#Region " Campi: volante Comum (Com), in aggiunta a ImprimirPapelA4.4.vb "
+#Region " Campi: volante Comum (Com), in aggiunta a ImprimirPapelA4.RiferimentiCom.vb "
     Private VolanteWCom As Single
     Private TestoCom As Single
     Private Aposta1Com As Single

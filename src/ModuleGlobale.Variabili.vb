@@ -9,7 +9,7 @@ Partial Module ModuleGlobale
     Public FH As Single = RapportoDpiSchermo(False)
 
     ''' <summary>
-    ''' Statistics state, one module-wide instance per statistic (same style as ModuleGlobale.4).
+    ''' Statistics state, one module-wide instance per statistic (same style as ModuleGlobale.RiAssegnaStatistiche).
     ''' </summary>
     Public GruposPPosicao As TipoGruposPorPosicao
     Public Conjuntos As TipoConjuntos

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports TelriLix
 
 ''' <summary>
-''' Issue 15: the Soltaza box of the Processamento tab, through the routines its two file buttons
+''' The Soltaza box of the Processamento tab, through the routines its two file buttons
 ''' and its options call (the file dialog left out).
 ''' </summary>
 <Collection("Lotofacil")>
@@ -88,7 +88,7 @@ Public Class ArquivoSoltazaTests
         Assert.Equal(DeAte(3, 15), Fora.OrderBy(Function(d) d).ToArray())
     End Sub
 
-    ''' <summary>Issue 22: with "Filtragem AND" ticked, Sanduíche drops the same bets as unticked.</summary>
+    ''' <summary>With "Filtragem AND" ticked, Sanduíche drops the same bets as unticked.</summary>
     <Fact>
     Public Sub FiltragemAndAplicaOSanduiche()
         Dim F = Forma()

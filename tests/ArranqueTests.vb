@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports TelriLix
 
 ''' <summary>
-''' Issue 14: what the main form's start-up draws and sizes (Grupos pares, CSN, Fechamento(),
+''' What the main form's start-up draws and sizes (Grupos pares, CSN, Fechamento(),
 ''' UltimosConc) and three counts of its statistics, each through the routines a click calls.
 ''' </summary>
 <Collection("Lotofacil")>

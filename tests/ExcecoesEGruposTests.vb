@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports TelriLix
 
 ''' <summary>
-''' Issue 19: the "Exceções às regras" of Posições and Pulos take effect once their dialog's OK
+''' The "Exceções às regras" of Posições and Pulos take effect once their dialog's OK
 ''' is clicked, and the Combinadas "Excluir grupos" button is enabled while groups exist. The
 ''' buttons are clicked on the main form (its tab shown), the dialogs answered by a timer.
 ''' </summary>

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports TelriLix
 
 ''' <summary>
-''' Issue 5: the forms written today, each opened as its caller opens it, on draws made in the
+''' The forms, each opened as its caller opens it, on draws made in the
 ''' test, and checked on the figure or the state it leaves.
 ''' </summary>
 <Collection("ModuleGlobale")>

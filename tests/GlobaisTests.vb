@@ -8,7 +8,7 @@ Imports TelriLix
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Draws and bets made in the tests of issues 3, 4 and 5, and the state they share. The
+''' Draws and bets made in the tests, and the state they share. The
 ''' program's default forms belong to the thread that made them, so each test reads them through
 ''' LF on its own thread.
 ''' </summary>
@@ -141,7 +141,7 @@ Public MustInherit Class StatoGlobaleDeTeste
 End Class
 
 ''' <summary>
-''' Issue 3: the globals of ModuleGlobale.6 and the routines of Lotofacil.31 (Pulo, Pulo 3x5,
+''' The globals of ModuleGlobale.Variabili and the routines of Lotofacil.31 (Pulo, Pulo 3x5,
 ''' consecutive runs, row rules, Grupos 3x8, Soltaza, reduction, fixed numbers, new closing).
 ''' </summary>
 <Collection("ModuleGlobale")>

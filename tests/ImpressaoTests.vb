@@ -6,7 +6,7 @@ Imports Microsoft.Win32
 Imports TelriLix
 
 ''' <summary>
-''' Issue 10: the printing windows ImprimirPapelA4 and ImprimirVolantes. Each print goes through
+''' The printing windows ImprimirPapelA4 and ImprimirVolantes. Each print goes through
 ''' the window's own menu; the print dialog and the messages are answered by a timer, and the
 ''' pages are read from the window's own print preview (the PreviewPrintController of its
 ''' preview control). Mono previews only for an installed printer: tests/run.sh sets up the CUPS
@@ -283,7 +283,7 @@ Public Class ImpressaoTests
         Assert.Equal(9, C.GetPreviewPageInfo().Length)
     End Sub
 
-    ''' <summary>Issue 22: Intervalo keeps bets 3 to 6; a word as the first bet clears it, and all are printed.</summary>
+    ''' <summary>Intervalo keeps bets 3 to 6; a word as the first bet clears it, and all are printed.</summary>
     <Fact>
     Public Sub Volantes_IntervaloComUmaPalavraImprimeTodasAsApostas()
         ModuleGlobale.TipoSistema = "esempio"

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports TelriLix
 
 ''' <summary>
-''' Windows of a generated fechamento (issue 16): Ver fechamento, Resultado's bet popup,
+''' Windows of a generated fechamento: Ver fechamento, Resultado's bet popup,
 ''' Estatísticas › Conferir fechamentos, Importar and Abrir, through the main form's routines.
 ''' </summary>
 <Collection("Lotofacil")>

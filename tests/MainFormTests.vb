@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports TelriLix
 
 ''' <summary>
-''' Main form jobs (issue 7) through the form's own routines. The form is the program's default
+''' Main form jobs through the form's own routines. The form is the program's default
 ''' instance (My.Forms.Lotofacil, a New Lotofacil), because the modules address it by that name.
 ''' </summary>
 <Collection("Lotofacil")>

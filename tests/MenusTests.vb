@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports TelriLix
 
 ''' <summary>
-''' The main form's menus that open the other windows and services (issue 9). Every test runs on
+''' The main form's menus that open the other windows and services. Every test runs on
 ''' one UI thread (the program's default form instances belong to the thread that made them); a
 ''' modal window is read and closed by a timer while the menu's ShowDialog runs.
 ''' </summary>

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports TelriLix
 
 ''' <summary>
-''' Issue 4: the filter modules written today. Each test selects values in a module's state, as
+''' The filter modules. Each test selects values in a module's state, as
 ''' its labels do, runs the module's Controlla* and checks that its Elabora* keeps one bet and
 ''' drops another, on draws made in the test; where the module counts statistics over the draws,
 ''' the count shown on its grid is checked too.

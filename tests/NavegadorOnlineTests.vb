@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports TelriLix
 
 ''' <summary>
-''' Issue 17: Imprimir › Online › Continuar puts the bets in the cart through NavegadorWv and the
+''' Imprimir › Online › Continuar puts the bets in the cart through NavegadorWv and the
 ''' WebView2 stand-in, against a stand-in server of its own; and every designer label that reads
 ''' its text from the form's .resx gets one.
 ''' </summary>

@@ -109,7 +109,7 @@ Public Class StandInServerFixture
 End Class
 
 ''' <summary>
-''' Issue 6: the program's draws and error reports through the WSlf client against the stand-in
+''' The program's draws and error reports through the WSlf client against the stand-in
 ''' server. The user is a non-subscriber (TipoUtente is never "assinante").
 ''' </summary>
 <Collection("ModuleGlobale")>

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports TelriLix
 
 ''' <summary>
-''' Issue 18: four statistic sub-tabs drawn by the main form's Load (Pulos › Espaços, Repetições ›
+''' Four statistic sub-tabs drawn by the main form's Load (Pulos › Espaços, Repetições ›
 ''' Todos B and Linhas/Colunas, Naipes › Colunas). Each test puts draws in memory, fills the
 ''' sub-tab as its tab change does, clicks values and checks that Gerar from 18 numbers keeps
 ''' exactly the bets with those values.
