@@ -43,26 +43,26 @@ Public Class ExemploDistancia
         Dim PenConMassimo As New Pen(Color.Red, 3.0F)
         PenConMassimo.EndCap = Drawing.Drawing2D.LineCap.ArrowAnchor
         ' Indexed by gap size, 0 to 10.
-        Dim Vetture(10) As TipoArS
+        Dim NumeriPerSpazio(10) As TipoArS
         Dim Spazio As Byte
-        For s As Byte = 0 To Vetture.Length - 1
-            Vetture(s).ListaN = New List(Of Byte)
+        For s As Byte = 0 To NumeriPerSpazio.Length - 1
+            NumeriPerSpazio(s).ListaN = New List(Of Byte)
         Next
         For i As Integer = Sorteios(NUD.Value - 1).Colonna.Length - 1 To 1 Step -1
             ' Spazio counts the numbers missing between two consecutive drawn numbers, e.g. 3 and
             ' 7 give 3. Colonna must be ascending, since CByte throws on a negative result, and a
             ' gap above 10 has no bucket.
             Spazio = CByte(Sorteios(NUD.Value - 1).Colonna(i) - (Sorteios(NUD.Value - 1).Colonna(i - 1) + 1))
-            Vetture(Spazio).ListaN.Add(Sorteios(NUD.Value - 1).Colonna(i - 1))
+            NumeriPerSpazio(Spazio).ListaN.Add(Sorteios(NUD.Value - 1).Colonna(i - 1))
         Next
         LabelDescrizione.Text = ""
         If Vedi <> -1 Then
             Dim PosizioneDa As Single
             Dim PosizioneA As Single
-            If Vetture(Vedi).ListaN.Count <> 0 Then
+            If NumeriPerSpazio(Vedi).ListaN.Count <> 0 Then
                 Dim n As Byte
                 Dim Grande As String
-                If Vetture(Vedi).ListaN.Count = 1 Then
+                If NumeriPerSpazio(Vedi).ListaN.Count = 1 Then
                     Grande = " grupo"
                 Else
                     Grande = " grupos"
@@ -73,9 +73,9 @@ Public Class ExemploDistancia
                 Else
                     g = " espaços"
                 End If
-                LabelDescrizione.Text = "No concurso " & Sorteios(NUD.Value - 1).Numero & " teve " & Vetture(Vedi).ListaN.Count & Grande & " de " & Vedi & g
-                For k As Byte = 0 To Vetture(Vedi).ListaN.Count - 1
-                    n = Vetture(Vedi).ListaN.Item(k)
+                LabelDescrizione.Text = "No concurso " & Sorteios(NUD.Value - 1).Numero & " teve " & NumeriPerSpazio(Vedi).ListaN.Count & Grande & " de " & Vedi & g
+                For k As Byte = 0 To NumeriPerSpazio(Vedi).ListaN.Count - 1
+                    n = NumeriPerSpazio(Vedi).ListaN.Item(k)
                     If Vedi = 0 Then
                         ' Box n spans 5+30(n-1) to 30n. A gap of 0 gets one tick in the 5px space
                         ' after box n; for n=3 that is 92.5, between boxes 3 and 4.
@@ -123,14 +123,13 @@ Public Class ExemploDistancia
     Public Sub DisegnaMassimaDistanza()
         Dim x As Integer = 1
         Dim y As Integer = 1
-        Dim y2 As Integer = 20
-        Dim ooo As Integer = 1
-        Dim oo As Integer = ooo
-        Dim ooo2 As Integer = 20
-        Dim o As Integer = ooo2
-        Dim o2 As Integer = 35
-        Dim o3 As Integer = 20
-        Dim o4 As Integer = 25
+        Dim XLabMaxDist As Integer = 20
+        Dim XInizio As Integer = 1
+        Dim XGruppo As Integer = XInizio
+        Dim AltezzaTitolo As Integer = 20
+        Dim LarghezzaGruppoPulo As Integer = 35
+        Dim LabelMaxPulsoLarghezza As Integer = 20
+        Dim LabelMaxPulsoAltezza As Integer = 25
         Dim distanza As Integer = 2
         ' Header column numbers take their count from row 0.
         For numPulo As Byte = 0 To MaxDistanza.PulosM(0).GruposPulo.Length - 1
@@ -138,24 +137,24 @@ Public Class ExemploDistancia
             lbl.Text = Format(numPulo, "")
             lbl.TextAlign = ContentAlignment.MiddleCenter
             lbl.AutoSize = False
-            lbl.Size = New Size(o2 * FW, ooo2 * FH)
-            lbl.Location = New Point(oo * FW, 1)
+            lbl.Size = New Size(LarghezzaGruppoPulo * FW, AltezzaTitolo * FH)
+            lbl.Location = New Point(XGruppo * FW, 1)
             PanelPuloMassimoDx.Controls.Add(lbl)
-            oo += (o2 + distanza)
+            XGruppo += (LarghezzaGruppoPulo + distanza)
         Next
         For nummaxPulo As Byte = 0 To MaxDistanza.MaxD.Length - 1
             Dim lbl As New Label
             lbl.Text = Format(nummaxPulo, "")
             lbl.TextAlign = ContentAlignment.MiddleCenter
             lbl.AutoSize = False
-            lbl.Size = New Size(o3 * FW, o4 * FH)
-            lbl.Location = New Point((x + y2) * FW, y * FH)
+            lbl.Size = New Size(LabelMaxPulsoLarghezza * FW, LabelMaxPulsoAltezza * FH)
+            lbl.Location = New Point((x + XLabMaxDist) * FW, y * FH)
             PanelMaxDistancia.Controls.Add(lbl)
             Dim lbl2 As New Label
             lbl2.TextAlign = ContentAlignment.MiddleCenter
             lbl2.AutoSize = False
-            lbl2.Size = New Size(o2 * FW, o4 * FH)
-            lbl2.Location = New Point((x + y2 + o3) * FW, y * FH)
+            lbl2.Size = New Size(LarghezzaGruppoPulo * FW, LabelMaxPulsoAltezza * FH)
+            lbl2.Location = New Point((x + XLabMaxDist + LabelMaxPulsoLarghezza) * FW, y * FH)
             lbl2.Cursor = Cursors.Hand
             lbl2.BorderStyle = BorderStyle.FixedSingle
             lbl2.Name = "LMax" & Format(nummaxPulo, "")
@@ -164,13 +163,13 @@ Public Class ExemploDistancia
 
             PanelMaxDistancia.Controls.Add(lbl2)
             ' Each row restarts at the first column.
-            oo = ooo
+            XGruppo = XInizio
             For nummaxPulo2 As Byte = 0 To MaxDistanza.PulosM(nummaxPulo).GruposPulo.Length - 1
                 Dim lbl3 As New Label
                 lbl3.TextAlign = ContentAlignment.MiddleCenter
                 lbl3.AutoSize = False
-                lbl3.Size = New Size(o2 * FW, o4 * FH)
-                lbl3.Location = New Point(oo * FW, (y + o4) * FH)
+                lbl3.Size = New Size(LarghezzaGruppoPulo * FW, LabelMaxPulsoAltezza * FH)
+                lbl3.Location = New Point(XGruppo * FW, (y + LabelMaxPulsoAltezza) * FH)
                 lbl3.Cursor = Cursors.Hand
                 lbl3.BorderStyle = BorderStyle.FixedSingle
                 lbl3.Name = "LgPulo" & nummaxPulo & "_" & nummaxPulo2
@@ -181,10 +180,9 @@ Public Class ExemploDistancia
                 AddHandler lbl3.MouseEnter, AddressOf MouseSopraLabelMaxDistanzaPulo_MouseEnter
                 AddHandler lbl3.MouseLeave, AddressOf MouseEsceDaLabelMaxDistanzaPulo_MouseLeave
                 PanelPuloMassimoDx.Controls.Add(lbl3)
-                oo += (o2 + distanza)
+                XGruppo += (LarghezzaGruppoPulo + distanza)
             Next
-            y += (o4 + distanza)
-            o += (o4 + distanza)
+            y += (LabelMaxPulsoAltezza + distanza)
         Next
     End Sub
     Public Sub MouseEsceDaLabelMaxDistanzaPulo_MouseLeave(sender As Object, e As EventArgs)

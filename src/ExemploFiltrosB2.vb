@@ -94,32 +94,32 @@ Public Class ExemploFiltrosB2
             ' prof covers indexes 5*prof to 5*prof+4. For example, row 2 draws numbers 11 to 15.
             ' The bound i + 4 is evaluated once, on entering the loop.
             For i = i To (i + 4)
-                Dim Lcario As New Label
+                Dim LabCond As New Label
 
                 ' LabCondB_Click reads this zero-based index back as the array position.
-                Lcario.AccessibleName = Format(i)
+                LabCond.AccessibleName = Format(i)
                 ' With ElseIf a number is counted once. The click handler keeps the two lists
                 ' disjoint.
                 If Gruppi.NumeriPresenti(i) = 1 Then
-                    Lcario.BackColor = CorFundoSelPresentiB
+                    LabCond.BackColor = CorFundoSelPresentiB
                     NumDezCond = NumDezCond + 1
                 ElseIf Gruppi.NumeriAssenti(i) = 1 Then
-                    Lcario.BackColor = CorFundoSelAssentiB
+                    LabCond.BackColor = CorFundoSelAssentiB
                     NumDezCond = NumDezCond + 1
                 Else
-                    Lcario.BackColor = CorFundoNonSelCondB
+                    LabCond.BackColor = CorFundoNonSelCondB
                 End If
 
-                Lcario.Cursor = Cursors.Hand
-                Lcario.Font = New System.Drawing.Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Pixel)
-                Lcario.BorderStyle = BorderStyle.FixedSingle
-                Lcario.Name = "LcondB" + Format(i)
-                Lcario.Text = i + 1
-                Lcario.TextAlign = ContentAlignment.MiddleCenter
-                Lcario.Location = New System.Drawing.Point(xe, ye)
-                Lcario.Size = New Size(width, heigth)
-                AddHandler Lcario.Click, AddressOf LabCondB_Click
-                Me.PanelFiltroB.Controls.Add(Lcario)
+                LabCond.Cursor = Cursors.Hand
+                LabCond.Font = New System.Drawing.Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Pixel)
+                LabCond.BorderStyle = BorderStyle.FixedSingle
+                LabCond.Name = "LcondB" + Format(i)
+                LabCond.Text = i + 1
+                LabCond.TextAlign = ContentAlignment.MiddleCenter
+                LabCond.Location = New System.Drawing.Point(xe, ye)
+                LabCond.Size = New Size(width, heigth)
+                AddHandler LabCond.Click, AddressOf LabCondB_Click
+                Me.PanelFiltroB.Controls.Add(LabCond)
 
                 xe = xe + (width + spazio)
             Next

@@ -53,7 +53,7 @@ Public Class ExemploPulosExternosLinhas
         Dim top As Integer = 5
         Dim width As Integer = 35
         Dim height As Integer = 25
-        Dim waled As Integer = 6
+        Dim SpazioVerticale As Integer = 6
         Dim gap As Integer = 2
 
         For row As Byte = 0 To 4
@@ -75,7 +75,7 @@ Public Class ExemploPulosExternosLinhas
                 Using fonte As New Font("arial", 10, FontStyle.Regular)
                     e.Graphics.DrawString(nrCasella, fonte, Brushes.Black, rect, Me.StringFormat)
                 End Using
-                asc += width + waled
+                asc += width + SpazioVerticale
             Next
 
             Dim esterno() As Byte
@@ -113,7 +113,7 @@ Public Class ExemploPulosExternosLinhas
             ' Hovering the zero-gap count outlines whole rows that have no outer gaps. The
             ' rectangle is 5*35 + 4*6 + 2*2 = 203 pixels wide.
             If Qpulos = 0 And pulos = 0 And QpulosTotais = 99 Then
-                Dim rect As New Rectangle(asc - gap, top - gap, width * 5 + waled * 4 + gap * 2, height + gap * 2)
+                Dim rect As New Rectangle(asc - gap, top - gap, width * 5 + SpazioVerticale * 4 + gap * 2, height + gap * 2)
                 e.Graphics.DrawRectangle(Me.Penna, rect)
             ElseIf Qpulos = pulos Or QpulosTotais <> 99 Then
                 For q As Byte = 0 To esterno.Length - 1
@@ -121,11 +121,11 @@ Public Class ExemploPulosExternosLinhas
                         Dim rect As New Rectangle(asc - gap, top - gap, width + gap * 2, height + gap * 2)
                         e.Graphics.DrawRectangle(Me.Penna, rect)
                     End If
-                    asc += width + waled
+                    asc += width + SpazioVerticale
                 Next
             End If
 
-            top += height + waled
+            top += height + SpazioVerticale
         Next
 
     End Sub

@@ -147,7 +147,7 @@ Public Class ExemploSequencias
         Dim StringaSequenza As String = ""
         Dim Ascisse As Integer = 1
         Dim Altezzalbero As Integer = 25
-        Dim minimarians As Integer = 5
+        Dim SpazioTraLabel As Integer = 5
 
         For s As Byte = 0 To Sorteios(NUDsorteios.Value - 1).Colonna.Length - 2
             ' This assumes the numbers come in ascending order. For 01 02 03 07 08 10 the runs are
@@ -175,7 +175,7 @@ Public Class ExemploSequencias
                 Lblseq.Text = StringaSequenza
                 Lblseq.Visible = True
                 ' The next run starts 5 px after this one.
-                Ascisse = Ascisse + (Larghezzanuova + minimarians)
+                Ascisse = Ascisse + (Larghezzanuova + SpazioTraLabel)
                 ContatoreSequenciereale += 1
                 Contatoreindice = 0
                 StringaSequenza = ""

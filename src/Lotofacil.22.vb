@@ -339,10 +339,9 @@ Partial Public Class Lotofacil
         Dim XMaxDist As Integer = 1
         Dim YMaxDist As Integer = 1
         Dim XLabMaxDist As Integer = 20
-        Dim XPulsantiMassimaDistanza As Integer = 1
-        Dim YPulsantiMassimaDistanza As Integer = XPulsantiMassimaDistanza
-        Dim XPulsoMassimo As Integer = 20
-        Dim YPulsoMassimo As Integer = XPulsoMassimo
+        Dim XInizio As Integer = 1
+        Dim XGruppo As Integer = XInizio
+        Dim AltezzaTitolo As Integer = 20
         Dim LarghezzaGruppoPulo As Integer = 35
         Dim LabelMaxPulsoLarghezza As Integer = 20
         Dim LabelMaxPulsoAltezza As Integer = 25
@@ -372,11 +371,10 @@ Partial Public Class Lotofacil
             LMax.Text = Format(Ind, "")
             LMax.TextAlign = ContentAlignment.MiddleCenter
             LMax.AutoSize = False
-            LMax.Size = New Size(LarghezzaGruppoPulo * FW, XPulsoMassimo * FH)
-            ' YPulsantiMassimaDistanza is used as the running X position of each group column.
-            LMax.Location = New Point(YPulsantiMassimaDistanza * FW, 1)
+            LMax.Size = New Size(LarghezzaGruppoPulo * FW, AltezzaTitolo * FH)
+            LMax.Location = New Point(XGruppo * FW, 1)
             PanelPuloMassimoDx.Controls.Add(LMax)
-            YPulsantiMassimaDistanza += LarghezzaGruppoPulo + Margine
+            XGruppo += LarghezzaGruppoPulo + Margine
         Next
 
         For Ind As Byte = 0 To MaxDistanza.MaxD.Length - 1
@@ -404,13 +402,13 @@ Partial Public Class Lotofacil
             PanelMaxDistancia.Controls.Add(LMaxDist)
 
             'Aggiungo Pulsante Gruppi Pulo
-            YPulsantiMassimaDistanza = XPulsantiMassimaDistanza
+            XGruppo = XInizio
             For ID As Byte = 0 To MaxDistanza.PulosM(Ind).GruposPulo.Length - 1
                 Dim LGP As New Label
                 LGP.TextAlign = ContentAlignment.MiddleCenter
                 LGP.AutoSize = False
                 LGP.Size = New Size(LarghezzaGruppoPulo * FW, LabelMaxPulsoAltezza * FH)
-                LGP.Location = New Point(YPulsantiMassimaDistanza * FW, (YMaxDist + LabelMaxPulsoAltezza) * FH)
+                LGP.Location = New Point(XGruppo * FW, (YMaxDist + LabelMaxPulsoAltezza) * FH)
                 LGP.Cursor = Cursors.Hand
                 LGP.BorderStyle = BorderStyle.FixedSingle
                 LGP.Name = "LgPulo" & Ind & "_" & ID
@@ -418,10 +416,9 @@ Partial Public Class Lotofacil
                 LGP.AccessibleName = Format(Ind, "") & "_" & Format(ID, "")
                 AddHandler LGP.Click, AddressOf LgGruppoPulo_Click
                 PanelPuloMassimoDx.Controls.Add(LGP)
-                YPulsantiMassimaDistanza += LarghezzaGruppoPulo + Margine
+                XGruppo += LarghezzaGruppoPulo + Margine
             Next
             YMaxDist += LabelMaxPulsoAltezza + Margine
-            YPulsoMassimo += (LabelMaxPulsoAltezza + Margine)
         Next
 
         AssegnaMaxDistanza()

@@ -137,36 +137,36 @@ Partial Public Class Lotofacil
                 GrBoxGr.AutoSize = False
                 'nome sotto
                 er = i & ".2"
-                Dim Nomerot As Label = New Label
-                Nomerot.Text = "Limpar"
-                Nomerot.BackColor = Color.Transparent
-                Nomerot.Font = New Font("arial", 8.25 * FW, FontStyle.Underline, GraphicsUnit.Point)
-                Nomerot.ForeColor = Color.Blue
-                Nomerot.Cursor = Cursors.Hand
-                AddHandler Nomerot.Click, AddressOf LimparAf_Click
-                Nomerot.Name = "LimparAf" & Format(i, "")
-                Nomerot.Location = New Point(LarghLimpElimBox * FW, TopLimpElimBox * FH)
+                Dim LimpOrdAf As Label = New Label
+                LimpOrdAf.Text = "Limpar"
+                LimpOrdAf.BackColor = Color.Transparent
+                LimpOrdAf.Font = New Font("arial", 8.25 * FW, FontStyle.Underline, GraphicsUnit.Point)
+                LimpOrdAf.ForeColor = Color.Blue
+                LimpOrdAf.Cursor = Cursors.Hand
+                AddHandler LimpOrdAf.Click, AddressOf LimparAf_Click
+                LimpOrdAf.Name = "LimparAf" & Format(i, "")
+                LimpOrdAf.Location = New Point(LarghLimpElimBox * FW, TopLimpElimBox * FH)
                 ' The Integer i becomes the string AccessibleName, carrying the group index on the
                 ' clicked label.
-                Nomerot.AccessibleName = i
-                Nomerot.AutoSize = True
+                LimpOrdAf.AccessibleName = i
+                LimpOrdAf.AutoSize = True
                 er = i & ".3"
-                GrBoxGr.Controls.Add(Nomerot)
+                GrBoxGr.Controls.Add(LimpOrdAf)
                 'nome sotto
                 er = i & ".4"
-                Dim Noran As Label = New Label
-                Noran.Text = "Excluir grupo"
-                Noran.BackColor = Color.Transparent
-                Noran.Font = New Font("arial", 8.25 * FW, FontStyle.Underline, GraphicsUnit.Point)
-                Noran.ForeColor = Color.Blue
-                Noran.Cursor = Cursors.Hand
-                AddHandler Noran.Click, AddressOf DeleteBoxAf_Click
-                Noran.Name = "DelAf" & Format(i, "")
-                Noran.Location = New Point(GrBoxGr.Width - 80 * FW, LeftDelBox * FH)
-                Noran.AccessibleName = i
-                Noran.AutoSize = True
+                Dim DelOrdAf As Label = New Label
+                DelOrdAf.Text = "Excluir grupo"
+                DelOrdAf.BackColor = Color.Transparent
+                DelOrdAf.Font = New Font("arial", 8.25 * FW, FontStyle.Underline, GraphicsUnit.Point)
+                DelOrdAf.ForeColor = Color.Blue
+                DelOrdAf.Cursor = Cursors.Hand
+                AddHandler DelOrdAf.Click, AddressOf DeleteBoxAf_Click
+                DelOrdAf.Name = "DelAf" & Format(i, "")
+                DelOrdAf.Location = New Point(GrBoxGr.Width - 80 * FW, LeftDelBox * FH)
+                DelOrdAf.AccessibleName = i
+                DelOrdAf.AutoSize = True
                 er = i & ".5"
-                GrBoxGr.Controls.Add(Noran)
+                GrBoxGr.Controls.Add(DelOrdAf)
 
                 er = i & ".6"
                 Dim lb As New Label With {
@@ -192,26 +192,26 @@ Partial Public Class Lotofacil
                     For col As Byte = 0 To 4
 
                         er = i & ".8.1"
-                        Dim nudNumeriCondZona As New Label
+                        Dim LabCondAf As New Label
 
                         ' AccessibleName holds the zero-based index while Text shows the 1-based
                         ' number. This is the same offset as d + 1 in VerificaFiltriCombinadas.
-                        nudNumeriCondZona.AccessibleName = Format(CounterDezAf, "")
-                        nudNumeriCondZona.BackColor = CorFundoNonAttivoAf
-                        nudNumeriCondZona.Cursor = Cursors.Default
+                        LabCondAf.AccessibleName = Format(CounterDezAf, "")
+                        LabCondAf.BackColor = CorFundoNonAttivoAf
+                        LabCondAf.Cursor = Cursors.Default
 
                         er = i & ".8.2"
-                        nudNumeriCondZona.Font = FontFiltriAf
-                        nudNumeriCondZona.BorderStyle = BorderStyle.FixedSingle
-                        nudNumeriCondZona.Name = "LcondAf" & Format(CounterDezAf, "")
-                        nudNumeriCondZona.Text = CounterDezAf + 1
-                        nudNumeriCondZona.TextAlign = ContentAlignment.MiddleCenter
-                        nudNumeriCondZona.Location = New Point(s * FW, stLabTop * FH)
-                        nudNumeriCondZona.Size = New Size(wl * FW, hlGt * FH)
+                        LabCondAf.Font = FontFiltriAf
+                        LabCondAf.BorderStyle = BorderStyle.FixedSingle
+                        LabCondAf.Name = "LcondAf" & Format(CounterDezAf, "")
+                        LabCondAf.Text = CounterDezAf + 1
+                        LabCondAf.TextAlign = ContentAlignment.MiddleCenter
+                        LabCondAf.Location = New Point(s * FW, stLabTop * FH)
+                        LabCondAf.Size = New Size(wl * FW, hlGt * FH)
 
                         er = i & ".8.3"
-                        AddHandler nudNumeriCondZona.Click, AddressOf LabCondAf_Click
-                        GrBoxGr.Controls.Add(nudNumeriCondZona)
+                        AddHandler LabCondAf.Click, AddressOf LabCondAf_Click
+                        GrBoxGr.Controls.Add(LabCondAf)
 
                         er = i & ".8.4"
 
@@ -279,34 +279,34 @@ Partial Public Class Lotofacil
                     GrBoxGr.Controls.Add(nLab)
 
 
-                    Dim nudQuant As New Label
+                    Dim LabQuantAf As New Label
                     ' AccessibleName holds the count this box stands for.
-                    nudQuant.AccessibleName = Format(x, "")
+                    LabQuantAf.AccessibleName = Format(x, "")
 
                     er = i & ".11.1"
-                    nudQuant.BackColor = CorFundoNonAttivoAf
-                    nudQuant.Cursor = Cursors.Default
+                    LabQuantAf.BackColor = CorFundoNonAttivoAf
+                    LabQuantAf.Cursor = Cursors.Default
                     er = i & ".11.2"
-                    nudQuant.Font = New Font("Arial", 8 * FW, FontStyle.Regular, GraphicsUnit.Pixel)
-                    nudQuant.Font = FontFiltriAf
-                    nudQuant.BorderStyle = BorderStyle.FixedSingle
+                    LabQuantAf.Font = New Font("Arial", 8 * FW, FontStyle.Regular, GraphicsUnit.Pixel)
+                    LabQuantAf.Font = FontFiltriAf
+                    LabQuantAf.BorderStyle = BorderStyle.FixedSingle
                     ' Names such as LquantAf and LtAf do not include i. They are unique only
                     ' within their own group box.
-                    nudQuant.Name = "LquantAf" & Format(x, "")
+                    LabQuantAf.Name = "LquantAf" & Format(x, "")
 
-                    nudQuant.TextAlign = ContentAlignment.MiddleCenter
+                    LabQuantAf.TextAlign = ContentAlignment.MiddleCenter
 
-                    nudQuant.Location = New Point(s * FW, (TopQuantAf + 16) * FH)
-                    nudQuant.Size = New Size(wlGtUp * FW, hlPb * FH)
+                    LabQuantAf.Location = New Point(s * FW, (TopQuantAf + 16) * FH)
+                    LabQuantAf.Size = New Size(wlGtUp * FW, hlPb * FH)
 
 
                     er = i & ".11.3"
-                    AddHandler nudQuant.Click, AddressOf LabQuantAf_Click
-                    AddHandler nudQuant.MouseEnter, AddressOf LabQuantAfi_MouseEnter
-                    AddHandler nudQuant.MouseLeave, AddressOf LabQuantAfi_MouseLeave
+                    AddHandler LabQuantAf.Click, AddressOf LabQuantAf_Click
+                    AddHandler LabQuantAf.MouseEnter, AddressOf LabQuantAfi_MouseEnter
+                    AddHandler LabQuantAf.MouseLeave, AddressOf LabQuantAfi_MouseLeave
 
 
-                    GrBoxGr.Controls.Add(nudQuant)
+                    GrBoxGr.Controls.Add(LabQuantAf)
                     er = i & ".11.4"
 
                     s = s + (wlGtUp + spaPb)

@@ -151,27 +151,27 @@ Module M_NaipesColunas
 
                     Dim Naipe1 As Byte = 0
                     For k As Byte = 0 To NaipesColunas.DezCol1.Length - 1
-                        Dim Porco As Integer = Array.IndexOf(Sorteios(i).Colonna, NaipesColunas.DezCol1(k))
+                        Dim Pos As Integer = Array.IndexOf(Sorteios(i).Colonna, NaipesColunas.DezCol1(k))
 
-                        If Porco <> -1 Then
+                        If Pos <> -1 Then
                             Naipe1 += 1
                         End If
                     Next
 
                     Dim Naipe2 As Byte = 0
                     For k As Byte = 0 To NaipesColunas.DezCol2.Length - 1
-                        Dim Porco As Integer = Array.IndexOf(Sorteios(i).Colonna, NaipesColunas.DezCol2(k))
+                        Dim Pos As Integer = Array.IndexOf(Sorteios(i).Colonna, NaipesColunas.DezCol2(k))
 
-                        If Porco <> -1 Then
+                        If Pos <> -1 Then
                             Naipe2 += 1
                         End If
                     Next
 
                     Dim Naipe3 As Byte = 0
                     For k As Byte = 0 To NaipesColunas.DezCol3.Length - 1
-                        Dim Porco As Integer = Array.IndexOf(Sorteios(i).Colonna, NaipesColunas.DezCol3(k))
+                        Dim Pos As Integer = Array.IndexOf(Sorteios(i).Colonna, NaipesColunas.DezCol3(k))
 
-                        If Porco <> -1 Then
+                        If Pos <> -1 Then
                             Naipe3 += 1
                         End If
                     Next
@@ -272,27 +272,27 @@ Module M_NaipesColunas
         For i = 0 To ColSorteio.Length - 1
             Dim Naipe1 As Byte = 0
             For k As Byte = 0 To NaipesColunas.DezCol1.Length - 1
-                Dim Porco As Integer = Array.IndexOf(ColSorteio(i).Colonna, NaipesColunas.DezCol1(k))
+                Dim Pos As Integer = Array.IndexOf(ColSorteio(i).Colonna, NaipesColunas.DezCol1(k))
 
-                If Porco <> -1 Then
+                If Pos <> -1 Then
                     Naipe1 += 1
                 End If
             Next
 
             Dim Naipe2 As Byte = 0
             For k As Byte = 0 To NaipesColunas.DezCol2.Length - 1
-                Dim Porco As Integer = Array.IndexOf(ColSorteio(i).Colonna, NaipesColunas.DezCol2(k))
+                Dim Pos As Integer = Array.IndexOf(ColSorteio(i).Colonna, NaipesColunas.DezCol2(k))
 
-                If Porco <> -1 Then
+                If Pos <> -1 Then
                     Naipe2 += 1
                 End If
             Next
 
             Dim Naipe3 As Byte = 0
             For k As Byte = 0 To NaipesColunas.DezCol3.Length - 1
-                Dim Porco As Integer = Array.IndexOf(ColSorteio(i).Colonna, NaipesColunas.DezCol3(k))
+                Dim Pos As Integer = Array.IndexOf(ColSorteio(i).Colonna, NaipesColunas.DezCol3(k))
 
-                If Porco <> -1 Then
+                If Pos <> -1 Then
                     Naipe3 += 1
                 End If
             Next
@@ -448,25 +448,25 @@ Module M_NaipesColunas
             Dim Naipe2 As Byte = 0
             Dim Naipe3 As Byte = 0
             For i As Byte = 0 To NaipesColunas.DezCol1.Length - 1
-                Dim Porco As Integer = Array.IndexOf(Col2, NaipesColunas.DezCol1(i))
+                Dim Pos As Integer = Array.IndexOf(Col2, NaipesColunas.DezCol1(i))
 
-                If Porco <> -1 Then
+                If Pos <> -1 Then
                     Naipe1 += 1
                 End If
             Next
 
             For i As Byte = 0 To NaipesColunas.DezCol2.Length - 1
-                Dim Porco As Integer = Array.IndexOf(Col2, NaipesColunas.DezCol2(i))
+                Dim Pos As Integer = Array.IndexOf(Col2, NaipesColunas.DezCol2(i))
 
-                If Porco <> -1 Then
+                If Pos <> -1 Then
                     Naipe2 += 1
                 End If
             Next
 
             For i As Byte = 0 To NaipesColunas.DezCol3.Length - 1
-                Dim Porco As Integer = Array.IndexOf(Col2, NaipesColunas.DezCol3(i))
+                Dim Pos As Integer = Array.IndexOf(Col2, NaipesColunas.DezCol3(i))
 
-                If Porco <> -1 Then
+                If Pos <> -1 Then
                     Naipe3 += 1
                 End If
             Next
@@ -546,25 +546,25 @@ Module M_NaipesColunas
             Dim Naipe2 As Byte = 0
             Dim Naipe3 As Byte = 0
             For i As Byte = 0 To NaipesColunas.DezCol1.Length - 1
-                Dim Porco As Integer = Array.IndexOf(ColSorteio, NaipesColunas.DezCol1(i))
+                Dim Pos As Integer = Array.IndexOf(ColSorteio, NaipesColunas.DezCol1(i))
 
-                If Porco <> -1 Then
+                If Pos <> -1 Then
                     Naipe1 += 1
                 End If
             Next
 
             For i As Byte = 0 To NaipesColunas.DezCol2.Length - 1
-                Dim Porco As Integer = Array.IndexOf(ColSorteio, NaipesColunas.DezCol2(i))
+                Dim Pos As Integer = Array.IndexOf(ColSorteio, NaipesColunas.DezCol2(i))
 
-                If Porco <> -1 Then
+                If Pos <> -1 Then
                     Naipe2 += 1
                 End If
             Next
 
             For i As Byte = 0 To NaipesColunas.DezCol3.Length - 1
-                Dim Porco As Integer = Array.IndexOf(ColSorteio, NaipesColunas.DezCol3(i))
+                Dim Pos As Integer = Array.IndexOf(ColSorteio, NaipesColunas.DezCol3(i))
 
-                If Porco <> -1 Then
+                If Pos <> -1 Then
                     Naipe3 += 1
                 End If
             Next

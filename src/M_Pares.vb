@@ -655,12 +655,12 @@ Module M_Pares
     Public Function VerificaFiltriParesImpares(ColSorteio() As Byte) As String
         Dim Fil As String = ""
         If PariLF.Attivo = True Then
-            Dim palpare As Byte = 0
+            Dim Pari As Byte = 0
             For k As Byte = 0 To ColSorteio.Length - 1
-                If ColSorteio(k) Mod 2 = 0 Then palpare += 1
+                If ColSorteio(k) Mod 2 = 0 Then Pari += 1
             Next
-            If PariLF.Pari(palpare) = 0 Then
-                Fil &= "Pares: Selecionados " & VerificaFiltri.QuantidadeFiltrosDaZero(PariLF.Pari) & " - No Sorteio saiu " & Format(palpare) & vbCrLf
+            If PariLF.Pari(Pari) = 0 Then
+                Fil &= "Pares: Selecionados " & VerificaFiltri.QuantidadeFiltrosDaZero(PariLF.Pari) & " - No Sorteio saiu " & Format(Pari) & vbCrLf
             End If
         End If
         Return Fil
