@@ -536,13 +536,13 @@ Partial Public Class ImprimirPapelA4
             ' This runs before VolanteWCom and VolanteHCom are read below, so each slip uses the
             ' current field values.
             AssegnaTuttiNUDCom()
-            Dim Rett1 As New Rectangle(CInt(sposX), CInt(sposY), CInt(VolanteWCom), CInt(VolanteHCom))
+            Dim Rett1 As New Rectangle(sposX, sposY, CInt(VolanteWCom), CInt(VolanteHCom))
             e.Graphics.DrawRectangle(ColoreBordoRiquadroCom, Rett1)
 
 
-            DisegnaRiferimentiCom(e, CInt(sposX), CInt(sposY))
-            DisegnaTestCom(e, CInt(sposX), CInt(sposY))
-            DisegnaApostasEmNumerosCom(e, CInt(sposX), CInt(sposY), tipoColNum, 1)
+            DisegnaRiferimentiCom(e, sposX, sposY)
+            DisegnaTestCom(e, sposX, sposY)
+            DisegnaApostasEmNumerosCom(e, sposX, sposY, tipoColNum, 1)
 
 
             ' Slips are laid left to right, two per row.

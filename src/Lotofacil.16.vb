@@ -535,7 +535,7 @@ Partial Public Class Lotofacil
                 ' five rows. A row can hold at most five numbers, so each count fits one digit.
                 ' Values outside 1..25 are never counted.
                 NumDaVerificare += 1
-                If Array.IndexOf(S, CByte(NumDaVerificare)) <> -1 Then
+                If Array.IndexOf(S, NumDaVerificare) <> -1 Then
                     QuanteRipetizioniC += 1
                 End If
             Next

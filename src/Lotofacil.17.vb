@@ -103,16 +103,16 @@ Partial Public Class Lotofacil
     End Function
 
     Public Sub LabRepeticoesC_Click(ByVal sender As Object, e As System.EventArgs)
-        Dim y As Byte = CType(sender, Object).AccessibleName
+        Dim y As Byte = sender.AccessibleName
         ' AccessibleName holds the slot index. Bisque means the slot is off (0) and Tomato means
         ' it is on (1), so the colour always mirrors the array.
         If RepeticoesLC.RepeticoesC.Repeticoes(y) > 0 Then
 
             RepeticoesLC.RepeticoesC.Repeticoes(y) = 0
-            CType(sender, Object).BackColor = Color.Bisque
+            sender.BackColor = Color.Bisque
         Else
             RepeticoesLC.RepeticoesC.Repeticoes(y) = 1
-            CType(sender, Object).BackColor = Color.Tomato
+            sender.BackColor = Color.Tomato
         End If
         SistemaModificatoLF = True
         ' The array is updated before this check runs, so the check sees the new selection.
@@ -362,17 +362,17 @@ Partial Public Class Lotofacil
     End Sub
 
     Public Sub LabCSN_Click(ByVal sender As Object, e As System.EventArgs)
-        Dim y As Byte = CType(sender, Object).AccessibleName
+        Dim y As Byte = sender.AccessibleName
 
         If CSN.GruppiDeterm.ArrayCsn(y) > 0 Then
 
             CSN.GruppiDeterm.ArrayCsn(y) = 0
-            CType(sender, Object).BackColor = Color.Bisque
+            sender.BackColor = Color.Bisque
 
         Else
 
             CSN.GruppiDeterm.ArrayCsn(y) = 1
-            CType(sender, Object).BackColor = Color.Tomato
+            sender.BackColor = Color.Tomato
 
         End If
         SistemaModificatoLF = True

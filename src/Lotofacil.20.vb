@@ -26,7 +26,7 @@ Partial Public Class Lotofacil
         ' Walks the draws from SorF back down to SorI. i1 counts the draws handled so far and
         ' feeds the progress bar, which is only updated when the draw index is a multiple of 10.
         For i As Integer = SorF To SorI Step -1
-            If CInt(i Mod 10) = 0 Then
+            If i Mod 10 = 0 Then
                 BoxFiltroEstatisticas.Barra.Value = i1
             End If
             i1 += 1
@@ -480,7 +480,7 @@ Partial Public Class Lotofacil
 
                 ' Only the last UltimosConc draws go into the text. Each becomes a piece like
                 ' "1234 -   30|".
-                If CInt(i + UltimosConc) >= SorteiosJalrania.Length Then
+                If i + UltimosConc >= SorteiosJalrania.Length Then
                     StrSTmp &= Format(SorteiosJalrania(i).Numero).PadLeft(4, " ") & " -   " & Format(SoAlSm).PadLeft(2, " ") & "|"
                 End If
 

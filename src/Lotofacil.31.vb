@@ -1102,7 +1102,7 @@ Partial Public Class Lotofacil
         Dim SorT() As TipoSorteios = SorteiosFiltroEst()
         Dim i1 As Integer = 0
         For i As Integer = SorF To SorI Step -1
-            If CInt(i Mod 10) = 0 Then
+            If i Mod 10 = 0 Then
                 BoxFiltroEstatisticas.Barra.Value = Math.Min(i1, BoxFiltroEstatisticas.Barra.Maximum)
             End If
             i1 += 1

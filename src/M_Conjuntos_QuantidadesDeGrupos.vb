@@ -66,7 +66,7 @@ Fine:       Next
     ''' before the first "&gt;" is used, as one value. If a exceeds b, Nothing is returned.
     ''' </summary>
     Public Function RitornaArrayDaValoreQuantidadeDeGrupos(S As String) As Integer()
-        Dim Str() As String = S.Split(CChar(">"))
+        Dim Str() As String = S.Split(">"c)
         Dim Arti() As Integer = Nothing
         Dim X3 As Integer = 0
         'Non usa virgola

@@ -219,14 +219,14 @@ Module M_Repeticoes
                     StringaApp = SR.ReadLine
                     ' Field 0 is "Quantidade|Selecionado", field 1 is the pattern, and field 2 is
                     ' the "|"-separated draw list.
-                    Dim TStr As String() = StringaApp.Split(CType("&", Char))
-                    Dim TStr2 As String() = TStr(0).Split(CType("|", Char))
+                    Dim TStr As String() = StringaApp.Split("&"c)
+                    Dim TStr2 As String() = TStr(0).Split("|"c)
                     Dim LFTipo As TipoFiltroEstatisticas
                     LFTipo.Quantidade = Val(TStr2(0))
                     LFTipo.Selecionado = Val(TStr2(1))
                     LFTipo.StringaEst = TStr(1)
                     LFTipo.ListaSorteios = New List(Of Integer)
-                    Dim TstrApp As String() = TStr(2).Split(New Char() {CType("|", Char)}, StringSplitOptions.RemoveEmptyEntries)
+                    Dim TstrApp As String() = TStr(2).Split(New Char() {"|"c}, StringSplitOptions.RemoveEmptyEntries)
                     For Ls = 0 To TstrApp.Length - 1
                         LFTipo.ListaSorteios.Add(Val(TstrApp(Ls)))
                     Next
@@ -479,7 +479,7 @@ Module M_Repeticoes
                 Dim Lb1 As New Label
                 Lb1 = Lotofacil.PanelRepeticoes.Controls.Item("Lrepet" & Format(i + 5))
                 Lb1.Text = ContSorF(i)
-                Lb1.AccessibleDescription = ScriveToolTipTextRepeticoes(CByte(i))
+                Lb1.AccessibleDescription = ScriveToolTipTextRepeticoes(i)
                 RemoveHandler Lb1.MouseEnter, AddressOf MouseSopraLabelRepeticoes_MouseEnter
                 RemoveHandler Lb1.MouseLeave, AddressOf MouseEsceDaLabelRepeticoes_MouseLeave
                 AddHandler Lb1.MouseEnter, AddressOf MouseSopraLabelRepeticoes_MouseEnter
@@ -588,7 +588,7 @@ Module M_Repeticoes
                 ' The text must be written before ScriveToolTipTextRepeticoes runs, because that
                 ' function reads the count back from this label.
                 Lb1.Text = ContSorF(i)
-                Lb1.AccessibleDescription = ScriveToolTipTextRepeticoes(CByte(i))
+                Lb1.AccessibleDescription = ScriveToolTipTextRepeticoes(i)
                 RemoveHandler Lb1.MouseEnter, AddressOf MouseSopraLabelRepeticoes_MouseEnter
                 RemoveHandler Lb1.MouseLeave, AddressOf MouseEsceDaLabelRepeticoes_MouseLeave
                 AddHandler Lb1.MouseEnter, AddressOf MouseSopraLabelRepeticoes_MouseEnter

@@ -1681,14 +1681,14 @@ Module M_Repeticoes_Grupos_B
 
                     Linea = SR.ReadLine
                     ' Linea1 holds "Quantidade|Selecionado", then StringaEst, then the draw list.
-                    Dim Linea1 As String() = Linea.Split(CChar("&"))
-                    Dim Linea2 As String() = Linea1(0).Split(CChar("|"))
+                    Dim Linea1 As String() = Linea.Split("&"c)
+                    Dim Linea2 As String() = Linea1(0).Split("|"c)
                     Filtro.Quantidade = Val(Linea2(0))
                     Filtro.Selecionado = Val(Linea2(1))
                     Filtro.StringaEst = Linea1(1)
 
                     Filtro.ListaSorteios = New List(Of Integer)
-                    Dim Lin2 As String() = Linea1(2).Split(CChar("|"))
+                    Dim Lin2 As String() = Linea1(2).Split("|"c)
                     For x As Integer = 0 To Lin2.Length - 1
                         Filtro.ListaSorteios.Add(Val(Lin2(x)))
                     Next

@@ -15,7 +15,7 @@ Public Class VerApostaVolante
 
             ' Arr(1) must exist, so the text needs the bet number, then "------", then the numbers
             ' joined by "-".
-            Dim Memo As String() = Arr(1).Split(CChar("-"))
+            Dim Memo As String() = Arr(1).Split("-"c)
 
             Try
                 For n As Byte = 0 To UBound(Memo)
@@ -64,8 +64,8 @@ Public Class VerApostaVolante
 
         ' The card is 18*5+5*6 = 120 wide and 25*5+25*4+40+25 = 290 high, which fits the 127x300
         ' box from offset 1.
-        ImgW = CInt(QuadW1 * 5 + Q1MargX * 6)
-        ImgH = CInt(QuadH1 * 5 + Q1MargY * 4 + QuadH2 + Q2MargY)
+        ImgW = QuadW1 * 5 + Q1MargX * 6
+        ImgH = QuadH1 * 5 + Q1MargY * 4 + QuadH2 + Q2MargY
         MW = 30
         MH = 30
         Bd = 1
@@ -99,7 +99,7 @@ Public Class VerApostaVolante
             e.Graphics.DrawString(Format(n, "0#"), NumFont, Brushes.Red, Rect, stringFormat)
 
             If n = QuadNum Then SE = Q1X : SX = Q1Y
-            Q1X = Q1X + CInt(QuadW1 + Q1MargX)
+            Q1X = Q1X + (QuadW1 + Q1MargX)
 
             ' After every fifth cell the row wraps, and rows start 50 px apart.
             If (n Mod 5 = 0) Then

@@ -14,14 +14,14 @@ Public Class VerListaApostas
         ' CbFontes_SelectedIndexChanged before any row is added.
         CbFontes.SelectedIndex = 2
         Dim appoggiox As String = Format(ListaColonne.Count, "")
-        Dim MK = "".PadLeft(appoggiox.Length, CChar("0"))
+        Dim MK = "".PadLeft(appoggiox.Length, "0"c)
         Dim appoggio As String
         Dim accumulo As String
         For k As Integer = 0 To ListaColonne.Count - 1
             appoggio = Format(k + 1, "")
             ' Row numbers are padded to the digit count of the total so rows line up. With 250
             ' bets, row 7 reads "007".
-            appoggio = appoggio.PadLeft(appoggiox.Length, CChar("0"))
+            appoggio = appoggio.PadLeft(appoggiox.Length, "0"c)
             accumulo = ""
             For ij As Byte = 0 To ListaColonne(k).Colonna.Length - 1
                 ' "0#" keeps every number two digits wide, so 5 becomes "05".
