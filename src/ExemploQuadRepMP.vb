@@ -377,8 +377,6 @@ Public Class ExemploQuadRepMP
 
         Next H
 
-        Dim Lxxx As New Label
-
         Dim M2 As Label = DirectCast(PanelQuadrantesFiltro.Controls("Lquad" & Format(Q, "")), Label)
 
         M2.Text = "X"

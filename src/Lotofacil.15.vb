@@ -69,8 +69,7 @@ Partial Public Class Lotofacil
             End Try
 
 
-            Dim M As String = "|"
-            Dim CaratteriModello() As String = {M}
+            Dim CaratteriModello() As String = {"|"}
             ' Entries were appended oldest first, each ending in "|". RemoveEmptyEntries drops the
             ' empty piece after the last one, and the reverse loop below puts the newest draw at
             ' the top.
@@ -169,8 +168,7 @@ Partial Public Class Lotofacil
             End Try
 
 
-            Dim M As String = "|"
-            Dim CaratteriModello() As String = {M}
+            Dim CaratteriModello() As String = {"|"}
             Dim VetoreSorteio() As String = TestoRep.Split(CaratteriModello, StringSplitOptions.RemoveEmptyEntries)
 
             For Xi As Int32 = VetoreSorteio.Length - 1 To 0 Step -1

@@ -287,11 +287,9 @@ Module M_AsteriscoTabControls
         Try
             Dim B1 As Boolean = M_PulosLinhasExternos.ControllaPulosExternosLinhas Or M_PulosLinhasExternos.ControllaPulosExternosLinhasTotais
 
-            Dim B3 = B1
-
             Dim T As TabPage = Lotofacil.TabControlPulos.TabPages("TabControlPulos_TabPageLinhasExternos")
 
-            CambiaTab(B3, T)
+            CambiaTab(B1, T)
 
             M_TabPagePulos()
         Catch ex As Exception
@@ -303,11 +301,9 @@ Module M_AsteriscoTabControls
         Try
             Dim B1 As Boolean = M_PulosLinhasInterno.ControllaPulosInternosLinhas Or M_PulosLinhasInterno.ControllaPulosInternosLinhasTotais
 
-            Dim B3 = B1
-
             Dim T As TabPage = Lotofacil.TabControlPulos.TabPages("TabControlPulos_TabPageLinhasInternos")
 
-            CambiaTab(B3, T)
+            CambiaTab(B1, T)
 
             M_TabPagePulos()
         Catch ex As Exception
@@ -319,11 +315,9 @@ Module M_AsteriscoTabControls
         Try
             Dim B1 As Boolean = M_PulosColunasExterno.ControllaPulosExternosColunas Or M_PulosColunasExterno.ControllaPulosExternosColunasTotais
 
-            Dim B3 = B1
-
             Dim T As TabPage = Lotofacil.TabControlPulos.TabPages("TabControlPulos_TabPageColunasExternos")
 
-            CambiaTab(B3, T)
+            CambiaTab(B1, T)
 
             M_TabPagePulos()
         Catch ex As Exception
@@ -335,11 +329,9 @@ Module M_AsteriscoTabControls
         Try
             Dim B1 As Boolean = M_PulosColunasInterno.ControllaPulosInternosColunas Or M_PulosColunasInterno.ControllaPulosInternosColunasTotais
 
-            Dim B3 = B1
-
             Dim T As TabPage = Lotofacil.TabControlPulos.TabPages("TabControlPulos_TabPageColunasInternos")
 
-            CambiaTab(B3, T)
+            CambiaTab(B1, T)
 
             M_TabPagePulos()
         Catch ex As Exception
@@ -353,10 +345,9 @@ Module M_AsteriscoTabControls
         Try
             Dim B1 As Boolean = Lotofacil.ControllaPulo3x5 Or Lotofacil.ControllaPulo3x5Totais
 
-            Dim B3 = B1
             Dim T As TabPage = Lotofacil.TabControlPulos.TabPages("TabControlPulos_TabPagePulo3x5")
 
-            CambiaTab(B3, T)
+            CambiaTab(B1, T)
 
             M_TabPagePulos()
         Catch ex As Exception
@@ -384,10 +375,9 @@ Module M_AsteriscoTabControls
     Public Sub M_ControllaPulosMaxDistancia()
         Try
             Dim B1 As Boolean = Lotofacil.ControllaMaxDistancia Or Lotofacil.CbAtivarFiltroEstDistancia.Checked
-            Dim B3 = B1
             Dim T As TabPage = Lotofacil.TabControlPulos.TabPages("TabControlPulos_TabPageDistancia")
 
-            CambiaTab(B3, T)
+            CambiaTab(B1, T)
 
             M_TabPagePulos()
         Catch ex As Exception
@@ -479,10 +469,9 @@ Module M_AsteriscoTabControls
     Public Sub M_ControllaPontuacaoNova()
         Try
             Dim B1 As Boolean = M_Pontuacao50.ControllaPontuacao50 Or Lotofacil.CbAtivarFiltroEstPontuacao50.Checked
-            Dim B3 = B1
             Dim T As TabPage = Lotofacil.TabControlPontuacao.TabPages("TabControlPontuacao_TabPagePontuacaoNova")
 
-            CambiaTab(B3, T)
+            CambiaTab(B1, T)
 
             M_TabPagePontuacao2()
         Catch ex As Exception
@@ -493,10 +482,9 @@ Module M_AsteriscoTabControls
     Public Sub M_ControllaPontuacaoNovaSoma()
         Try
             Dim B1 As Boolean = M_Pontuacao50.ControllaPontuacao50Totais
-            Dim B3 = B1
             Dim T As TabPage = Lotofacil.TabControlPontuacao.TabPages("TabControlPontuacao_TabPagePontuacaoNovaSoma")
 
-            CambiaTab(B3, T)
+            CambiaTab(B1, T)
 
             M_TabPagePontuacao2()
         Catch ex As Exception
@@ -562,10 +550,9 @@ Module M_AsteriscoTabControls
     Public Sub M_ControllaAlgarismosQuantidade()
         Try
             Dim B1 As Boolean = Lotofacil.ControllaAlgarismos Or Lotofacil.CbAtivarFiltroEstAlgarismos.Checked
-            Dim B3 = B1
             Dim T As TabPage = Lotofacil.TabControlAlgarismos.TabPages("TabControlAlgarismos_TabPageQuantidade")
 
-            CambiaTab(B3, T)
+            CambiaTab(B1, T)
 
             M_TabPageAlgarismos()
         Catch ex As Exception

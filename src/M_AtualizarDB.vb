@@ -188,8 +188,7 @@ Module M_AtualizarDB
                 .StartInfo.UseShellExecute = False
                 .EnableRaisingEvents = True
             End With
-            Dim myProcessEditor As Process = Proc
-            AddHandler myProcessEditor.Exited, AddressOf Pro_Terminato
+            AddHandler Proc.Exited, AddressOf Pro_Terminato
             Secondi60 = -1
             Lotofacil.TimerDB.Start()
             Lotofacil.MenuP_AtualizarResultados.Enabled = False

@@ -1722,9 +1722,8 @@ Module M_Repeticoes_Grupos_B
 
         If FiltroEstRepeticoesGruposB.Ativa Then
 
-            Dim ConcCorrente As Integer = ConcN
             ' Draws inside SorteioInicio to SorteioFim are only reported, not checked.
-            If ConcCorrente >= FiltroEstRepeticoesGruposB.SorteioInicio And ConcCorrente <= FiltroEstRepeticoesGruposB.SorteioFim Then
+            If ConcN >= FiltroEstRepeticoesGruposB.SorteioInicio And ConcN <= FiltroEstRepeticoesGruposB.SorteioFim Then
                 VerificaFiltriFiltroEstRepeticoesGruposB = "Filtro Estatísticas Repetições Grupos B: O concurso que está sendo verificado está entre os concursos de inicio e fim." & vbCrLf
             Else
 
