@@ -151,9 +151,11 @@ Partial Public Class Lotofacil
 
             Dim LSomCol As New Label
             LSomCol = PanelSomaDigitos.Controls("LSomDig" & Format(ValoreSomaByte, ""))
-            LSomCol.ForeColor = Color.Red
-
-            Pb.Location = New Point(LSomCol.Location.X, Pb.Location.Y)
+            ' With no draw counted no label has that total: none is marked and the arrow stays.
+            If Not IsNothing(LSomCol) Then
+                LSomCol.ForeColor = Color.Red
+                Pb.Location = New Point(LSomCol.Location.X, Pb.Location.Y)
+            End If
 
             Try
                 For Ind As Byte = 0 To Soma.Length - 1

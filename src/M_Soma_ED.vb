@@ -163,9 +163,9 @@ Module M_Soma_ED
 
         Dim LSom = New Label
         ' Totale still holds the score of the last draw counted in the loop, so the red text marks
-        ' that draw's score.
+        ' that draw's score; with no draw counted no label has that index, and none is marked.
         LSom = CType(Lotofacil.PanelSomasED.Controls("LsomasED" & Format(Totale - SomasED.ElMin, "")), Label)
-        LSom.ForeColor = Color.Red
+        If Not IsNothing(LSom) Then LSom.ForeColor = Color.Red
 
         Dim stringSeparators() As String = {"|"}
         Dim words As String() = ESNumSorteio1.Split(stringSeparators, StringSplitOptions.RemoveEmptyEntries)

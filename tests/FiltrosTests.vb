@@ -172,6 +172,29 @@ Public Class FiltrosTests
         Assert.True(M_Soma_ED.ElaboraSoma_ED(Da(2, 16)))
     End Sub
 
+    ''' <summary>
+    ''' The refresh after Baixar when the chosen draws (Benete) hold none of the draws: Somas E/D
+    ''' and Soma dos dígitos count nothing and mark no value red, and the refresh reaches its end.
+    ''' </summary>
+    <Fact>
+    Public Sub AtualizacaoSemSorteioContadoNaoMarcaNenhumValor()
+        Dim L = Form()
+        If Not L.Visible Then L.Show()
+        Application.DoEvents()
+        ImpostaSorteios(Da(1, 15), Da(11, 25))
+        ModuleGlobale.ListaSorteiosBenete = New List(Of Integer) From {99}
+        ModuleGlobale.CbBeneteAttivo = True
+        L.ButtonFiltroEstOpostos.Enabled = False
+        Try
+            ModuleGlobale.RiAssegnaStatisticheE_Filtri_Solo_Form_Lotofacil()
+            Dim Etichette = L.PanelSomasED.Controls.OfType(Of Label).Concat(L.PanelSomaDigitos.Controls.OfType(Of Label))
+            Assert.DoesNotContain(Etichette, Function(x) x.ForeColor = System.Drawing.Color.Red)
+            Assert.True(L.ButtonFiltroEstOpostos.Enabled)
+        Finally
+            ModuleGlobale.CbBeneteAttivo = False
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AtualizacaoDepoisDeBaixarChegaAoFimEHabilitaConfigurar()
         ' As in the program, the form is made and loaded before any draw is in memory.
